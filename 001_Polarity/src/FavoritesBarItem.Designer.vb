@@ -1,0 +1,14 @@
+Partial Class FavoritesBarItem
+
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'FavoritesBarItem
+        '
+        Me.AllowDrop = True
+        Me.CenterImage = BrandeableControl.ExButton.ImageCenterType.Left
+        Me.TextCentered = BrandeableControl.ExButton.TextAlignType.Right
+        Me.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.ResumeLayout(False)
+    End Sub
+End Class

@@ -1,0 +1,63 @@
+Imports CefSharp
+
+''' <summary>
+''' Request callbacks for a browser control. Only certificate errors and outgoing headers get
+''' real handling; the other callbacks are empty or return fixed values.
+''' </summary>
+Public Class RequestHandlerold
+    Implements IRequestHandler
+    Function OnBeforeBrowse(browser As IWebBrowser, request As IRequest, isRedirect As Boolean, isMainFrame As Boolean) As Boolean Implements IRequestHandler.OnBeforeBrowse
+        Return True
+    End Function
+
+    Function OnCertificateError(WebControl As IWebBrowser, errorCode As CefErrorCode, requestUrl As String) As Boolean Implements IRequestHandler.OnCertificateError
+        ' Taken from the control's current address, not requestUrl, and only used in the error
+        ' page text.
+        Dim domain As String = GlobalFunc.getDomain(WebControl.Address)
+        ' Grows the array to Count + 1 slots so index Count exists; Count is the number of
+        ' hosts stored.
+        ReDim Preserve MainApplication.blackListedHosts(MainApplication.blackListedHostsCount)
+        MainApplication.blackListedHosts(MainApplication.blackListedHostsCount) = GlobalFunc.getDomain(requestUrl)
+        MainApplication.blackListedHostsCount += 1
+
+        Dim a As Integer = MessageBox.showMessage("Certificate Error", "There has been a certificate error. This may indicate that you are trying to navigate to a malicious site." & vbNewLine & vbNewLine & "ERROR_STRING: " & errorCode & vbNewLine & vbNewLine & "Proceed at your own risk.", MessageBox.MessageBoxState.Warning, "Ok", True, False, Nothing)
+        ' A result of 1 keeps the page and flags the selected tab as unsafe. Any other result
+        ' stops the load and shows the error page.
+        If a = 1 Then
+            DirectCast(MainApplication.TabContainer.getSelectedTab.associatedInstance, BrowserApplication).PictureBox5.BackgroundImage = My.Resources.badcert
+            DirectCast(MainApplication.TabContainer.getSelectedTab.associatedInstance, BrowserApplication).certerrors = True
+        Else
+            WebControl.Stop()
+            WebControl.LoadHtml(GlobalFunc.createErrorPage("Your connection is not private", "Attackers might be trying to steal your information from " + domain + " (for example, passwords, messages, or credit cards).", "NET::ERR_CERT_COMMON_NAME_INVALID"), "polarity://certerror")
+            Threading.Thread.Sleep(10)
+            DirectCast(MainApplication.TabContainer.getSelectedTab.associatedInstance, BrowserApplication).certerrors = False
+        End If
+        Return False
+    End Function
+
+    Sub OnPluginCrashed(browser As IWebBrowser, pluginPath As String) Implements IRequestHandler.OnPluginCrashed
+
+    End Sub
+
+    Function OnBeforeResourceLoad(browser As IWebBrowser, request As IRequest, isMainFrame As Boolean) As CefReturnValue Implements IRequestHandler.OnBeforeResourceLoad
+        Dim headers = request.Headers
+        ' Overwrites any existing DNT or Accept-Language value on every request.
+        headers("DNT") = "1"
+        headers("Accept-Language") = UserSettings.language
+        request.Headers.Add(headers)
+        Return CefReturnValue.Continue
+    End Function
+
+    Function GetAuthCredentials(browser As IWebBrowser, isProxy As Boolean, host As String, port As Integer, realm As String, scheme As String, ByRef username As String, ByRef password As String) As Boolean Implements IRequestHandler.GetAuthCredentials
+        Return True
+    End Function
+
+    Function OnBeforePluginLoad(browser As IWebBrowser, url As String, policyUrl As String, info As WebPluginInfo) As Boolean Implements IRequestHandler.OnBeforePluginLoad
+        Return True
+    End Function
+
+    Sub OnRenderProcessTerminated(browser As IWebBrowser, status As CefTerminationStatus) Implements IRequestHandler.OnRenderProcessTerminated
+
+    End Sub
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class Settings
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents PanelEx8 As PanelEx
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents PanelEx9 As PanelEx
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents PanelEx10 As PanelEx
+    Friend WithEvents PictureBox6 As PictureBox
+    Friend WithEvents LeftBorder As PictureBox
+    Friend WithEvents LabelEx4 As LabelEx
+    Friend WithEvents PanelEx11 As PanelEx
+    Friend WithEvents LabelEx5 As LabelEx
+    Friend WithEvents LabelEx6 As LabelEx
+    Friend WithEvents PanelEx12 As PanelEx
+    Friend WithEvents RadioButton41 As StyledRadioButton
+    Friend WithEvents RadioButton44 As StyledRadioButton
+    Friend WithEvents Label82 As Label
+    Friend WithEvents LabelEx7 As LabelEx
+    Friend WithEvents PanelEx13 As PanelEx
+    Friend WithEvents RadioButton42 As StyledRadioButton
+    Friend WithEvents RadioButton43 As StyledRadioButton
+    Friend WithEvents Label78 As Label
+    Friend WithEvents RadioButton13 As StyledRadioButton
+    Friend WithEvents RadioButton14 As StyledRadioButton
+    Friend WithEvents RadioButton15 As StyledRadioButton
+    Friend WithEvents Label49 As Label
+    Friend WithEvents LabelEx8 As LabelEx
+    Friend WithEvents PanelEx14 As PanelEx
+    Friend WithEvents ExButton47 As ExButton
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents pnlAdvanced As PanelEx
+    Friend WithEvents PictureBox7 As PictureBox
+    Friend WithEvents PanelEx24 As PanelEx
+    Friend WithEvents pnlUncommon As LabelEx
+    Friend WithEvents LabelEx10 As LabelEx
+    Friend WithEvents PanelEx1 As PanelEx
+    Friend WithEvents NumericUpDown1 As StyledNumericUpDown
+    Friend WithEvents Label44 As Label
+    Friend WithEvents pnlTheme As PanelEx
+    Friend WithEvents LabelEx11 As LabelEx
+    Friend WithEvents PanelEx18 As PanelEx
+    Friend WithEvents PictureBox8 As PictureBox
+    Friend WithEvents PanelEx19 As PanelEx
+    Friend WithEvents LabelEx12 As LabelEx
+    Friend WithEvents pnlActions As PanelEx
+    Friend WithEvents LabelEx13 As LabelEx
+    Friend WithEvents PanelEx20 As PanelEx
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents PanelEx21 As PanelEx
+    Friend WithEvents LabelEx14 As LabelEx
+    Friend WithEvents pnlUpdate As PanelEx
+End Class
