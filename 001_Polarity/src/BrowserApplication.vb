@@ -8,7 +8,7 @@ Imports FastColoredTextBoxNS
 Partial Public Class BrowserApplication
 
     Public WithEvents WebControl As ChromiumWebBrowser 'Web browsing control
-    Public associatedTab As BrowserTab 'Tab associated with this BrowserApplication
+    Public associatedTab As Tab 'Tab associated with this BrowserApplication
     Public Sub New(search As String)
         InitializeComponent()
 
@@ -18,7 +18,7 @@ Partial Public Class BrowserApplication
             .DownloadHandler = Me,
             .MenuHandler = Me,
             .LifeSpanHandler = Me,
-            .RequestHandler = Me,
+            .RequestHandler = New RequestHandlerold,
             .JsDialogHandler = Me,
             .KeyboardHandler = Me,
             .GeolocationHandler = Me,
@@ -28,6 +28,7 @@ Partial Public Class BrowserApplication
 
         AddHandler WebControl.LoadingStateChanged, AddressOf WebControl_LoadingStateChanged
         AddHandler WebControl.BeforeBrowse, AddressOf WebControl_BeforeBrowse
+        loadInstance()
 
         ToolStripDropDown1.BackColor = Color.FromArgb(44, 47, 51)
         ToolStripDropDown1.ImageScalingSize = New Size(16, 16)
@@ -35,7 +36,7 @@ Partial Public Class BrowserApplication
         Application.DoEvents()
     End Sub
 
-    Private Sub InitializeLifespanHandler(chromeBrowser As CefSharp.WinForms.ChromiumWebBrowser, tabBut As BrowserTab, ByVal url As String) Implements ILifeSpanHandler.DoClose, ILifeSpanHandler.OnAfterCreated, ILifeSpanHandler.OnBeforeClose
+    Private Sub InitializeLifespanHandler(chromeBrowser As CefSharp.WinForms.ChromiumWebBrowser, tabBut As Tab, ByVal url As String)
 
 
     End Sub

@@ -4,7 +4,7 @@ Imports CefSharp
 Imports CefSharp.WinForms
 
 Partial Public Class BrowserApplication
-    Implements ILifeSpanHandler, IDownloadHandler, IMenuHandler, IRequestHandler, IJsDialogHandler, IGeolocationHandler, IKeyboardHandler
+    Implements ILifeSpanHandler, IDownloadHandler, IMenuHandler, IJsDialogHandler, IGeolocationHandler, IKeyboardHandler
 
 #Region "Download Handler Implementations"
 
@@ -308,7 +308,7 @@ Partial Public Class BrowserApplication
         Try
             If WebControl.IsLoading = False Then
                 associatedTab.Text = "Loading files..."
-                Dim url As String = WebControl.Address.Replace("file:///", "").Replace("/", "\").Replace("%20", " ")
+                Dim url As String = If(WebControl.Address.StartsWith("file:"), New Uri(WebControl.Address).LocalPath, "")
                 If Directory.Exists(url) Then
                     WebControl.ExecuteScriptAsync("document.body.innerHTML = ""<center><h2 style=\""width:100%; font-family:segoe ui light; color:dimgray\"" >Loading files...</h2></center>"";")
                     Dim directoryHTML As String = "<style>*{-webkit-transition:all .2s;transition:all .2s;font-family:segoe ui light;color:rgb(80, 80, 80);}body{background-color:#fff;overflow-x:hidden;margin:0;padding:0}#navbar{z-index:2;position:fixed;width:100%}img{vertical-align:middle;margin:3px}.item{border-top:none;text-align:left;padding:5px;  border-bottom: 1px solid rgb(242, 242, 242);}.item:hover{background-color:rgb(195, 219, 240);}a{vertical-align:middle;text-decoration:none;font-family:segoe ui;margin:0;  font-weight: 300;}#top{width:100%;border-bottom:1px solid " + ColorToRGB(ColorFromRGBOffsetUp(ColorTranslator.FromHtml(UserSettings.consoleHex1), -30)) + ";color:rgb(80, 80, 80);background-color:#FBFBFB;padding:10px}.head{margin:-21px 0 1px;padding:15px;transition:.1s;background-color:rgba(251,251,251, .8);box-shadow:0 4px 6px 1px rgba(50,50,50,0.1)}#files{margin-top:170px;z-index:-1}</style><div id=\""navbar\""><div id=\""top\""><h3 style=\""color:#303942; padding-left: 3px;font-size: 28px; font-weight:300; white-space: nowrap;\"">" + HtmlForScript(WebControl.Address.Replace("file:///", "").Replace("%20", " ")) + "</h3></div><br>"

@@ -6,8 +6,8 @@ Partial Class FavoritesBarItem
         'FavoritesBarItem
         '
         Me.AllowDrop = True
-        Me.CenterImage = BrandeableControl.ExButton.ImageCenterType.Left
-        Me.TextCentered = BrandeableControl.ExButton.TextAlignType.Right
+        Me.CenterImage = ExButton.ImageCenterType.Left
+        Me.TextCentered = ExButton.TextAlignType.Right
         Me.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.ResumeLayout(False)
     End Sub

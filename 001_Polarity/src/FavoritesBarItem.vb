@@ -3,7 +3,7 @@ Option Compare Text
 Imports System.ComponentModel
 
 Public Class FavoritesBarItem
-    Inherits BrandeableControl.ExButton
+    Inherits ExButton
 
     Private ReadOnly siteMenu As New ContextMenuStrip
     ''' <summary>

@@ -183,7 +183,7 @@ Public Class FavAPI
                               CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).reconstructData("")
                           End Sub)
             curTab.Invoke(Sub()
-                              MainApplication.notifyUser("A new bookmark was added.", ToolTipIcon.Info, "Edit bookmarks", AddressOf CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).EditBookmarksShow)
+                              MainApplication.notifyUser("A new bookmark was added.", ToolTipIcon.Info, "Edit bookmarks", New Action(AddressOf CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).EditBookmarksShow))
                           End Sub)
         End If
     End Function

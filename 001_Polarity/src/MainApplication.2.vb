@@ -61,7 +61,7 @@ Partial Public Class MainApplication
 
     Friend Say As New SpVoice()
     Public isDictating As Boolean = False
-    Private pipeListener As PipeListener
+    Private pipeListener As TrayApp.PipeClient
     Private downloadsRunning As Boolean = False
     Private isClosing As Boolean = False
 
@@ -462,7 +462,7 @@ Partial Public Class MainApplication
 
 
         'lets set the "Custom Protocol" event listener
-        pipeListener = New PipeListener()
+        pipeListener = New TrayApp.PipeClient()
         AddHandler pipeListener.PipeMessage, AddressOf PipesMessageHandler
         Try
             If UserSettings.useManager Then

@@ -223,7 +223,7 @@ Partial Public Class MainApplication
             End If
 
             If UserSettings.useManager Then
-                Dim sender = New PipeSender
+                Dim sender = New TrayApp.PipeSender
                 Try
                     sender.Send(message, "Polarity", 500)
                 Catch ex As Exception 'no manager is running, just notify user here

@@ -62,9 +62,9 @@ Partial Public Class MainApplication
     End Function
     'check if aero enabled
     Public Function checkAeroEnabled() As Boolean
-        ' dwmapi.dll exists only from Windows major version 6, so older systems return False
+        ' dwmapi.dll exists only on Windows from major version 6, so other systems return False
         ' without calling it.
-        If Environment.OSVersion.Version.Major >= 6 Then
+        If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major >= 6 Then
             ' Starts as False; only the call can set it True.
             Dim enabled As Boolean
             DwmIsCompositionEnabled(enabled)

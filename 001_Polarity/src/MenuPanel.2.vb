@@ -10,7 +10,7 @@ Partial Public Class MenuPanel
     Inherits UserControl
 
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         Try
             ' A new window is a separate process started from the application's own folder.
             Process.Start(Application.StartupPath & "\polarity.exe")
@@ -19,32 +19,32 @@ Partial Public Class MenuPanel
         End Try
     End Sub
 
-    Private Sub Button13_Click(sender As Object, e As EventArgs)
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         MainApplication.toggleMenu(False)
         MainApplication.TabContainer.AddTab("polarity://bookmarks", True, MainApplication.TabContainer.TabCount)
     End Sub
 
 
-    Private Sub Button16_Click(sender As Object, e As EventArgs)
+    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
 
         Dim WebBrowser As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
         WebBrowser.getGWBHook.GetBrowser().MainFrame.Cut()
 
     End Sub
 
-    Private Sub Button17_Click(sender As Object, e As EventArgs)
+    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
         Dim WebBrowser As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
         WebBrowser.getGWBHook.GetBrowser().MainFrame.Copy()
     End Sub
 
-    Private Sub Button18_Click(sender As Object, e As EventArgs)
+    Private Sub Button18_Click(sender As Object, e As EventArgs) Handles Button18.Click
 
         Dim WebBrowser As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
         WebBrowser.getGWBHook.GetBrowser().MainFrame.Paste()
 
     End Sub
 
-    Public Sub Button21_Click(sender As Object, e As EventArgs)
+    Public Sub Button21_Click(sender As Object, e As EventArgs) Handles Button21.Click
         zoomOut()
     End Sub
 
@@ -73,7 +73,7 @@ Partial Public Class MenuPanel
         UserSettings.Save()
     End Sub
 
-    Public Sub Button19_Click(sender As Object, e As EventArgs)
+    Public Sub Button19_Click(sender As Object, e As EventArgs) Handles Button19.Click
         zoomIn()
     End Sub
 
@@ -101,29 +101,29 @@ Partial Public Class MenuPanel
         End Try
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         MainApplication.toggleMenu(False)
         MainApplication.showFind()
     End Sub
 
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
         MainApplication.toggleMenu(False)
         MainApplication.TabContainer.AddTab("polarity://downloads", True, MainApplication.TabContainer.TabCount)
     End Sub
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs)
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         MainApplication.toggleMenu(False)
         Extensions.Show()
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         MainApplication.toggleMenu(False)
         MainApplication.TabContainer.AddTab("polarity://trident", True, MainApplication.TabContainer.TabCount)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ' The developer menu opens only for browser tabs, placed directly below Button3.
         If MainApplication.TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
             contextDeveloper.Show(Button3, 0, Button3.Height)
@@ -132,7 +132,7 @@ Partial Public Class MenuPanel
     End Sub
 
 
-    Private Sub Button22_Click(sender As Object, e As EventArgs)
+    Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
         MainApplication.isFullScreenOn = Not MainApplication.isFullScreenOn
 
         MainApplication.Panel5.Visible = Not MainApplication.isFullScreenOn
@@ -154,14 +154,14 @@ Partial Public Class MenuPanel
         MainApplication.toggleMenu(False)
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs)
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         MainApplication.toggleMenu(False)
         MainApplication.TabContainer.AddTab("polarity://history", True, MainApplication.TabContainer.TabCount)
 
     End Sub
 
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Try
             CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).Navigate(UserSettings.homePage)
         Catch ex As Exception
@@ -170,12 +170,12 @@ Partial Public Class MenuPanel
         End Try
     End Sub
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Dim SelectedTab As Tab = MainApplication.TabContainer.getSelectedTab()
         MainApplication.screenshot(SelectedTab)
     End Sub
 
-    Public Sub Button14_Click(sender As Object, e As EventArgs)
+    Public Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         ' ContextMenuStrip.Show(Point) takes screen coordinates, so the menu's right edge is kept
         ' 8 px inside the main window. For example, a window at X=100 and 1200 wide with a
         ' 200-wide menu gives 100 + 1200 - 200 - 8 = 1092.
@@ -186,7 +186,7 @@ Partial Public Class MenuPanel
         contextSave.Show(New Point(positionX, positionY))
     End Sub
 
-    Public Sub Button20_Click(sender As Object, e As EventArgs)
+    Public Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
         If MainApplication.TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
             ' Resetting to level 0 restores the page default. The label, the saved level and
             ' PictureBox7 are set to match.
@@ -425,7 +425,7 @@ Partial Public Class MenuPanel
     End Sub
 
 
-    Private Sub Button26_Click(sender As Object, e As EventArgs)
+    Private Sub Button26_Click(sender As Object, e As EventArgs) Handles Button26.Click
         Dim ofdSelectFile As New OpenFileDialog
         ' Each description|pattern pair is one entry, giving four file types.
         ofdSelectFile.Filter = "HTML Web Page |*.html" & "|CSS File |*.css" & "|Java Script Source Code|*.js|Web Archive|*.mht"
@@ -441,15 +441,15 @@ Partial Public Class MenuPanel
     Private Sub PolarShotToolStripMenuItem_Click(sender As Object, e As EventArgs)
         openPolarShot()
     End Sub
-    Private Sub Button27_Click(sender As Object, e As EventArgs)
+    Private Sub Button27_Click(sender As Object, e As EventArgs) Handles Button27.Click
         pnlMenu.BringToFront()
     End Sub
 
-    Private Sub Button27_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub Button27_Paint(sender As Object, e As PaintEventArgs) Handles Button27.Paint
         MainApplication.drawElementBorder(e.Graphics, Me, False, True, True, False)
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         Try
             Dim SiteToDownload As New System.Net.WebClient
             ' This is a separate request by WebClient, not the page the tab has rendered. It
@@ -469,7 +469,7 @@ Partial Public Class MenuPanel
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
         Try
             ' A second, Windows Forms browser loads the address again so its Save As dialog can
             ' save the full page. ScriptErrorsSuppressed keeps script error pop-ups from showing.
@@ -489,17 +489,17 @@ Partial Public Class MenuPanel
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         If MainApplication.TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
             CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GetHost.Print()
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
         MainApplication.printPage()
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
         Dim selectInst As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
         If selectInst.getGWBHook.Address.StartsWith("file:///") = False And selectInst.getGWBHook.Address.Contains(".") And selectInst.HasOpenedDocExplorer = False Then
             Dim newDocumentExplorer As New Document_Explorer(selectInst)
@@ -511,7 +511,7 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
         Dim selectInst As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
         If selectInst.getGWBHook.Address.StartsWith("file:///") = False And selectInst.getGWBHook.Address.Contains(".") Then
             selectInst.WebControl.GetBrowser.GetHost.ShowDevTools()
@@ -520,7 +520,7 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub TaskBar_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub TaskBar_Paint(sender As Object, e As PaintEventArgs) Handles TaskBar.Paint
         If UserSettings.privateMode = False Then
             MainApplication.drawGradient(e.Graphics, TaskBar, ColorTranslator.FromHtml(UserSettings.consoleHex1), ColorTranslator.FromHtml(UserSettings.consoleHex1))
         Else
@@ -528,13 +528,13 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub Panel4_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub Panel4_MouseEnter(sender As Object, e As EventArgs) Handles Panel4.MouseEnter
         If pnlMenu.ClientRectangle.Contains(PointToClient(MousePosition)) Then
             pnlMenu.AutoScroll = True
         End If
     End Sub
 
-    Private Sub Panel4_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub Panel4_MouseLeave(sender As Object, e As EventArgs) Handles Panel4.MouseLeave
         ' Turns scrolling off only for panels taller than 600 px. Shorter ones keep the AutoScroll
         ' set at load.
         If Not pnlMenu.ClientRectangle.Contains(PointToClient(MousePosition)) And pnlMenu.Height > 600 Then
@@ -542,7 +542,7 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Public Sub visibleChanged(visible As Boolean)
+    Public Shadows Sub visibleChanged(visible As Boolean)
         If visible = True Then
             pnlMenu.BringToFront()
             ' Each time the menu is shown this flag is reset to False.
@@ -579,23 +579,23 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub pnlActions_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub pnlActions_Paint(sender As Object, e As PaintEventArgs) Handles pnlActions.Paint
         MainApplication.drawElementBorder(e.Graphics, pnlActions, True, False, False, False)
     End Sub
 
-    Private Sub Label3_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub Label3_Paint(sender As Object, e As PaintEventArgs) Handles Label3.Paint
         MainApplication.drawElementBorder(e.Graphics, Label3, True, False, False, False)
     End Sub
 
-    Private Sub Label4_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub Label4_Paint(sender As Object, e As PaintEventArgs) Handles Label4.Paint
         MainApplication.drawElementBorder(e.Graphics, Label4, True, False, False, False)
     End Sub
 
-    Private Sub Label1_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub Label1_Paint(sender As Object, e As PaintEventArgs) Handles Label1.Paint
         MainApplication.drawElementBorder(e.Graphics, Label1, True, False, False, False)
     End Sub
 
-    Private Sub Label2_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub Label2_Paint(sender As Object, e As PaintEventArgs) Handles Label2.Paint
         MainApplication.drawElementBorder(e.Graphics, Label2, True, False, False, False)
     End Sub
 

@@ -41,7 +41,7 @@ Partial Public Class MenuPanel
     End Sub
 
     Private Sub ExButton8_Click(sender As Object, e As EventArgs) Handles btnTranslate.Click
-        Translate()
+        translatePage()
     End Sub
 
     Private Sub ExButton4_Click(sender As Object, e As EventArgs) Handles btnReader.Click
@@ -55,7 +55,7 @@ Partial Public Class MenuPanel
         openYoutubePopUp()
     End Sub
 
-    Private Sub ExButton6_Click(sender As Object, e As EventArgs)
+    Private Sub ExButton6_Click(sender As Object, e As EventArgs) Handles btnForget.Click
         Dim ans As System.Windows.Forms.DialogResult = MessageBox.showMessage("Forget All Data", "Do you want to clear all browsing data? This will close all tabs and windows, delete cookies, cache, history, and recent downloads. Your preferences will still be saved.", MessageBox.MessageBoxState.Warning, "Yes", True)
 
         ' Only the OK result proceeds. isDeletingCache is set before forgetAll runs.
@@ -65,7 +65,7 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub ExButton7_Click(sender As Object, e As EventArgs)
+    Private Sub ExButton7_Click(sender As Object, e As EventArgs) Handles btnReading.Click
         Dim pageURL As String = DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).WebControl.Address
 
         ' Pages loaded from disk are refused, because saving to the reading list only works for
@@ -78,7 +78,7 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub Button24_Click(sender As Object, e As EventArgs)
+    Private Sub Button24_Click(sender As Object, e As EventArgs) Handles Button24.Click
         MainApplication.refreshIcons()
     End Sub
 

@@ -79,7 +79,7 @@ Partial Public Class MenuPanel
     Public appListNeedsRefreshing As Boolean = False
 
     Dim pBlockSettingsShown As Boolean = False
-    Private Sub Button11_Click(sender As Object, e As EventArgs)
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         ' The print menu opens only when the selected tab is a BrowserApplication tab. Under
         ' Option Compare Text this name check ignores case.
         If MainApplication.TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
@@ -90,18 +90,18 @@ Partial Public Class MenuPanel
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         MainApplication.toggleMenu(False)
         ' Passing TabCount as the position puts the settings tab after every existing tab. With 3
         ' tabs open it goes at index 3.
         MainApplication.TabContainer.AddTab("polarity://settings", True, MainApplication.TabContainer.TabCount)
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         About.Show()
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         ' The page is loaded from the executable's folder, not the working directory, so it opens
         ' whatever folder the browser is started from.
         MainApplication.TabContainer.AddTab(Application.StartupPath + "\new_tab.html", True, MainApplication.TabContainer.TabCount)

@@ -1,5 +1,6 @@
 Partial Public Class MostRecentItem
     Inherits ExButton
+    Public args As Object
 
     Private Async Sub Loadvalues() Handles MyBase.Load
         Dim c As Color = getDominantColor(Me.args)

@@ -4,6 +4,7 @@ Public Module PLAnimationBase
     ' Variable storing timers
     ' Stored timers can be stopped at any time
     Private TimerCollection As New HashSet(Of Timer)
+    Private ReadOnly AnimationTimers As HashSet(Of Timer) = TimerCollection ' the same set, under the name StopFormAnimation reads
 
     ' Custom Animation for "Move"
     Public Sub AnimateMove(ControlToAnimate As Windows.Forms.Control, NewPoint As Point, AnimationStep As Integer, Optional Func As Action = Nothing)

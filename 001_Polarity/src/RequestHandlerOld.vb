@@ -7,7 +7,7 @@ Imports CefSharp
 Public Class RequestHandlerold
     Implements IRequestHandler
     Function OnBeforeBrowse(browser As IWebBrowser, request As IRequest, isRedirect As Boolean, isMainFrame As Boolean) As Boolean Implements IRequestHandler.OnBeforeBrowse
-        Return True
+        Return False
     End Function
 
     Function OnCertificateError(WebControl As IWebBrowser, errorCode As CefErrorCode, requestUrl As String) As Boolean Implements IRequestHandler.OnCertificateError

@@ -172,7 +172,6 @@ Public Class TaskBarItem
                           initState = FormWindowState.Minimized
                       End Sub)
         End If
-        MsgBox("test")
         Dim popup = New Popup(args, True, MainApplication, initState, False, tempDesc)
         Try
             popup.Icon = Drawing.Icon.FromHandle(New Drawing.Bitmap(Me.Image).GetHicon)

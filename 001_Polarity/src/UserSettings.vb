@@ -12,6 +12,7 @@ Module UserSettings
     Public maxTabsNum As Integer = 10
     Public srchEngine As String = "eco"
     Public blockPopups As Boolean = True
+    Public allowPopups As Boolean = False
     Public checkForUpdatesOnStart As String = "startup"
     Public lastUpdCheck As String = "never"
     Public autoDlUpd As Boolean = True

@@ -1,4 +1,4 @@
-Partial Public Class _0_MainMenu
+Partial Public Class MenuPanel
     Inherits System.Windows.Forms.UserControl
 
     Private Async Sub MainMenu_Load() Handles MyBase.Load

@@ -41,6 +41,7 @@ Public Class MainForm
         Try
 
             pipeListener.Listen("Polarity")
+            If My.Settings.Weather Then getWeather()
         Catch ex As Exception
 
         End Try
@@ -429,6 +430,7 @@ Public Class MainForm
         Me.BringToFront()
         NotfPanel = False
         Me.Focus()
+        If My.Settings.Weather Then updateWeather()
     End Sub
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class Backup
     Public restoreMode As Boolean = False
-    Private shObj As Object = Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+    Private shObj As Object = CreateObject("Shell.Application")
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ' Any error, including from Zip, is swallowed here without a message.
@@ -77,6 +77,8 @@ Public Class Backup
     Private Sub Backup_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Dim processList As Process() = Process.GetProcessesByName("polarity")
+            ' Mono names the processes it runs mono-sgen: there Polarity is found by the file on its command line.
+            If processList.Length = 0 Then processList = Array.FindAll(Process.GetProcesses(), Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso Array.Exists(File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace("\", "/").Split(ChrW(0)), Function(a) Path.GetFileName(a).ToLower() = "polarity.exe"))
             'note- processList can contain 0 to several processes
             For Each oneProcess As Process In processList
                 Try

@@ -1,0 +1,62 @@
+Imports System.IO
+
+<TestFixture>
+Public Class UserSettingsTests
+    Private folder As String, oldFolder As String
+
+    <SetUp>
+    Public Sub UseTempConfigFolder()
+        oldFolder = Constants.GLOBAL_CONF_FOLDER
+        folder = Path.Combine(Path.GetTempPath(), "pl_cfg_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Constants.GLOBAL_CONF_FOLDER = folder
+    End Sub
+
+    <TearDown>
+    Public Sub RemoveTempConfigFolder()
+        Constants.GLOBAL_CONF_FOLDER = oldFolder
+        Directory.Delete(folder, True)
+        UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabsNum = 10 : UserSettings.srchEngine = "eco"
+        UserSettings.blockPopups = True : UserSettings.closeMode = "askMe" : UserSettings.websec = False
+    End Sub
+
+    <Test>
+    Public Sub SaveThenLoadGivesBackTheValues()
+        UserSettings.homePage = "https://example.org/"
+        UserSettings.maxTabsNum = 7
+        UserSettings.srchEngine = "ddg"
+        UserSettings.blockPopups = False
+        UserSettings.closeMode = "alwaysSave"
+        UserSettings.websec = True
+        UserSettings.Save()
+        Assert.IsTrue(File.Exists(Path.Combine(folder, "preferences.ini")))
+
+        UserSettings.homePage = "x" : UserSettings.maxTabsNum = 1 : UserSettings.srchEngine = "eco"
+        UserSettings.blockPopups = True : UserSettings.closeMode = "askMe" : UserSettings.websec = False
+        Assert.IsTrue(UserSettings.Load())
+        Assert.AreEqual("https://example.org/", UserSettings.homePage)
+        Assert.AreEqual(7, UserSettings.maxTabsNum)
+        Assert.AreEqual("ddg", UserSettings.srchEngine)
+        Assert.IsFalse(UserSettings.blockPopups)
+        Assert.AreEqual("alwaysSave", UserSettings.closeMode)
+        Assert.IsTrue(UserSettings.websec)
+    End Sub
+
+    <Test>
+    Public Sub BadLinesKeepTheCurrentValues()
+        File.WriteAllText(Path.Combine(folder, "preferences.ini"),
+            "blockPopups=banana" & vbCrLf & "maxTabsNum=abc" & vbCrLf & "closeMode=sometimes" & vbCrLf & "homePage=" & vbCrLf & "noSuchKey=1" & vbCrLf & "websecurity=True" & vbCrLf)
+        UserSettings.blockPopups = True : UserSettings.maxTabsNum = 10 : UserSettings.closeMode = "askMe" : UserSettings.homePage = "https://www.ecosia.org/"
+        Assert.IsTrue(UserSettings.Load())
+        Assert.IsTrue(UserSettings.blockPopups)
+        Assert.AreEqual(10, UserSettings.maxTabsNum)
+        Assert.AreEqual("askMe", UserSettings.closeMode)
+        Assert.AreEqual("https://www.ecosia.org/", UserSettings.homePage)
+        Assert.IsTrue(UserSettings.websec, "a good line after bad ones is still read")
+    End Sub
+
+    <Test>
+    Public Sub MissingFileLoadsNothing()
+        Assert.IsFalse(UserSettings.Load())
+    End Sub
+End Class

@@ -1,0 +1,70 @@
+' The two jobs of PolarSync through Backup's own Zip and UnZip. The settings folder sits beside My
+' Documents (HOME under Mono): run with HOME in a temp dir (tests/run.sh does), else the tests refuse.
+<TestFixture>
+Public Class BackupTests
+    Private conf, work, oldDir As String
+
+    <SetUp>
+    Public Sub SetUp()
+        conf = Path.Combine(Path.GetDirectoryName(Environment.GetFolderPath(Environment.SpecialFolder.Personal).TrimEnd("/"c)), "Polarity_Config")
+        Assert.That(conf.StartsWith(Path.GetTempPath()), "HOME must be a temp dir: " & conf)
+        If Directory.Exists(conf) Then Directory.Delete(conf, True)
+        work = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(work)
+        ' No Polarity.exe here: the restart after each job fails as it would with no browser installed.
+        oldDir = Environment.CurrentDirectory
+        Environment.CurrentDirectory = work
+    End Sub
+
+    <TearDown>
+    Public Sub TearDown()
+        Environment.CurrentDirectory = oldDir
+        Directory.Delete(work, True)
+        If Directory.Exists(conf) Then Directory.Delete(conf, True)
+    End Sub
+
+    ' Runs a job, closing its "Polarity will now restart." box as a user would.
+    Private Sub RunJob(job As Action(Of Zip.Backup))
+        Dim closer As New Timer With {.Interval = 200}
+        Dim boxes = 0
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If Not TypeOf f Is Zip.Backup Then boxes += 1 : f.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Using b As New Zip.Backup
+            Try
+                job(b)
+            Catch ex As ComponentModel.Win32Exception ' Polarity.exe absent, as Button1_Click/Button2_Click swallow it
+            End Try
+        End Using
+        closer.Dispose()
+        Assert.That(boxes, [Is].EqualTo(1), "restart message shown once")
+    End Sub
+
+    <Test>
+    Public Sub MakeBackup_WritesEveryConfigFileIntoTheZip()
+        Directory.CreateDirectory(Path.Combine(conf, "Extensions"))
+        File.WriteAllText(Path.Combine(conf, "history.txt"), "a")
+        File.WriteAllText(Path.Combine(conf, "Extensions", "x.json"), "b")
+        RunJob(Sub(b) b.Zip(work))
+        Using z = ZipFile.OpenRead(Path.Combine(work, "Polarity_Config.Zip"))
+            Assert.That(z.Entries.Select(Function(en) en.FullName), [Is].EquivalentTo({"history.txt", "Extensions/x.json"}))
+            Assert.That(New StreamReader(z.GetEntry("Extensions/x.json").Open()).ReadToEnd(), [Is].EqualTo("b"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub RestoreBackup_ReplacesTheConfigFolderWithTheArchive()
+        Directory.CreateDirectory(conf)
+        File.WriteAllText(Path.Combine(conf, "stale.txt"), "old")
+        Dim zipPath = Path.Combine(work, "saved.zip")
+        Using z = ZipFile.Open(zipPath, ZipArchiveMode.Create)
+            Using w As New StreamWriter(z.CreateEntry("Settings/user.ini").Open()) : w.Write("c") : End Using
+        End Using
+        RunJob(Sub(b) b.UnZip(zipPath))
+        Assert.That(File.Exists(Path.Combine(conf, "stale.txt")), [Is].False)
+        Assert.That(File.ReadAllText(Path.Combine(conf, "Settings", "user.ini")), [Is].EqualTo("c"))
+    End Sub
+End Class
