@@ -5,13 +5,13 @@ cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 fail=0
 for p in 003_PolarityTor/src/PolarityTor.csproj 004_Zip/src/Zip.vbproj 002_TrayApp/src/TrayApp.vbproj 001_Polarity/src/Polarity.vbproj; do
-  dotnet build "$p" -nologo -v q || fail=1
+  dotnet build "$p" -nologo -v q -clp:ErrorsOnly || fail=1
 done
 passed=0; failed=0
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe 2>/dev/null)
 for t in tests/*.Tests; do
   n=$(basename "$t")
-  if ! dotnet build "$t/$n.vbproj" -nologo -v q; then failed=$((failed+1)); continue; fi
+  if ! dotnet build "$t/$n.vbproj" -nologo -v q -clp:ErrorsOnly; then failed=$((failed+1)); continue; fi
   runner=$(ls ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
   home=$(mktemp -d)
   out=$(HOME=$home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult "$t/bin/Debug/net48/$n.dll" 2>&1)

@@ -18,14 +18,15 @@ Partial Class MessagePanel
         Me.Button2 = New Button()
         Me.Timer1 = New Timer(Me.components)
         Me.SuspendLayout()
-        Me.PictureBox1.Location = New Point(10, 14)
+        Me.PictureBox1.Location = New Point(10, 22)
         Me.PictureBox1.Size = New Size(32, 32)
         Me.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
         Me.Label1.Location = New Point(50, 8)
-        Me.Label1.Size = New Size(240, 44)
+        Me.Label1.Size = New Size(240, 62)
+        Me.Label1.AutoEllipsis = True
         Me.Label1.Font = New Font("Segoe UI", 9.0!)
         Me.Button1.FlatStyle = FlatStyle.Flat
-        Me.Button1.Location = New Point(296, 20)
+        Me.Button1.Location = New Point(296, 26)
         Me.Button1.Size = New Size(100, 24)
         Me.Button1.Name = "Button1"
         Me.Button2.FlatStyle = FlatStyle.Flat
@@ -38,7 +39,7 @@ Partial Class MessagePanel
         Me.Controls.AddRange(New Control() {Me.PictureBox1, Me.Label1, Me.Button1, Me.Button2})
         Me.Anchor = AnchorStyles.Top Or AnchorStyles.Right
         Me.Name = "MessagePanel"
-        Me.Size = New Size(430, 60)
+        Me.Size = New Size(430, 76)
         Me.ResumeLayout(False)
     End Sub
 End Class

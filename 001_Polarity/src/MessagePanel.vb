@@ -22,8 +22,10 @@ Public Class MessagePanel
             Case ToolTipIcon.Warning : PictureBox1.Image = SystemIcons.Warning.ToBitmap
             Case ToolTipIcon.Info : PictureBox1.Image = SystemIcons.Information.ToBitmap
         End Select
-        Button1.Visible = Not String.IsNullOrEmpty(extraButtonText) AndAlso extraButtonFunc IsNot Nothing
+        Dim hasExtra As Boolean = Not String.IsNullOrEmpty(extraButtonText) AndAlso extraButtonFunc IsNot Nothing
+        Button1.Visible = hasExtra
         Button1.Text = extraButtonText
+        If Not hasExtra Then Label1.Width = Button2.Left - Label1.Left - 4
         Try
             BackColor = ColorTranslator.FromHtml(UserSettings.consoleHex1)
             ForeColor = ColorTranslator.FromHtml(UserSettings.textForeColor)

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The top sites manager: the eight sites of the new tab page, kept in topSites.ini (addresses)
-''' and topSites_names.ini (names), one "N:" line a slot, with the page picture N.png of each in
+''' and topSites_names.ini (names), one "N=" line a slot, with the page picture N.png of each in
 ''' the config folder. thePic holds the last picture taken (TopSitesSave).
 ''' </summary>
 Public Class TopSites
@@ -12,7 +12,7 @@ Public Class TopSites
         Array.Clear(into, 0, 8)
         If Not IO.File.Exists(file) Then Exit Sub
         For Each l In IO.File.ReadAllText(file).Split(New Char() {ChrW(13), ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
-            Dim p = l.Trim.IndexOf(":"), slot As Integer
+            Dim p = l.Trim.IndexOf("="), slot As Integer
             If p > 0 AndAlso Integer.TryParse(l.Trim.Substring(0, p), slot) AndAlso slot >= 0 AndAlso slot < 8 Then into(slot) = l.Trim.Substring(p + 1)
         Next
     End Sub
@@ -20,7 +20,7 @@ Public Class TopSites
     Private Shared Sub writeSlots(file As String, from As String())
         Dim lines(7) As String
         For i = 0 To 7
-            lines(i) = i & ":" & from(i)
+            lines(i) = i & "=" & from(i)
         Next
         IO.File.WriteAllText(file, String.Join(vbCrLf, lines))
     End Sub
