@@ -1,5 +1,5 @@
 ' The polarity://bookmarks page (TabBar opens it by its class name): the bookmark titles from
-' bookmarks_ttls.ini, and for the chosen one the actions of a bookmark's own menu.
+' favorites.ini, and for the chosen one the actions of a bookmark's own menu.
 Partial Public Class Bookmarks
     Private components As System.ComponentModel.IContainer
     Friend WithEvents ListBox1 As ListBox
@@ -50,7 +50,7 @@ Partial Public Class Bookmarks
         Bookmarks_ReadBookmarkTitles()
     End Sub
 
-    ' Titles skip the empty entries; the addresses of bookmarks.ini are taken the same way.
+    ' Titles skip the empty entries; the addresses of favURLs.ini are taken the same way.
     Private Function selectedURL() As String
         Return Array.FindAll(favURLsArray, Function(u) u <> "" And u <> " ")(ListBox1.SelectedIndex)
     End Function

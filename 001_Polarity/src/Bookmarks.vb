@@ -11,7 +11,7 @@ Partial Public Class Bookmarks
         Try
             ListBox1.Items.Clear()
             bookmarkCollection.Clear()
-            FileOpen(1, My.Forms.MainApplication.globalConfigFolder & "\bookmarks_ttls.ini", OpenMode.Input)
+            FileOpen(1, My.Forms.MainApplication.globalConfigFolder & "\favorites.ini", OpenMode.Input)
             ' Only the first line is read, and titles are separated by "|".
             Dim bookmarkLn As String = LineInput(1)
 
@@ -45,7 +45,7 @@ Partial Public Class Bookmarks
 
             ' This is not reached if reading the titles throws. In that case favURLsArray keeps
             ' its previous value.
-            FileOpen(2, My.Forms.MainApplication.globalConfigFolder & "\bookmarks.ini", OpenMode.Input)
+            FileOpen(2, My.Forms.MainApplication.globalConfigFolder & "\favURLs.ini", OpenMode.Input)
             Dim bookmarkLn2 As String = LineInput(2)
             FileClose(2)
             favURLsArray = bookmarkLn2.Split(CChar("|"))

@@ -234,6 +234,9 @@ Partial Public Class BrowserApplication
 
     Private Sub BrowserApplication_Load(sender As Object, e As EventArgs) Handles Me.Load
         loadItems()
+        'The first tab's load builds the bar once (loadItems); every other tab fills its own bar, and the menu if it is empty
+        If FlowLayoutPanel1.Controls.Count = 0 Then rebuildFavoritesMenu()
+        If MainApplication.favsMenu.Items.Count = 0 Then rebuildFavsMenu()
     End Sub
 
     'Added after the ctor's own handler, so it runs after OnBeforeDirectoryLoad has marked the tab
@@ -269,6 +272,7 @@ Partial Public Class BrowserApplication
     End Sub
 
 #Region "Bookmarks"
+    'Titles go to favorites.ini and addresses to favURLs.ini, one "|"-separated line each
     Public Sub addBookmark(showDialog As Boolean)
         Dim n As Integer = FreeFile()
         FileOpen(n, MainApplication.globalConfigFolder & "\favorites.ini", OpenMode.Append)
@@ -285,22 +289,80 @@ Partial Public Class BrowserApplication
         MainApplication.TabContainer.AddTab("polarity://bookmarks", True, MainApplication.TabContainer.TabCount)
     End Sub
 
+    'Rewrites the files of path (a bookmark folder, else the config folder) as "|a|b|", without
+    'empty entries, so that bookmark i sits at place i + 1 as the remove code expects; then the
+    'favourites menu and every tab's bar are built again
     Public Sub reconstructData(Optional path As String = Nothing)
+        compactFavorites(If(String.IsNullOrEmpty(path), MainApplication.globalConfigFolder, path))
         MainApplication.needToUpdateFav = True
-        rebuildFavoritesMenu()
+        Dim bars As New List(Of BrowserApplication) From {Me}
+        For Each t As Tab In MainApplication.TabContainer.TabCollection
+            If TypeOf t.AssociatedInstance Is BrowserApplication AndAlso t.AssociatedInstance IsNot Me Then bars.Add(t.AssociatedInstance)
+        Next
+        For Each b In bars
+            b.refreshFavoritesBar()
+        Next
+        rebuildFavsMenu()
     End Sub
+
+    Public Shared Sub compactFavorites(folder As String)
+        Dim urls As String() = readFavLine(folder & "\favURLs.ini"), names As String() = readFavLine(folder & "\favorites.ini")
+        Dim u As String = "|", t As String = "|"
+        For i As Integer = 0 To urls.Length - 1
+            If urls(i).Trim <> "" Then
+                u &= urls(i) & "|"
+                t &= If(i < names.Length AndAlso names(i).Trim <> "", names(i), urls(i)) & "|"
+            End If
+        Next
+        File.WriteAllText(folder & "\favURLs.ini", u)
+        File.WriteAllText(folder & "\favorites.ini", t)
+    End Sub
+
+    Private Shared Function readFavLine(file As String) As String()
+        If Not IO.File.Exists(file) Then Return {}
+        Dim lines As String() = IO.File.ReadAllLines(file)
+        Return If(lines.Length = 0, {}, lines(0).Trim.Split("|"c))
+    End Function
 
     Public Sub refreshFavoritesBar()
         rebuildFavoritesMenu()
     End Sub
 
+    'The window's favourites menu: a FavoritesToolStripItem for each bookmark, a FolderToolStripItem for each folder
+    Private Sub rebuildFavsMenu()
+        Dim menu As ContextMenuStrip = MainApplication.favsMenu
+        menu.Items.Clear()
+        Dim i As Integer = 0
+        For x As Integer = 0 To favURLsArray.Length - 1
+            If favURLsArray(x).Trim = "" Then Continue For
+            Dim name As String = If(x < favNamesArray.Length, favNamesArray(x), favURLsArray(x))
+            If isFolderEntry(favURLsArray(x)) Then
+                menu.Items.Add(New FolderToolStripItem(favURLsArray(x), name))
+            Else
+                Dim item As New FavoritesToolStripItem(favURLsArray(x) & "@" & name, i)
+                If favURLsArray(x).StartsWith("http") AndAlso UserSettings.favicons Then item.faviconLoader.RunWorkerAsync(favURLsArray(x))
+                menu.Items.Add(item)
+            End If
+            i += 1
+        Next
+    End Sub
+
+    'A folder of bookmarks is an entry whose address is the folder's directory
+    Public Shared Function isFolderEntry(url As String) As Boolean
+        Return Not url.Contains("://") AndAlso Directory.Exists(url)
+    End Function
+
+    Private Function barItemFor(entry As String, i As Integer) As Control
+        If isFolderEntry(entry.Split("@")(0)) Then Return New FolderBarItem(entry.Split("@")(0), entry.Split("@")(1))
+        Return New FavoritesBarItem(entry, Me, i)
+    End Function
+
+    'Bar buttons take their place in the files: bookmarks and folders both count
     Public Sub reAssignBarIndex()
         Dim i As Integer = 0
         For Each item As Control In FlowLayoutPanel1.Controls
-            If TypeOf item Is FavoritesBarItem Then
-                CType(item, FavoritesBarItem).index = i
-                i += 1
-            End If
+            If TypeOf item Is FavoritesBarItem Then CType(item, FavoritesBarItem).index = i
+            If TypeOf item Is FavoritesBarItem Or TypeOf item Is FolderBarItem Then i += 1
         Next
     End Sub
 #End Region

@@ -283,7 +283,7 @@ Partial Public Class BrowserApplication
 
                     For ques = 0 To favNum
 
-                        Dim favBarIt As New FavoritesBarItem(favDB(ques), Me, ques)  'Create and configure the temp control
+                        Dim favBarIt As Control = barItemFor(favDB(ques), ques)  'Create and configure the temp control (a bookmark, or a folder of them)
                         FlowLayoutPanel1.Controls.Add(favBarIt) 'Add it to the FlowLayoutPanel
 
                     Next

@@ -16,6 +16,7 @@ Public Class FavoritesBarItem
     Private WithEvents mnuSetHome As New ToolStripMenuItem(If(UserSettings.language.Equals("en-US"), "Set as homepage", MainApplication.m_Resource.GetString("contextSetAsHomePage")))
     Private WithEvents mnuCopy As New ToolStripMenuItem(If(UserSettings.language.Equals("en-US"), "Copy URL", MainApplication.m_Resource.GetString("contextCopyLink")))
     Private WithEvents mnuRemove As New ToolStripMenuItem(If(UserSettings.language.Equals("en-US"), "Remove", MainApplication.m_Resource.GetString("appletDelete")))
+    Private WithEvents mnuRename As New ToolStripMenuItem("Rename")
     Private WithEvents faviconLoader As New BackgroundWorker
     Private ReadOnly siteURL, siteTitle As String, siteText As String
     Private ReadOnly associatedInstance As BrowserApplication
@@ -84,6 +85,7 @@ Public Class FavoritesBarItem
         siteMenu.Items.Add(New ToolStripSeparator())
         siteMenu.Items.Add(mnuSetHome)
         siteMenu.Items.Add(mnuCopy)
+        siteMenu.Items.Add(mnuRename)
         siteMenu.Items.Add(New ToolStripSeparator())
         siteMenu.Items.Add(mnuRemove)
 
@@ -112,7 +114,7 @@ Public Class FavoritesBarItem
                 'Removes the current button from the bookmarks bar.
                 associatedInstance.favoritesBar.Controls.Remove(Me)
                 'This block will read all items present in the bookmarks file.
-                FileOpen(1, GLOBAL_CONF_FOLDER & "\bookmarks.ini", OpenMode.Input)
+                FileOpen(1, GLOBAL_CONF_FOLDER & "\favURLs.ini", OpenMode.Input)
                 ' Only the first line is read, since the whole list is stored on one line
                 ' separated by "|".
                 Dim allBookmarks As String = LineInput(1)
@@ -141,7 +143,7 @@ Public Class FavoritesBarItem
                 For Each element In listOfBookmarks
                     entry &= element & "|"
                 Next
-                FileOpen(2, GLOBAL_CONF_FOLDER & "\bookmarks.ini", OpenMode.Output)
+                FileOpen(2, GLOBAL_CONF_FOLDER & "\favURLs.ini", OpenMode.Output)
                 Print(2, entry)
                 FileClose(2)
                 'Finally, create a new table, containing the webpage titles.
@@ -150,7 +152,7 @@ Public Class FavoritesBarItem
                 'Reset the string entry variable
                 entry = "|"
 
-                FileOpen(3, GLOBAL_CONF_FOLDER & "\bookmarks_ttls.ini", OpenMode.Input)
+                FileOpen(3, GLOBAL_CONF_FOLDER & "\favorites.ini", OpenMode.Input)
                 Dim allTitles As String = LineInput(3)
                 FileClose(3)
                 Dim titleTableEnd As Integer = allTitles.Split("|").Length - 1
@@ -168,7 +170,7 @@ Public Class FavoritesBarItem
                 For Each element In listOfBookmarks
                     entryTwo &= element & "|"
                 Next
-                FileOpen(4, GLOBAL_CONF_FOLDER & "\bookmarks_ttls.ini", OpenMode.Output)
+                FileOpen(4, GLOBAL_CONF_FOLDER & "\favorites.ini", OpenMode.Output)
                 Print(4, entryTwo)
                 FileClose(4)
                 Array.Clear(listOfBookmarks, 0, listOfBookmarks.Length)
@@ -191,6 +193,10 @@ Public Class FavoritesBarItem
 
     Private Sub faviconLoader_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles faviconLoader.RunWorkerCompleted
         Image = e.Result
+    End Sub
+
+    Private Sub mnuRename_Click(sender As Object, e As EventArgs) Handles mnuRename.Click
+        RenameBookmark.Show(siteURL, siteTitle)
     End Sub
 
     Private Sub mnuCopy_Click(sender As Object, e As EventArgs) Handles mnuCopy.Click

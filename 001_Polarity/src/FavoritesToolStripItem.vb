@@ -35,6 +35,8 @@ Public Class FavoritesToolStripItem
 
     Private WithEvents mnuRemove As New ToolStripMenuItem(If(UserSettings.language.Equals("en-US"), "Remove", MainApplication.m_Resource.GetString("appletDelete")))
 
+    Private WithEvents mnuRename As New ToolStripMenuItem("Rename")
+
     Public WithEvents faviconLoader As New BackgroundWorker
 
     Private listOfBookmarks() As String
@@ -87,6 +89,7 @@ Public Class FavoritesToolStripItem
         DropDownItems.Add(New ToolStripSeparator)
         DropDownItems.Add(mnuSetHome)
         DropDownItems.Add(mnuCopy)
+        DropDownItems.Add(mnuRename)
         DropDownItems.Add(New ToolStripSeparator)
         DropDownItems.Add(mnuRemove)
 
@@ -112,7 +115,7 @@ Public Class FavoritesToolStripItem
             MainApplication.favsMenu.Items.Remove(Me)
         End If
 
-        FileOpen(1, favLoc & "\bookmarks.ini", OpenMode.Input)
+        FileOpen(1, favLoc & "\favURLs.ini", OpenMode.Input)
         Dim favs As String = LineInput(1)
         FileClose(1)
 
@@ -140,7 +143,7 @@ Public Class FavoritesToolStripItem
             listOfBookmarks_URL &= [lib] & "|"
         Next
 
-        FileOpen(2, favLoc & "\bookmarks.ini", OpenMode.Output)
+        FileOpen(2, favLoc & "\favURLs.ini", OpenMode.Output)
         ' The rebuilt line keeps the leading and trailing "|" that the reading code expects.
         Print(2, listOfBookmarks_URL)
         FileClose(2)
@@ -151,7 +154,7 @@ Public Class FavoritesToolStripItem
 
         listOfBookmarks_URL = "|"
 
-        FileOpen(3, favLoc & "\bookmarks_ttls.ini", OpenMode.Input)
+        FileOpen(3, favLoc & "\favorites.ini", OpenMode.Input)
         Dim favs_ttls As String = LineInput(3)
         FileClose(3)
 
@@ -170,7 +173,7 @@ Public Class FavoritesToolStripItem
                 listOfBookmarks_URL &= [lib] & "|"
             Next
 
-            FileOpen(4, favLoc & "\bookmarks_ttls.ini", OpenMode.Output)
+            FileOpen(4, favLoc & "\favorites.ini", OpenMode.Output)
             Print(4, listOfBookmarks_URL)
             FileClose(4)
 
@@ -224,6 +227,10 @@ Public Class FavoritesToolStripItem
         ' RunWorkerCompleted runs on the UI thread, so the menu image is set here rather than in
         ' DoWork.
         Image = CType(e.Result, Image)
+    End Sub
+
+    Private Sub mnuRename_Click(sender As Object, e As EventArgs) Handles mnuRename.Click
+        RenameBookmark.Show(siteURL, siteTitle, If(favParent Is Nothing, "", favLoc))
     End Sub
 
     Private Sub mnuCopy_Click(sender As Object, e As EventArgs) Handles mnuCopy.Click

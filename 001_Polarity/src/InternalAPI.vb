@@ -173,10 +173,10 @@ Public Class FavAPI
         If Len(title) = 0 Or Len(url) = 0 Then
             MainApplication.notifyUser("Unable to add bookmark.", ToolTipIcon.[Error])
         Else
-            FileOpen(2, Constants.GLOBAL_CONF_FOLDER & "\bookmarks.ini", OpenMode.Append)
+            FileOpen(2, Constants.GLOBAL_CONF_FOLDER & "\favorites.ini", OpenMode.Append)
             Print(2, title.Replace("|", "") & "|")
             FileClose(2)
-            FileOpen(3, Constants.GLOBAL_CONF_FOLDER & "\bookmarks_ttls.ini", OpenMode.Append)
+            FileOpen(3, Constants.GLOBAL_CONF_FOLDER & "\favURLs.ini", OpenMode.Append)
             Print(3, url.ToString.Replace("|", "") & "|")
             FileClose(3)
             curTab.Invoke(Sub()
@@ -191,7 +191,7 @@ Public Class FavAPI
     Public Function getAll() As String
         Dim favString As String = ""
         If Not UserSettings.allowAPI = "ask" OrElse Not MessageBox.showMessage("Polarity API", "This app (" & curTab.Title & ") wants to read all your favorites. Do you wish to continue?", MessageBox.MessageBoxState.Warning, "Yes", True) = DialogResult.Cancel Then
-            FileOpen(1, Constants.GLOBAL_CONF_FOLDER & "\bookmarks.ini", OpenMode.Input)
+            FileOpen(1, Constants.GLOBAL_CONF_FOLDER & "\favURLs.ini", OpenMode.Input)
             favString = LineInput(1)
             FileClose(1)
             Return favString

@@ -361,7 +361,7 @@ Partial Public Class MainApplication
         TabContainer.AddTab("view-source:about:blank", False, TabContainer.TabCount)
     End Sub
     Public Sub openBlankTab()
-        TabContainer.AddTab(Application.StartupPath + "\new_tab.html", False, TabContainer.TabCount)
+        TabContainer.AddTab(GLOBAL_CONF_FOLDER + If(UserSettings.privateMode, "\private_mode_browsing.html", "\new_tab.html"), False, TabContainer.TabCount)
     End Sub
 
     Public Sub openHomePageTab()

@@ -104,7 +104,7 @@ Partial Public Class MenuPanel
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         ' The page is loaded from the executable's folder, not the working directory, so it opens
         ' whatever folder the browser is started from.
-        MainApplication.TabContainer.AddTab(Application.StartupPath + "\new_tab.html", True, MainApplication.TabContainer.TabCount)
+        MainApplication.TabContainer.AddTab(Constants.GLOBAL_CONF_FOLDER + "\new_tab.html", True, MainApplication.TabContainer.TabCount)
     End Sub
 
 

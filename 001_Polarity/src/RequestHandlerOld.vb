@@ -1,12 +1,14 @@
 Imports CefSharp
 
 ''' <summary>
-''' Request callbacks for a browser control. Only certificate errors and outgoing headers get
+''' Request callbacks for a browser control. Certificate errors, outgoing headers and pBlock get
 ''' real handling; the other callbacks are empty or return fixed values.
 ''' </summary>
 Public Class RequestHandlerold
     Implements IRequestHandler
     Function OnBeforeBrowse(browser As IWebBrowser, request As IRequest, isRedirect As Boolean, isMainFrame As Boolean) As Boolean Implements IRequestHandler.OnBeforeBrowse
+        ' A new page starts with an empty pBlock list.
+        If isMainFrame AndAlso PageOf(browser) IsNot Nothing Then PageOf(browser).PageDetails.Clear()
         Return False
     End Function
 
@@ -44,8 +46,39 @@ Public Class RequestHandlerold
         ' Overwrites any existing DNT or Accept-Language value on every request.
         headers("DNT") = "1"
         headers("Accept-Language") = UserSettings.language
-        request.Headers.Add(headers)
-        Return CefReturnValue.Continue
+        request.Headers = headers
+        Return If(pBlockRequest(browser, request.Url), CefReturnValue.Cancel, CefReturnValue.Continue)
+    End Function
+
+    ''' <summary>
+    ''' pBlock (UserSettings.pBlock): an address on the allow list passes. Otherwise a direct IP
+    ''' (blockDirectIP), a port not the scheme's own (blockPorts), or a protected or blocked address
+    ''' of TrackProtectionList (blockRequests) is blocked and listed in its page's PageDetails.
+    ''' </summary>
+    Private Function pBlockRequest(browser As IWebBrowser, url As String) As Boolean
+        Dim u As Uri = Nothing, msg As String = "", reverse As Boolean
+        If Not UserSettings.pBlock OrElse Not Uri.TryCreate(url, UriKind.Absolute, u) Then Return False
+        Dim ip As String = If(GlobalFunc.IsIPAddress(u.Host), u.Host, "")
+        If TrackProtectionList.IsAllow(u.Host, ip, url, msg) Then Return False
+        If UserSettings.blockDirectIP AndAlso ip <> "" Then
+            msg = "Blocked direct IP-Address " & ip
+        ElseIf UserSettings.blockPorts AndAlso Not u.IsDefaultPort Then
+            msg = "Blocked address with port " & u.Port
+        ElseIf Not (UserSettings.blockRequests AndAlso (TrackProtectionList.IsProtected(u.Host, ip, url, msg) OrElse TrackProtectionList.IsBlocked(u.Host, ip, "", url, msg, reverse))) Then
+            Return False
+        End If
+        Dim page As BrowserApplication = PageOf(browser)
+        If page IsNot Nothing AndAlso page.PageDetails.ContainsKey(url) Then
+            page.PageDetails(url).Count += 1
+        ElseIf page IsNot Nothing Then
+            page.PageDetails(url) = New PageDetail(url, u.Host, msg, True)
+        End If
+        Return True
+    End Function
+
+    ''' <summary>The page (BrowserApplication) that holds the browser control, or Nothing.</summary>
+    Private Function PageOf(browser As IWebBrowser) As BrowserApplication
+        Return TryCast(TryCast(browser, Control)?.Parent, BrowserApplication)
     End Function
 
     Function GetAuthCredentials(browser As IWebBrowser, isProxy As Boolean, host As String, port As Integer, realm As String, scheme As String, ByRef username As String, ByRef password As String) As Boolean Implements IRequestHandler.GetAuthCredentials

@@ -63,7 +63,7 @@ Module SpeechForm1
             DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GoForward()
             Beep()
         ElseIf txt = "new instance" Then
-            MainApplication.TabContainer.AddTab(Application.StartupPath & "\new_tab.html", True, MainApplication.TabContainer.TabCount)
+            MainApplication.TabContainer.AddTab(Constants.GLOBAL_CONF_FOLDER & "\new_tab.html", True, MainApplication.TabContainer.TabCount)
             Beep()
         ElseIf txt = "remove instance" Then
             ' The last tab is never removed, and only browser tabs are removed. The browser is

@@ -25,7 +25,13 @@ Public Class TopSitesSave
         If (page.IsLoading AndAlso ticks < 30) OrElse ticks < 2 Then Exit Sub
         Timer1.Stop()
         Dim pic As New Bitmap(Math.Max(1, Panel1.Width), Math.Max(1, Panel1.Height))
-        Panel1.DrawToBitmap(pic, New Rectangle(Point.Empty, pic.Size))
+        Try
+            Using g As Graphics = Graphics.FromImage(pic)
+                g.CopyFromScreen(Panel1.PointToScreen(Point.Empty), Point.Empty, pic.Size)
+            End Using
+        Catch ex As Exception
+            Panel1.DrawToBitmap(pic, New Rectangle(Point.Empty, pic.Size))
+        End Try
         owner.thePic = pic
         RaiseEvent gotPic()
         Close()

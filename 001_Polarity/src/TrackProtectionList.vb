@@ -434,10 +434,9 @@ Public Module TrackProtectionList
                 Exit Sub
             End If
 
-            ' Lines are split only at CRLF pairs by way of "~", so a "~" inside a rule splits it
-            ' too, and a file with LF-only breaks loads as one line. Everything is lowercased
-            ' here, which is why each lookup lowercases its input.
-            Dim AllLines As String() = File.ReadAllText(AllFiles).Replace(Environment.NewLine, "~").ToLower.Split("~")
+            ' Lines end at CRLF or LF (rules appended here end with the system's line break).
+            ' Everything is lowercased here, which is why each lookup lowercases its input.
+            Dim AllLines As String() = File.ReadAllText(AllFiles).Replace(vbCr, "").ToLower.Split(vbLf)
             Dim Line As String
             Dim Ident As String
             For LI As Integer = 0 To AllLines.Length - 1

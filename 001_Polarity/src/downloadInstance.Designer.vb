@@ -6,14 +6,14 @@ Partial Class downloadInstance
     Friend WithEvents NameLabel As Label
     Friend WithEvents StatusLabel As Label
     Friend WithEvents ProgressBar1 As ProgressBar
-    Friend WithEvents CloseButton As Button
+    Friend WithEvents CloseButton As Label
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.NameLabel = New Label()
         Me.StatusLabel = New Label()
         Me.ProgressBar1 = New ProgressBar()
-        Me.CloseButton = New Button()
+        Me.CloseButton = New Label()
         Me.SuspendLayout()
         Me.NameLabel.AutoEllipsis = True
         Me.NameLabel.BackColor = Color.Transparent
@@ -26,16 +26,14 @@ Partial Class downloadInstance
         Me.StatusLabel.Font = New Font("Segoe UI", 7.5!)
         Me.StatusLabel.ForeColor = Color.DimGray
         Me.StatusLabel.Location = New Point(4, 15)
-        Me.StatusLabel.Size = New Size(194, 13)
+        Me.StatusLabel.Size = New Size(174, 13)
         Me.StatusLabel.Name = "StatusLabel"
-        Me.ProgressBar1.Location = New Point(6, 29)
-        Me.ProgressBar1.Size = New Size(188, 5)
+        Me.ProgressBar1.Location = New Point(6, 28)
+        Me.ProgressBar1.Size = New Size(188, 7)
         Me.ProgressBar1.Name = "ProgressBar1"
-        Me.CloseButton.FlatStyle = FlatStyle.Flat
-        Me.CloseButton.FlatAppearance.BorderSize = 0
-        Me.CloseButton.BackColor = Color.Transparent
-        Me.CloseButton.Location = New Point(180, 0)
-        Me.CloseButton.Size = New Size(18, 16)
+        Me.CloseButton.TextAlign = ContentAlignment.MiddleCenter
+        Me.CloseButton.Location = New Point(179, 0)
+        Me.CloseButton.Size = New Size(20, 20)
         Me.CloseButton.Text = "x"
         Me.CloseButton.Name = "CloseButton"
         Me.Controls.AddRange(New Control() {Me.CloseButton, Me.NameLabel, Me.StatusLabel, Me.ProgressBar1})

@@ -40,6 +40,7 @@ Namespace CefSharp
     End Interface
 
     Public Interface IRequest
+        ReadOnly Property Url As String
         Property Headers As NameValueCollection
     End Interface
 
@@ -190,7 +191,7 @@ Namespace CefSharp
         Public Sub New(url As String)
             Me.Url = url
         End Sub
-        Public ReadOnly Property Url As String
+        Public ReadOnly Property Url As String Implements IRequest.Url
         Public Property Headers As New NameValueCollection Implements IRequest.Headers
     End Class
 

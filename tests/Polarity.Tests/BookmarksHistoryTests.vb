@@ -1,0 +1,228 @@
+Imports System.IO
+Imports System.Reflection
+
+' Issue 9: bookmarks (favourites bar and menu), history and its page, omnibar suggestions, the
+' new tab and private mode pages, the top sites manager. The window is the program's default
+' instance, as the bookmark classes reach it by its name.
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class BookmarksHistoryTests
+    Private main As MainApplication
+    Private dir, oldFolder As String
+
+    <SetUp>
+    Public Sub OpenWindow()
+        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(dir)
+        For Each n In {"a", "b"}
+            File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>Page " & n.ToUpper & "</title>" & n & "</html>")
+        Next
+        oldFolder = Constants.GLOBAL_CONF_FOLDER
+        Constants.GLOBAL_CONF_FOLDER = dir
+        UserSettings.useManager = False
+        UserSettings.privateMode = False
+        UserSettings.showBookmarksBar = True
+        PLHistory.HistoryCollection.Clear()
+        main = Polarity.My.MyProject.Forms.MainApplication
+    End Sub
+
+    <TearDown>
+    Public Sub CloseWindow()
+        main.Dispose()
+        Constants.GLOBAL_CONF_FOLDER = oldFolder
+        UserSettings.useManager = True
+        UserSettings.privateMode = False
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Function Url(name As String) As String
+        Return New Uri(Path.Combine(dir, name)).AbsoluteUri
+    End Function
+    Private Function Ini(name As String) As String
+        Return File.ReadAllText(Path.Combine(dir, name))
+    End Function
+    Private Sub WriteFavs(folder As String, urls As String, names As String)
+        File.WriteAllText(Path.Combine(folder, "favURLs.ini"), urls)
+        File.WriteAllText(Path.Combine(folder, "favorites.ini"), names)
+    End Sub
+    ' Opens a page at address and raises its Load, as showing the tab does
+    Private Function OpenPage(address As String) As BrowserApplication
+        main.TabContainer.AddTab(address, True, main.TabContainer.TabCount)
+        Dim p = CType(main.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication)
+        p.Navigate(address)
+        GetType(UserControl).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p, {EventArgs.Empty})
+        Return p
+    End Function
+    Private Shared Function Bar(p As BrowserApplication) As List(Of String)
+        Dim r As New List(Of String)
+        For Each c As Control In p.favoritesBar.Controls
+            r.Add(c.GetType().Name & ":" & c.Text)
+        Next
+        Return r
+    End Function
+    Private Shared Sub Menu(owner As Object, name As String)
+        CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), ToolStripMenuItem).PerformClick()
+    End Sub
+
+    <Test>
+    Public Sub BookmarkedPagesGoOnEveryBarAndTheMenuAndStayAfterARestart()
+        Dim a = OpenPage(Url("a.html"))
+        Assert.AreEqual({"FavoritesBarItem:Your bookmarks bar is emp..."}, Bar(a))
+        main.BookmarkItem(New MenuItem() With {.Tag = main.TabContainer.getSelectedTab}, EventArgs.Empty)
+        Dim b = OpenPage(Url("b.html"))
+        b.addBookmark(False)
+        Assert.AreEqual("|Page A|Page B|", Ini("favorites.ini"))
+        Assert.AreEqual("|" & Url("a.html") & "|" & Url("b.html") & "|", Ini("favURLs.ini"))
+        Assert.AreEqual({"FavoritesBarItem:Page A", "FavoritesBarItem:Page B"}, Bar(a))
+        Assert.AreEqual(Bar(a), Bar(b))
+        Assert.AreEqual("Page B", main.favsMenu.Items(1).Text)
+        main.Dispose()
+        main = Polarity.My.MyProject.Forms.MainApplication
+        Assert.AreEqual({"FavoritesBarItem:Page A", "FavoritesBarItem:Page B"}, Bar(OpenPage(Url("a.html"))))
+        Assert.AreEqual(2, main.favsMenu.Items.Count)
+    End Sub
+
+    ' A folder entry is the address of a directory with its own two files; an empty entry is
+    ' skipped on the bar and dropped when the files are rewritten, so places match again.
+    <Test>
+    Public Sub FavouritesFilesWithAFolderAndAnEmptyEntry()
+        Dim work = Path.Combine(dir, "Work")
+        Directory.CreateDirectory(work)
+        WriteFavs(work, "|http://w1.example/|", "|W1|")
+        WriteFavs(dir, "|" & Url("a.html") & "||" & work & "|" & Url("b.html") & "|", "|A||Work|B|")
+        Dim p = OpenPage(Url("a.html"))
+        Assert.AreEqual({"FavoritesBarItem:A", "FolderBarItem:Work", "FavoritesBarItem:B"}, Bar(p))
+        Assert.AreEqual("W1", CType(p.favoritesBar.Controls(1), FolderBarItem).siteMenu.Items(0).Text)
+        Assert.AreEqual("W1", CType(main.favsMenu.Items(1), FolderToolStripItem).DropDownItems(0).Text)
+        p.reconstructData()
+        Assert.AreEqual("|A|Work|B|", Ini("favorites.ini"))
+        Menu(p.favoritesBar.Controls(2), "mnuRemove")
+        Assert.AreEqual("|" & Url("a.html") & "|" & work & "|", Ini("favURLs.ini"))
+        Assert.AreEqual({"FavoritesBarItem:A", "FolderBarItem:Work"}, Bar(p))
+    End Sub
+
+    <Test>
+    Public Sub AFavouritesMenuOpensCopiesSetsHomeRenamesAndRemoves()
+        WriteFavs(dir, "|" & Url("a.html") & "|" & Url("b.html") & "|", "|A|B|")
+        Dim p = OpenPage(Url("a.html"))
+        Dim h = p.favoritesBar.Handle
+        Menu(p.favoritesBar.Controls(1), "mnuOpen")
+        Assert.AreEqual(Url("b.html"), p.getGWBHook.Address)
+        Menu(p.favoritesBar.Controls(0), "mnuNewTab")
+        Assert.AreEqual(2, main.TabContainer.TabCount)
+        Assert.AreEqual(Url("a.html"), CType(main.TabContainer.TabCollection(1).AssociatedInstance, BrowserApplication).getGWBHook.Address)
+        Menu(p.favoritesBar.Controls(0), "mnuNewWindow")
+        Dim w = Application.OpenForms.OfType(Of Popup).Last
+        Assert.AreEqual(Url("a.html"), w.WebControl.Address)
+        w.Close()
+        Menu(p.favoritesBar.Controls(1), "mnuCopy")
+        Assert.AreEqual(Url("b.html"), Clipboard.GetText())
+        Menu(p.favoritesBar.Controls(1), "mnuSetHome")
+        Assert.AreEqual(Url("b.html"), UserSettings.homePage)
+        Menu(p.favoritesBar.Controls(0), "mnuRename")
+        Polarity.My.MyProject.Forms.RenameBookmark.TextBox1.Text = "First"
+        Polarity.My.MyProject.Forms.RenameBookmark.Button1.PerformClick()
+        Assert.AreEqual("|First|B|", Ini("favorites.ini"))
+        Assert.AreEqual("First", main.favsMenu.Items(0).Text)
+        h = CType(main.TabContainer.TabCollection(1).AssociatedInstance, BrowserApplication).favoritesBar.Handle
+        Menu(main.favsMenu.Items(0), "mnuRemove")
+        Application.DoEvents()
+        Assert.AreEqual("|B|", Ini("favorites.ini"))
+        Assert.AreEqual("|" & Url("b.html") & "|", Ini("favURLs.ini"))
+        Assert.AreEqual({"FavoritesBarItem:B"}, Bar(p))
+        Assert.AreEqual(1, main.favsMenu.Items.Count)
+    End Sub
+
+    <Test>
+    Public Sub OmnibarSuggestsFromHistoryBookmarksAndAliases()
+        File.WriteAllText(Path.Combine(dir, "history.ini"), "|http://hist.example/|")
+        File.WriteAllText(Path.Combine(dir, "history_names.ini"), "|Hist|")
+        File.WriteAllText(Path.Combine(dir, "history_times.ini"), "|t|")
+        PLHistory.LoadItemsFromHistory()
+        WriteFavs(dir, "|http://fav.example/|", "|Fav|")
+        File.WriteAllText(Path.Combine(dir, "aliases.ini"), "exa@http://alias.example/|")
+        Dim p = OpenPage(Url("a.html"))
+        p.WaterMarkTextBox1.Text = "exa"
+        p.WatermarkBoxUpdate()
+        Dim shown As New List(Of String)
+        For Each c As Control In p.AcPanel1.PanelEx1.Controls
+            shown.Add(c.Text)
+        Next
+        Assert.AreEqual({"Hist", "Fav", "exa", "exa"}, shown)
+    End Sub
+
+    <Test>
+    Public Sub PagesAndSearchesAreListedOnTheHistoryPageOpenedAndCleared()
+        Dim p = OpenPage(Url("a.html"))
+        p.omnibarGo("blue whales")
+        main.TabContainer.AddTab("polarity://history", True, 1)
+        Dim page = CType(main.TabContainer.getSelectedTab.AssociatedInstance, History)
+        page.loadHistory()
+        Dim names = page.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList
+        Assert.AreEqual("Page A", names.Last)
+        Assert.AreEqual(names.Count - 2, names.IndexOf("Search term: blue whales"))
+        Assert.AreEqual(names.Count, page.FlowLayoutPanel1.Controls.OfType(Of MostRecentItem).Count)
+        page.ListView1.Items(names.Count - 1).Selected = True
+        page.openEntry(CStr(page.ListView1.SelectedItems(0).Tag))
+        Assert.AreEqual(Url("a.html"), CType(main.TabContainer.TabCollection(2).AssociatedInstance, BrowserApplication).getGWBHook.Address)
+        page.ExButton1.PerformClick()
+        Assert.AreEqual(1, page.ListView1.Items.Count)
+        Assert.AreEqual("|https://browser-home.example/|", Ini("history.ini"))
+    End Sub
+
+    <Test>
+    Public Sub HistoryIsSavedLoadedAndDeleted()
+        PLHistory.LoadItemsFromHistory()
+        Assert.AreEqual({"Polarity"}, PLHistory.HistoryCollection.Keys.ToArray)
+        PLHistory.AddHistoryItem(New PolarityAppletItem("http://x.example/a|b", "X|Y", "1/2/2026, 3:04 PM"))
+        PLHistory.AddHistoryItem(New PolarityAppletItem("http://other.example/", "XY", "later"))
+        PLHistory.SaveHistoryToFiles()
+        Assert.AreEqual("|https://browser-home.example/|http://x.example/ab|", Ini("history.ini"))
+        Assert.AreEqual("|Polarity|XY|", Ini("history_names.ini"))
+        PLHistory.HistoryCollection.Clear()
+        PLHistory.LoadItemsFromHistory()
+        Assert.AreEqual("1/2/2026, 3:04 PM", PLHistory.HistoryCollection("XY").Time)
+        PLHistory.DeleteHistory()
+        Assert.AreEqual({"Polarity - Home"}, PLHistory.HistoryCollection.Keys.ToArray)
+        Assert.AreEqual("|Polarity|", Ini("history_names.ini"))
+        StringAssert.IsMatch("^\d\d/\d\d/\d{4}, \d{1,2}:\d\d [AP]M$", PLHistory.ReturnTimeString())
+    End Sub
+
+    <Test>
+    Public Sub NewTabPageComesFromTheTopSitesAndThemeAndPrivateModeShowsItsOwn()
+        File.WriteAllText(Path.Combine(dir, "topSites.ini"), "0=site.example" & vbCrLf & "1=" & vbCrLf & "2=" & vbCrLf & "3=" & vbCrLf & "4=" & vbCrLf & "5=" & vbCrLf & "6=" & vbCrLf & "7=")
+        File.WriteAllText(Path.Combine(dir, "topSites_names.ini"), "0=My Site" & vbCrLf & "1=" & vbCrLf & "2=" & vbCrLf & "3=" & vbCrLf & "4=" & vbCrLf & "5=" & vbCrLf & "6=" & vbCrLf & "7=")
+        UserSettings.pictheme = False
+        main.resaveNewTabPage()
+        Dim html = Ini("new_tab.html")
+        StringAssert.Contains("<a href=""http://site.example"">", html)
+        StringAssert.Contains("My Site", html)
+        StringAssert.Contains("No Website Added", html)
+        StringAssert.Contains("-webkit-linear-gradient(" & UserSettings.consoleHex1, html)
+        main.openBlankTab()
+        Dim t = CType(main.TabContainer.TabCollection(0).AssociatedInstance, BrowserApplication)
+        t.Navigate(t.getGWBHook.Address)
+        Assert.AreEqual("New Tab", t.Title)
+        UserSettings.privateMode = True
+        main.resavePrivateModePage()
+        main.openBlankTab()
+        t = CType(main.TabContainer.TabCollection(1).AssociatedInstance, BrowserApplication)
+        t.Navigate(t.getGWBHook.Address)
+        Assert.AreEqual("Browsing in Private Mode", t.Title)
+    End Sub
+
+    <Test>
+    Public Sub TopSitesManagerAddsASiteWithItsPictureAndRemovesIt()
+        Dim ts As New TopSites()
+        ts.Show()
+        ts.TextBox1.Text = "Page A"
+        ts.TextBox2.Text = Url("a.html")
+        ts.Button1.PerformClick()
+        Assert.IsTrue(File.Exists(Path.Combine(dir, "0.png")))
+        StringAssert.Contains("Page A", Ini("new_tab.html"))
+        ts.ListView1.Items(0).Selected = True
+        ts.Button2.PerformClick()
+        Assert.IsFalse(File.Exists(Path.Combine(dir, "0.png")))
+        StringAssert.DoesNotContain("Page A", Ini("new_tab.html"))
+        ts.Dispose()
+    End Sub
+End Class
