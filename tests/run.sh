@@ -8,14 +8,17 @@ for p in 003_PolarityTor/src/PolarityTor.csproj 004_Zip/src/Zip.vbproj 002_TrayA
   dotnet build "$p" -nologo -v q -clp:ErrorsOnly || fail=1
 done
 passed=0; failed=0
-runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe 2>/dev/null)
 for t in tests/*.Tests; do
   n=$(basename "$t")
   if ! dotnet build "$t/$n.vbproj" -nologo -v q -clp:ErrorsOnly; then failed=$((failed+1)); continue; fi
-  runner=$(ls ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
   home=$(mktemp -d)
+  # A fresh copy of the runner each time: the program keeps its config folder beside the
+  # running executable (Application.StartupPath), so no state is left between runs.
+  cp -r ~/.nuget/packages/nunit.consolerunner/3.22.0/tools "$home/runner"
+  runner=$home/runner/nunit3-console.exe
   out=$(HOME=$home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult "$t/bin/Debug/net48/$n.dll" 2>&1)
   echo "$out" | grep -E 'Failed|Error|Test Count' | head -60
+  rm -rf "$home"
   line=$(echo "$out" | grep -E '^\s*Test Count:' | tail -1)
   p=$(echo "$line" | sed -E 's/.*Passed: ([0-9]+).*/\1/'); f=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
   if [ -z "$line" ]; then echo "$out" | tail -20; failed=$((failed+1)); else passed=$((passed+p)); failed=$((failed+f)); fi

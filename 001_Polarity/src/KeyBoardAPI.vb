@@ -186,7 +186,7 @@ Public Class KeyBoardAPI
     End Function
     Public Function showControlCenter()
         curTab.Invoke(Sub()
-                          ControlCenter.Show()
+                          MainApplication.ControlCenter.Show()
                       End Sub)
         Return Nothing
     End Function

@@ -322,8 +322,8 @@ Partial Public Class MainApplication
             End If
         End If
 
-        ControlCenter = New ControlCenter
-        TopSites = New TopSites
+        ControlCenter = My.Forms.ControlCenter
+        TopSites = My.Forms.TopSites
 
         ' Safe mode always skips session restore, whatever closeMode is set to.
         If UserSettings.closeMode = "alwaysDiscard" Or My.Settings.safeMode = True Then

@@ -302,16 +302,16 @@ Partial Public Class MainApplication
 
     'Close all identical tabs
     Public Sub CloseIdenticalTabs(sender As Object, e As EventArgs)
-        ' This runs only when the selected tab is a browser tab. Tabs whose address equals the
-        ' clicked tab's address are removed, except the selected tab. It counts down so indices
+        ' This runs only when the clicked tab is a browser tab. Browser tabs whose address equals
+        ' the clicked tab's address are removed, except the clicked tab. It counts down so indices
         ' stay valid.
         For index As Integer = TabContainer.TabCount - 1 To 0 Step -1
             'Remove all tabs that aren't the og tab
-            If TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
+            If sender.tag.TpName = "BrowserApplication" AndAlso TabContainer.TabCollection(index).TpName = "BrowserApplication" Then
                 Dim theLink As String = DirectCast(TabContainer.TabCollection(sender.tag.Index).AssociatedInstance, BrowserApplication).getGWBHook().Address
                 If DirectCast(TabContainer.TabCollection(index).AssociatedInstance, BrowserApplication).getGWBHook().Address = theLink Then
-                    'Make sure the latest tab is excluded
-                    If TabContainer.TabCollection(index).Index <> TabContainer.getSelectedIndex Then
+                    'Make sure the og tab is excluded
+                    If TabContainer.TabCollection(index).Index <> sender.tag.Index Then
                         TabContainer.RemoveTab(index)
                     End If
                 End If

@@ -312,7 +312,7 @@ Partial Public Class MainApplication
             For Each t As Tab In TabContainer.TabCollection
                 If t.TpName = "BrowserApplication" Then
                     If DirectCast(t.AssociatedInstance, BrowserApplication).getGWBHook().Address.StartsWith("view-source:") Then
-                        savedString &= "view-source:" & DirectCast(t.AssociatedInstance, BrowserApplication).getGWBHook().Address.Replace("|", "") & "|"
+                        savedString &= DirectCast(t.AssociatedInstance, BrowserApplication).getGWBHook().Address.Replace("|", "") & "|"
                         DirectCast(t.AssociatedInstance, BrowserApplication).getGWBHook().Dispose()
 
                     ElseIf t.IsPinned Then
@@ -341,6 +341,7 @@ Partial Public Class MainApplication
 
             FileClose(2)
             UserSettings.savedTabPos = TabContainer.getSelectedIndex
+            UserSettings.Save()
 
 
         Else

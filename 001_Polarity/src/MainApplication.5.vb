@@ -66,6 +66,8 @@ Partial Public Class MainApplication
 
         ' These counts are taken before Cef.Shutdown and are not refreshed before the kills below.
         Dim instanceCount As Integer = Process.GetProcessesByName("polarity").Length
+        ' Under Mono the process is named after the runtime: Polarity is then found by its command line.
+        If instanceCount = 0 Then instanceCount = Array.FindAll(Process.GetProcesses(), Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso Array.Exists(IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace("\", "/").Split(ChrW(0)), Function(a) IO.Path.GetFileName(a).ToLower() = "polarity.exe")).Length
         Dim instancePriv As Integer = Process.GetProcessesByName("privoxy").Length
         Dim instanceHelper As Integer = Process.GetProcessesByName("polarityaddonhelper").Length
         Dim instanceTor As Integer = Process.GetProcessesByName("PolarityTor").Length

@@ -19,17 +19,27 @@ Partial Public Class Settings
             p.Visible = (p Is pages(index))
         Next
         pages(index).BringToFront()
+        For Each entry As Control In sideEntries
+            entry.BackColor = If(Array.IndexOf(sideEntries, entry) = index, grayScaleAverageColor(entry.Parent.BackColor, 10), entry.Parent.BackColor)
+        Next
     End Sub
+
+    ' The side entries, in the order of the pages they open.
+    Private ReadOnly Property sideEntries As Control()
+        Get
+            Return {PanelEx7, PanelEx8, PanelEx9, PanelEx10, PanelEx47, PanelEx48}
+        End Get
+    End Property
 
     Private Sub sideEntry_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click, PanelEx7.Click, PictureBox4.Click, PanelEx8.Click, PictureBox5.Click, PanelEx9.Click, PictureBox6.Click, PanelEx10.Click, PictureBox14.Click, PanelEx47.Click, PictureBox15.Click, PanelEx48.Click
         Dim entry As Control = If(TypeOf sender Is PictureBox, sender.Parent, sender)
-        goToIndex(Array.IndexOf(New Control() {PanelEx7, PanelEx8, PanelEx9, PanelEx10, PanelEx47, PanelEx48}, entry))
+        goToIndex(Array.IndexOf(sideEntries, entry))
     End Sub
 
-    ' The icon covers part of its entry: entering it keeps the entry's hover look.
+    ' The icon covers part of its entry: it shows the entry's hand cursor too.
     Private Sub sideIcon_MouseEnter(sender As Object, e As EventArgs) Handles PictureBox3.MouseEnter, PictureBox4.MouseEnter, PictureBox5.MouseEnter, PictureBox6.MouseEnter
         sender.Cursor = Cursors.Hand
-        sender.Parent.BackColor = grayScaleAverageColor(ColorTranslator.FromHtml(UserSettings.consoleHex1), 10)
+        sender.Parent.Cursor = Cursors.Hand
     End Sub
 
     Private Sub section_Paint(sender As Object, e As PaintEventArgs) Handles PanelEx1.Paint, PanelEx11.Paint, PanelEx12.Paint, PanelEx13.Paint, PanelEx14.Paint, PanelEx18.Paint, PanelEx19.Paint, PanelEx20.Paint, PanelEx21.Paint, PanelEx24.Paint, PanelEx33.Paint, PanelEx34.Paint, PanelEx35.Paint, PanelEx36.Paint

@@ -195,9 +195,13 @@ Namespace CefSharp
         Public Property Headers As New NameValueCollection Implements IRequest.Headers
     End Class
 
-    ''' <summary>Records what the download handler decides: where to save and whether to ask.</summary>
+    ''' <summary>Records what the download handler decides (where to save, whether to ask) and, as the engine
+    ''' does, saves Item there: an empty path with showDialog asks with a SaveFileDialog, else the suggested name
+    ''' goes into the user's Downloads folder. Fetch is the running transfer.</summary>
     Public Class BeforeDownloadCallback
         Implements IBeforeDownloadCallback
+        Public Property Item As DownloadItem
+        Public Property Fetch As Task
         Public Property Continued As Boolean
         Public Property DownloadPath As String
         Public Property ShowDialog As Boolean
@@ -212,6 +216,15 @@ Namespace CefSharp
             Continued = True
             Me.DownloadPath = downloadPath
             Me.ShowDialog = showDialog
+            If downloadPath = "" AndAlso showDialog Then
+                Using d As New System.Windows.Forms.SaveFileDialog With {.FileName = Item.SuggestedFileName}
+                    If d.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
+                    downloadPath = d.FileName
+                End Using
+            End If
+            Me.DownloadPath = If(downloadPath <> "", downloadPath, System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", Item.SuggestedFileName))
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(Me.DownloadPath))
+            Fetch = New System.Net.WebClient().DownloadFileTaskAsync(Item.Url, Me.DownloadPath)
         End Sub
         Public Sub Dispose() Implements IDisposable.Dispose
             _disposed = True

@@ -151,12 +151,12 @@ Namespace CefSharp.WinForms
         End Function
 
         ''' <summary>Hands a page's download of url to the DownloadHandler, as the engine does when a response is
-        ''' a download; the returned callback records the handler's Continue(path, showDialog).</summary>
+        ''' a download; the returned callback records the handler's Continue(path, showDialog) and fetches the file.</summary>
         Public Function StartDownload(url As String, Optional totalBytes As Long = 0) As BeforeDownloadCallback
-            Dim callback As New BeforeDownloadCallback
             Dim name = url.Split("?"c, "#"c)(0).TrimEnd("/"c)
             name = Uri.UnescapeDataString(name.Substring(name.LastIndexOf("/"c) + 1))
             Dim item As New DownloadItem With {.Url = url, .SuggestedFileName = If(name = "" OrElse name.Contains(":"), "download", name), .TotalBytes = totalBytes}
+            Dim callback As New BeforeDownloadCallback With {.Item = item}
             If DownloadHandler IsNot Nothing Then DownloadHandler.OnBeforeDownload(core, item, callback)
             Return callback
         End Function

@@ -161,10 +161,9 @@ Public Class BookmarksHistoryTests
         Assert.AreEqual("Page A", names.Last)
         Assert.AreEqual(names.Count - 2, names.IndexOf("Search term: blue whales"))
         Assert.AreEqual(names.Count, page.FlowLayoutPanel1.Controls.OfType(Of MostRecentItem).Count)
-        page.ListView1.Items(names.Count - 1).Selected = True
-        page.openEntry(CStr(page.ListView1.SelectedItems(0).Tag))
+        page.openEntry(CStr(page.ListView1.Items(names.Count - 1).Tag))
         Assert.AreEqual(Url("a.html"), CType(main.TabContainer.TabCollection(2).AssociatedInstance, BrowserApplication).getGWBHook.Address)
-        page.ExButton1.PerformClick()
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.ExButton1, {EventArgs.Empty})
         Assert.AreEqual(1, page.ListView1.Items.Count)
         Assert.AreEqual("|https://browser-home.example/|", Ini("history.ini"))
     End Sub

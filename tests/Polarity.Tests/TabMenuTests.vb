@@ -22,11 +22,12 @@ Public MustInherit Class WindowWithTabs
         UserSettings.privateMode = False
         MainApplication.messagePanels = Nothing
         main = Global.Polarity.My.MyProject.Forms.MainApplication
-        main.CreateControl()
+        main.Handle.ToInt32()
         bar = main.TabContainer
-        For Each n In {"a", "b", "c"}
-            bar.AddTab(Url(n), False, bar.TabCount)
+        For Each n In {"c", "b", "a"}
+            bar.AddTab(Url(n), True, 0)
         Next
+        Pump()
     End Sub
 
     <TearDown>
@@ -80,6 +81,14 @@ Public Class TabMenuTests
         Assert.AreEqual(0, bar.getSelectedIndex)
     End Sub
 
+    ' m_Resource serves other languages; without it the menu falls back to English at once.
+    <Test>
+    Public Sub AnotherLanguageWithoutItsResourcesGivesTheEnglishMenu()
+        UserSettings.language = "de-DE"
+        Assert.AreEqual("New tab", Menu(0).MenuItems(0).Text)
+        Assert.AreEqual("en-US", UserSettings.language)
+    End Sub
+
     <Test>
     Public Sub DuplicateAndTridentOpenRightAfterTheClickedTab()
         Click(0, "Duplicate this tab")
@@ -119,8 +128,8 @@ Public Class TabMenuTests
         Page(2).IsButtonInRefreshMode = False
         Assert.IsTrue(Item(2, "Stop this tab").Enabled)
         bar.AddTab("polarity://settings", False, 3)
-        For Each text In {"Open tab in new window", "Refresh this tab", "Bookmark this tab"}
-            Assert.IsFalse(Item(3, text).Enabled, text)
+        For Each label In {"Open tab in new window", "Refresh this tab", "Bookmark this tab"}
+            Assert.IsFalse(Item(3, label).Enabled, label)
         Next
     End Sub
 
@@ -180,12 +189,12 @@ Public Class TabMenuTests
 
     <Test>
     Public Sub RecentlyClosedItemsWaitForAClosedTabThenRestoreTheLatestAndClear()
-        For Each text In {"Clear recently closed tabs", "Restore the most recently closed tab", "Recently closed tabs"}
-            Assert.IsFalse(Item(0, text).Enabled, text)
+        For Each label In {"Clear recently closed tabs", "Restore the most recently closed tab", "Recently closed tabs"}
+            Assert.IsFalse(Item(0, label).Enabled, label)
         Next
         Click(1, "Close this tab")
         Click(0, "Close this tab")
-        Assert.AreEqual({"Page B", "Page A"}, Item(0, "Recently closed tabs").MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text).ToArray())
+        Assert.AreEqual({Url("b"), Url("a")}, Item(0, "Recently closed tabs").MenuItems.Cast(Of MenuItem).Select(Function(m) m.Tag).ToArray())
         Click(0, "Restore the most recently closed tab")
         Assert.AreEqual("c a", Tabs())
         Assert.AreEqual(1, main.recentlyClosedTabNum)
@@ -202,9 +211,9 @@ Public Class TabMenuTests
         For i = 1 To 4
             Click(0, "Close this tab")
         Next
-        Assert.AreEqual("c b", Tabs())
+        Assert.AreEqual("b", Tabs())
         Item(0, "Recently closed tabs").MenuItems(1).PerformClick()
-        Assert.AreEqual("c b b", Tabs())
+        Assert.AreEqual("b b", Tabs())
         Assert.AreEqual({Url("a"), Url("c"), Url("a")}, main.recentlyClosedMenuItems.Select(Function(m) m.Tag).ToArray())
         Assert.AreEqual(3, main.recentlyClosedTabNum)
         Item(0, "Recently closed tabs").MenuItems(2).PerformClick()
