@@ -150,6 +150,11 @@ Partial Public Class BrowserApplication
         Text = Title
     End Sub
 
+    'The site icon before the address opens the site information popup
+    Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
+        SecurityInfo.Show()
+    End Sub
+
     'An address without a scheme: a local path becomes file:///, anything else goes through the search rule
     Public Shared Function toAddress(url As String) As String
         url = url.Trim()

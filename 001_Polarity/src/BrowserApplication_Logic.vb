@@ -21,7 +21,7 @@ Partial Public Class BrowserApplication
 #Region "Lifespan Handler Implementations"
 
     Public Function OnBeforePopup(browser As IWebBrowser, url As String, ByRef newBrowser As IWebBrowser) As Boolean Implements ILifeSpanHandler.OnBeforePopup
-        Return UserSettings.allowPopups
+        Return UserSettings.blockPopups AndAlso Not PopUpEx.isException(browser.Address)
     End Function
 
 #End Region

@@ -345,6 +345,7 @@ Partial Public Class MainApplication
             Catch ex As Exception
                 ' A single separator splits into nothing usable, so an unreadable file falls
                 ' through to the home page.
+                FileClose(1)
                 tabstring = "|"
                 DevConsole.AddMessageToConsole("saved tab file corrupted; restart needed", Color.Red)
                 notifyUser("The saved tab file was corrupted and Polarity was unable to recover the session. Please restart.", ToolTipIcon.Error, Nothing, Nothing, Nothing, -1)

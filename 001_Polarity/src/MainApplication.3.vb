@@ -161,10 +161,10 @@ Partial Public Class MainApplication
             closeAllTabsToTheRightOfThis.Enabled = sender.Index < Me.TabContainer.TabCount - 1
         Catch ex As Exception
             ' A resource lookup that fails for the chosen language lands here. The setting is
-            ' switched to en-US so later builds use the English literals.
+            ' switched to en-US and the menu is built again with the English literals.
             notifyUser("Invalid language detected. Using en-US instead.", ToolTipIcon.Error, Nothing, Nothing, Nothing, -1)
             UserSettings.language = "en-US"
-            buildTabContextMenu(sender)
+            Return buildTabContextMenu(sender)
         End Try
         ' This is added outside the Try, so the popup handler is attached even after the fallback
         ' path.

@@ -106,7 +106,7 @@ Partial Public Class MainApplication
 
     Sub openPolarSync()
         Try
-            Process.Start(Application.StartupPath & "\" & "polarsync.exe")
+            Process.Start(Application.StartupPath & "\" & "PolarSync.exe")
             CloseWind.Button2_Click(CloseWind.Button2, New EventArgs)
         Catch ex As Exception
             notifyUser("Unable to find PolarSync in directory. Please try again or reinstall Polarity.", ToolTipIcon.Error)
@@ -128,8 +128,9 @@ Partial Public Class MainApplication
             ' no vault file exists or when the user chose the system password.
             If Not My.Computer.Info.OSFullName.Contains("Windows 10") And (Not My.Computer.FileSystem.FileExists(GLOBAL_CONF_FOLDER & "\mpf.ppef") Or usingSystem = True) Then
                 If Not String.IsNullOrWhiteSpace(pass) Then
-                    Dim context As New PrincipalContext(ContextType.Machine)
-                    If context.ValidateCredentials(System.Environment.UserName, pass) Then
+                    Dim valid As Boolean ' False where the platform has no account store (no AccountManagement assembly)
+                    Try : valid = (Function() New PrincipalContext(ContextType.Machine).ValidateCredentials(System.Environment.UserName, pass))() : Catch ex As Exception : End Try
+                    If valid Then
                         PolarPass.Show()
                     Else
                         MessageBox.showMessage("PolarPass", "Invalid password. Please the correct password.", MessageBox.MessageBoxState.Fatal, "Ok", False, False, Me)

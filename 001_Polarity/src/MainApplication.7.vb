@@ -51,7 +51,7 @@ Partial Public Class MainApplication
                         Dim style As Integer = m_Shortcut.WindowStyle
 
                         Try
-                            Dim AppItem As New Polarity.TaskBarItem(m_Shortcut.Arguments.ToString, Nothing, shortcutPath(i), m_Shortcut.Description, Icon0, style)
+                            Dim AppItem As New Polarity.TaskBarItem(m_Shortcut, shortcutPath(i))
 
                             TaskBar.Controls.Add(AppItem)
                         Catch ex As Exception

@@ -97,11 +97,11 @@ Partial Public Class MainApplication
         '
         Me._0_MainMenu1.Dock = DockStyle.Fill
         Me._0_MainMenu1.Name = "_0_MainMenu1"
-        Me.Panel1.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Right, AnchorStyles)
+        Me.Panel1.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Right, AnchorStyles)
         Me.Panel1.Controls.Add(Me._0_MainMenu1)
         Me.Panel1.Location = New Point(464, 73)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New Size(335, 591)
+        Me.Panel1.Size = New Size(335, 526)
         Me.Panel1.Visible = False
         '
         'Panel7 holds the find bar

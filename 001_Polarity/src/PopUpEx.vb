@@ -1,9 +1,10 @@
 ''' <summary>
 ''' Pop-up exceptions: the sites listed in popupExceptions.ini in the config folder. TextBox1
-''' takes the page's address; Add keeps its host, Remove drops the selected site.
+''' takes the page's address; Add keeps its host, Remove drops the selected site. BrowserApplication
+''' lets the listed sites' pop-ups through (OnBeforePopup).
 ''' </summary>
 Public Class PopUpEx
-    Private ReadOnly Property listFile As String
+    Private Shared ReadOnly Property listFile As String
         Get
             Return GLOBAL_CONF_FOLDER & "\popupExceptions.ini"
         End Get
@@ -30,6 +31,13 @@ Public Class PopUpEx
         If ListBox1.SelectedIndex >= 0 Then ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
         saveList()
     End Sub
+
+    ''' <summary>Whether pop-ups of the page at address are let through: its host (or address) is listed.</summary>
+    Public Shared Function isException(address As String) As Boolean
+        Dim u As Uri = Nothing
+        If Uri.TryCreate(address, UriKind.Absolute, u) AndAlso u.Host <> "" Then address = u.Host
+        Return IO.File.Exists(listFile) AndAlso IO.File.ReadAllLines(listFile).Any(Function(l) l.Trim = address)
+    End Function
 
     Private Sub saveList()
         Dim sites(ListBox1.Items.Count - 1) As String

@@ -1,8 +1,66 @@
 Option Compare Text
+Imports System.Globalization
 
 ' The settings page's logic: the side entries, the page's values loaded from and saved to
 ' UserSettings, and the buttons of the Actions and Update panels.
 Partial Public Class Settings
+
+    ' Each control and the UserSettings field it shows (the label beside it in the designer names
+    ' it); "field=value" for one choice of a group of radio buttons.
+    Private ReadOnly fields As Dictionary(Of Control, String)
+    ' The theme's colour boxes: box, the swatch beside it, field.
+    Private ReadOnly colours As Object(,)
+    Private loadingValues As Boolean
+
+    Public Sub New()
+        InitializeComponent()
+        fields = New Dictionary(Of Control, String) From {
+            {RadioButton13, "closeMode=askMe"}, {RadioButton14, "closeMode=alwaysDiscard"}, {RadioButton15, "closeMode=alwaysSave"},
+            {RadioButton1, "checkForUpdatesOnStart=never"}, {RadioButton2, "checkForUpdatesOnStart=startup"}, {RadioButton3, "checkForUpdatesOnStart=weekly"}, {RadioButton4, "checkForUpdatesOnStart=monthly"},
+            {RadioButton41, "language=en-US"}, {RadioButton44, "language=es-ES"}, {RadioButton42, "translator=Google"}, {RadioButton43, "translator=Bing"},
+            {RadioButton29, "srchEngine=eco"}, {RadioButton9, "srchEngine=ggl"}, {RadioButton12, "srchEngine=bng"}, {RadioButton8, "srchEngine=ddg"}, {RadioButton10, "srchEngine=yah"}, {RadioButton33, "srchEngine=ydx"}, {StyledRadioButton1, "srchEngine=stp"},
+            {radioFetchGoogle, "searchSuggSrc=ggl"}, {radioFetchDuck, "searchSuggSrc=ddg"}, {radioFetchEco, "searchSuggSrc=eco"}, {radioFetchBaidu, "searchSuggSrc=bdu"}, {radioFetchNone, "searchSuggSrc=none"},
+            {StyledRadioButton9, "bookmarksBarDisplay=iconwithtext"}, {StyledRadioButton10, "bookmarksBarDisplay=iconsonly"}, {StyledRadioButton8, "bookmarksBarDisplay=textonly"},
+            {StyledRadioButton2, "picmode=tile"}, {StyledRadioButton3, "picmode=zoom"}, {StyledRadioButton4, "picmode=stretch"},
+            {StyledRadioButton5, "locationRequest=always"}, {StyledRadioButton7, "locationRequest=ask"}, {StyledRadioButton6, "locationRequest=never"},
+            {RadioButton40, "allowAPI=always"}, {RadioButton39, "allowAPI=ask"}, {RadioButton38, "allowAPI=never"},
+            {ToggleSwitch1, "blockPopups"}, {ToggleSwitch2, "autoComplete"}, {ToggleSwitch3, "animateTabs"}, {ToggleSwitch5, "homepageNewTab"}, {ToggleSwitch6, "showBookmarksBar"},
+            {ToggleSwitch8, "showAppsBar"}, {ToggleSwitch7, "mouseGestures"}, {ToggleSwitch33, "nightMode"}, {StyledCheckBox14, "nightModeTimer"}, {ToggleSwitch36, "tridentDefault"},
+            {ToggleSwitch39, "useSystemLanguage"}, {ToggleSwitch44, "openTabsInBack"}, {ToggleSwitch46, "mouseWheelTabScroll"}, {ToggleSwitch49, "autoHideOmnibar"},
+            {ToggleSwitch26, "pictheme"}, {ToggleSwitch27, "wallShuffle"}, {ToggleSwitch40, "transparentBgTabs"},
+            {ToggleSwitch9, "maxTabs"}, {ToggleSwitch10, "privateMode"}, {ToggleSwitch11, "debugMode"}, {ToggleSwitch13, "parallelSessions"}, {ToggleSwitch14, "doNotTrack"},
+            {ToggleSwitch41, "batterySaver"}, {ToggleSwitch43, "saveBatteryLow"}, {ToggleSwitch15, "adBlockLite"}, {ToggleSwitch16, "adBlock"}, {toggleVPN, "enableTor"},
+            {ToggleSwitch17, "downloadsNeedConfirmation"}, {ToggleSwitch18, "favicons"}, {ToggleSwitch19, "useCustomDownloadPath"}, {ToggleSwitch20, "usePolarPass"},
+            {ToggleSwitch21, "clearDataExit"}, {ToggleSwitch22, "useManager"}, {ToggleSwitch42, "separateZooms"}, {ToggleSwitch45, "useNewFileExplorer"},
+            {ToggleSwitch23, "useCustomFont"}, {ToggleSwitch34, "directWrite"},
+            {ToggleSwitch28, "javascript"}, {ToggleSwitch29, "flashAndJava"}, {StyledCheckBox10, "clicktoPlay"}, {ToggleSwitch31, "wfilter"}, {ToggleSwitch37, "webLight"},
+            {ToggleSwitch30, "images"}, {ToggleSwitch47, "compressBlockCSS"}, {ToggleSwitch48, "compressBlockJS"}, {ToggleSwitch50, "dataSaver"}, {ToggleSwitch35, "tabSleeper"}, {ToggleSwitch38, "unPauseOnClick"},
+            {CheckBox16, "smoothscroll"}, {CheckBox15, "webgl"}, {CheckBox14, "websec"}, {CheckBox13, "webaudio"}, {CheckBox7, "localstore"}, {CheckBox6, "gpu"},
+            {CheckBox25, "memFlush"}, {StyledCheckBox11, "disableCertificate"}, {StyledCheckBox13, "colorMode"}, {CheckBox2, "autoDlUpd"},
+            {NumericUpDown1, "maxTabsNum"}, {StyledNumericUpDown1, "tabSleeperMin"}, {StyledNumericUpDown2, "scrollSpeed"}, {StyledNumericUpDown3, "windowBorderWidth"}, {StyledNumericUpDown4, "batterySaverWarn"},
+            {DateTimePicker1, "nightModeStart"}, {DateTimePicker2, "nightModeEnd"}, {comboLanguages, "spellCheckLang"}, {ComboBox1, "picOp"}}
+        colours = {{TextBox1, Panel19, "windowHex1"}, {TextBox2, Panel18, "windowHex2"}, {TextBox11, Panel11, "bgNonFocusedHex1"}, {TextBox12, Panel12, "bgNonFocusedHex2"},
+            {TextBox3, Panel17, "tabHex1"}, {TextBox4, Panel16, "tabHex2"}, {TextBox5, Panel15, "bgTabHex1"}, {TextBox6, Panel6, "bgTabHex2"}, {TextBox7, Panel7, "consoleHex1"},
+            {TextBox8, Panel8, "consoleHex2"}, {TextBox9, Panel9, "bgHex1"}, {TextBox10, Panel10, "bgHex2"}, {TextBox13, Panel13, "borderInHex"}, {TextBox14, Panel14, "borderOutHex"}, {TextBox18, Panel20, "textForeColor"}}
+        ' The spellcheck languages are the engine's locale files.
+        If IO.Directory.Exists(Application.StartupPath & "\locales") Then
+            For Each pak As String In IO.Directory.GetFiles(Application.StartupPath & "\locales", "*.pak")
+                comboLanguages.Items.Add(IO.Path.GetFileName(pak))
+            Next
+        End If
+        For i As Integer = 0 To colours.GetUpperBound(0)
+            AddHandler DirectCast(colours(i, 1), Control).Click, AddressOf swatch_Click
+        Next
+        For Each c As Control In fields.Keys
+            If TypeOf c Is PolarSwitch.ToggleSwitch Then AddHandler DirectCast(c, PolarSwitch.ToggleSwitch).CheckedChanged, AddressOf valueChanged
+            If TypeOf c Is CheckBox Then AddHandler DirectCast(c, CheckBox).CheckedChanged, AddressOf valueChanged
+            If TypeOf c Is RadioButton Then AddHandler DirectCast(c, RadioButton).CheckedChanged, AddressOf valueChanged
+            If TypeOf c Is NumericUpDown Then AddHandler DirectCast(c, NumericUpDown).ValueChanged, AddressOf valueChanged
+            If TypeOf c Is DateTimePicker Then AddHandler DirectCast(c, DateTimePicker).ValueChanged, AddressOf valueChanged
+            If TypeOf c Is ComboBox Then AddHandler DirectCast(c, ComboBox).SelectedIndexChanged, AddressOf valueChanged
+        Next
+        loadValues()
+    End Sub
 
     ' The panels the side entries open, in order (goToIndex(2) opens the tab limit's panel).
     Private ReadOnly Property pages As Control()
@@ -11,7 +69,12 @@ Partial Public Class Settings
         End Get
     End Property
 
-    Private loadingValues, joined As Boolean
+    ' The side entries, in the order of the pages they open.
+    Private ReadOnly Property sideEntries As Control()
+        Get
+            Return {PanelEx7, PanelEx8, PanelEx9, PanelEx10, PanelEx47, PanelEx48}
+        End Get
+    End Property
 
     Public Sub goToIndex(index As Integer)
         If index < 0 OrElse index >= pages.Length Then Exit Sub
@@ -23,13 +86,6 @@ Partial Public Class Settings
             entry.BackColor = If(Array.IndexOf(sideEntries, entry) = index, grayScaleAverageColor(entry.Parent.BackColor, 10), entry.Parent.BackColor)
         Next
     End Sub
-
-    ' The side entries, in the order of the pages they open.
-    Private ReadOnly Property sideEntries As Control()
-        Get
-            Return {PanelEx7, PanelEx8, PanelEx9, PanelEx10, PanelEx47, PanelEx48}
-        End Get
-    End Property
 
     Private Sub sideEntry_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click, PanelEx7.Click, PictureBox4.Click, PanelEx8.Click, PictureBox5.Click, PanelEx9.Click, PictureBox6.Click, PanelEx10.Click, PictureBox14.Click, PanelEx47.Click, PictureBox15.Click, PanelEx48.Click
         Dim entry As Control = If(TypeOf sender Is PictureBox, sender.Parent, sender)
@@ -61,54 +117,12 @@ Partial Public Class Settings
         End If
     End Sub
 
+    ' The update check's status text stands beside its spinner.
     Private Sub PictureBox13_VisibleChanged(sender As Object, e As EventArgs) Handles PictureBox13.VisibleChanged
-        Label96.Left = If(PictureBox13.Visible, PictureBox13.Right + 4, PictureBox13.Left)
+        Label97.Visible = PictureBox13.Visible
     End Sub
 
-    ''' <summary>Shows the current UserSettings values in the page's controls.</summary>
-    Public Sub loadValues()
-        loadingValues = True
-        RadioButton13.Checked = (UserSettings.closeMode = "askMe")
-        RadioButton14.Checked = (UserSettings.closeMode = "alwaysDiscard")
-        RadioButton15.Checked = (UserSettings.closeMode = "alwaysSave")
-        RadioButton1.Checked = (UserSettings.checkForUpdatesOnStart = "never")
-        RadioButton2.Checked = (UserSettings.checkForUpdatesOnStart = "startup")
-        RadioButton3.Checked = (UserSettings.checkForUpdatesOnStart = "week")
-        RadioButton4.Checked = (UserSettings.checkForUpdatesOnStart = "month")
-        RadioButton41.Checked = UserSettings.language.StartsWith("en")
-        RadioButton44.Checked = UserSettings.language.StartsWith("es")
-        RadioButton42.Checked = (UserSettings.translator = "Google")
-        RadioButton43.Checked = (UserSettings.translator = "Bing")
-        CheckBox2.Checked = UserSettings.autoDlUpd
-        NumericUpDown1.Value = Math.Min(NumericUpDown1.Maximum, Math.Max(NumericUpDown1.Minimum, UserSettings.maxTabsNum))
-        Label97.Text = UserSettings.lastUpdCheck
-        Label46.Text = UserSettings.homePage
-        Label22.Text = UserSettings.defaultDownloadFolder
-        For Each kv In engineRadios
-            kv.Key.Checked = (UserSettings.srchEngine = kv.Value)
-        Next
-        For Each kv In colorBoxes
-            kv.Key.Text = setting(kv.Value)
-        Next
-        For Each kv In toggles
-            kv.Key.Checked = setting(kv.Value)
-        Next
-        loadingValues = False
-    End Sub
-
-    Private Sub Settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If joined Then Exit Sub
-        joined = True
-        For Each r As RadioButton In engineRadios.Keys
-            AddHandler r.CheckedChanged, AddressOf engine_CheckedChanged
-        Next
-        For Each t As PolarSwitch.ToggleSwitch In toggles.Keys
-            AddHandler t.CheckedChanged, AddressOf toggle_CheckedChanged
-        Next
-        loadValues()
-    End Sub
-
-    ' A UserSettings field by name (the tables below name the field each control shows).
+    ' A UserSettings field by name.
     Private Property setting(name As String) As Object
         Get
             Return GetType(UserSettings).GetField(name).GetValue(Nothing)
@@ -119,59 +133,128 @@ Partial Public Class Settings
         End Set
     End Property
 
-    ' The search engines the omnibar knows (Functions.returnSearchStr), by their codes.
-    Private ReadOnly Property engineRadios As Dictionary(Of RadioButton, String)
-        Get
-            Return New Dictionary(Of RadioButton, String) From {{RadioButton29, "eco"}, {RadioButton9, "ggl"}, {RadioButton12, "bng"}, {RadioButton8, "ddg"}, {RadioButton10, "yah"}, {RadioButton33, "ydx"}, {StyledRadioButton1, "stp"}}
-        End Get
-    End Property
-
-    ' The theme's colour boxes, by the label beside each.
-    Private ReadOnly Property colorBoxes As Dictionary(Of Control, String)
-        Get
-            Return New Dictionary(Of Control, String) From {{TextBox1, "windowHex1"}, {TextBox2, "windowHex2"}, {TextBox11, "bgNonFocusedHex1"}, {TextBox12, "bgNonFocusedHex2"}, {TextBox3, "tabHex1"}, {TextBox4, "tabHex2"}, {TextBox5, "bgTabHex1"}, {TextBox6, "bgTabHex2"},
-                {TextBox7, "consoleHex1"}, {TextBox8, "consoleHex2"}, {TextBox9, "bgHex1"}, {TextBox10, "bgHex2"}, {TextBox13, "borderInHex"}, {TextBox14, "borderOutHex"}, {TextBox18, "textForeColor"}}
-        End Get
-    End Property
-
-    ' Tab limit, incognito, debug mode, parallel sessions, Do Not Track.
-    Private ReadOnly Property toggles As Dictionary(Of PolarSwitch.ToggleSwitch, String)
-        Get
-            Return New Dictionary(Of PolarSwitch.ToggleSwitch, String) From {{ToggleSwitch9, "maxTabs"}, {ToggleSwitch10, "privateMode"}, {ToggleSwitch11, "debugMode"}, {ToggleSwitch13, "parallelSessions"}, {ToggleSwitch14, "doNotTrack"}}
-        End Get
-    End Property
-
-    Private Sub engine_CheckedChanged(sender As Object, e As EventArgs)
-        If loadingValues OrElse Not sender.Checked Then Exit Sub
-        UserSettings.srchEngine = engineRadios(sender)
-        UserSettings.Save()
+    ''' <summary>Shows the current UserSettings values in the page's controls.</summary>
+    Public Sub loadValues()
+        loadingValues = True
+        For Each kv In fields
+            Dim f As String() = kv.Value.Split("="c), v As Object = setting(f(0)), c As Object = kv.Key
+            If f.Length = 2 Then
+                c.Checked = (CStr(v) = f(1))
+            ElseIf TypeOf c Is NumericUpDown Then
+                c.Value = Math.Min(CDec(c.Maximum), Math.Max(CDec(c.Minimum), CDec(v)))
+            ElseIf TypeOf c Is DateTimePicker Then
+                c.Value = v
+            ElseIf c Is ComboBox1 Then
+                c.Text = CInt(Val(v) * 100) & "%"
+            ElseIf TypeOf c Is ComboBox Then
+                If Not c.Items.Contains(v) Then c.Items.Add(v)
+                c.SelectedItem = v
+            Else
+                c.Checked = v
+            End If
+        Next
+        For i As Integer = 0 To colours.GetUpperBound(0)
+            colours(i, 0).Text = setting(colours(i, 2))
+            Try
+                colours(i, 1).BackColor = ColorTranslator.FromHtml(colours(i, 0).Text)
+            Catch ex As Exception
+            End Try
+        Next
+        Label46.Text = UserSettings.homePage
+        Label22.Text = UserSettings.defaultDownloadFolder
+        Label98.Text = "Last checked for updates: " & UserSettings.lastUpdCheck
+        ToggleSwitch12.Checked = UserSettings.proxyString <> "none" AndAlso UserSettings.proxyString <> ""
+        Dim proxy As String() = (UserSettings.proxyString & ":").Split(":"c)
+        txtIP.Text = If(ToggleSwitch12.Checked, proxy(0), "")
+        txtPort.Text = If(ToggleSwitch12.Checked, proxy(1), "")
+        txtUser.Text = UserSettings.proxyUser
+        txtPass.Text = UserSettings.proxyPass
+        TextBox16.Text = My.Settings.UA
+        PictureBox12.ImageLocation = UserSettings.picloc
+        loadingValues = False
+        enableDependents()
     End Sub
 
-    Private Sub toggle_CheckedChanged(sender As Object, e As EventArgs)
+    ' A setting's own controls follow its switch.
+    Private Sub enableDependents()
+        NumericUpDown1.Enabled = ToggleSwitch9.Checked
+        StyledNumericUpDown4.Enabled = ToggleSwitch43.Checked
+        StyledNumericUpDown2.Enabled = CheckBox16.Checked
+        ToggleSwitch27.Enabled = ToggleSwitch26.Checked
+        For Each t As Control In {txtIP, txtPort, txtUser, txtPass}
+            t.Enabled = ToggleSwitch12.Checked
+        Next
+    End Sub
+
+    ' A control's value in the form its field keeps.
+    Private Function shown(c As Object) As Object
+        If TypeOf c Is NumericUpDown OrElse TypeOf c Is DateTimePicker Then Return c.Value
+        If c Is ComboBox1 Then Return (Val(c.Text) / 100).ToString("0.0#", CultureInfo.InvariantCulture)
+        If TypeOf c Is ComboBox Then Return c.Text
+        Return c.Checked
+    End Function
+
+    ' Writes a changed control to its field and saves; the settings that act at once do so here.
+    Private Sub valueChanged(sender As Object, e As EventArgs)
         If loadingValues Then Exit Sub
-        setting(toggles(sender)) = sender.Checked
-        UserSettings.Save()
-        If sender Is ToggleSwitch10 Then Functions.invalidateControls()
-        If sender Is ToggleSwitch11 Then
-            If UserSettings.debugMode Then DevConsole.Show() Else DevConsole.Hide()
+        Dim f As String() = fields(sender).Split("="c)
+        If f.Length = 2 Then
+            If Not sender.Checked Then Exit Sub
+            setting(f(0)) = f(1)
+        Else
+            setting(f(0)) = shown(sender)
         End If
+        UserSettings.Save()
+        enableDependents()
+        Select Case f(0)
+            Case "privateMode" : Functions.invalidateControls()
+            Case "debugMode" : If UserSettings.debugMode Then DevConsole.Show() Else DevConsole.Hide()
+            Case "showBookmarksBar" : Functions.toggleBookmarksBar(UserSettings.showBookmarksBar)
+            Case "batterySaver" : Functions.toggleBatterySaver(UserSettings.batterySaver)
+        End Select
+    End Sub
+
+    Private Sub NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles NumericUpDown1.MouseUp
+        valueChanged(sender, e)
+    End Sub
+
+    ' Proxy: switched off it is "none"; Set Proxy keeps host:port and the optional user and password.
+    Private Sub proxy_Changed(sender As Object, e As EventArgs) Handles ToggleSwitch12.CheckedChanged, ExButton45.Click
+        If loadingValues Then Exit Sub
+        UserSettings.proxyString = If(ToggleSwitch12.Checked AndAlso txtIP.Text.Trim() <> "", txtIP.Text.Trim() & ":" & txtPort.Text.Trim(), "none")
+        UserSettings.proxyUser = txtUser.Text
+        UserSettings.proxyPass = txtPass.Text
+        UserSettings.Save()
+        enableDependents()
     End Sub
 
     ' Apply: every colour must be a colour name or a hex value; a bad one is named and nothing changes.
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
-        For Each box As Control In colorBoxes.Keys
+        For i As Integer = 0 To colours.GetUpperBound(0)
             Try
-                ColorTranslator.FromHtml(box.Text)
+                ColorTranslator.FromHtml(colours(i, 0).Text)
             Catch ex As Exception
-                MessageBox.showMessage("Theme", """" & box.Text & """ is not a colour. Use a colour name (red) or a hex value (#FF0000).", MessageBox.MessageBoxState.Warning, "OK")
+                MessageBox.showMessage("Theme", """" & colours(i, 0).Text & """ is not a colour. Use a colour name (red) or a hex value (#FF0000).", MessageBox.MessageBoxState.Warning, "OK")
                 Exit Sub
             End Try
         Next
-        For Each kv In colorBoxes
-            setting(kv.Value) = kv.Key.Text
+        For i As Integer = 0 To colours.GetUpperBound(0)
+            setting(colours(i, 2)) = colours(i, 0).Text
         Next
         UserSettings.Save()
+        loadValues()
         Functions.invalidateControls()
+    End Sub
+
+    ' "You can also click the boxes for even more colors": a swatch opens the colour picker for its box.
+    Private Sub swatch_Click(sender As Object, e As EventArgs)
+        For i As Integer = 0 To colours.GetUpperBound(0)
+            If colours(i, 1) Is sender Then
+                Using cd As New ColorDialog With {.Color = sender.BackColor, .FullOpen = True}
+                    If cd.ShowDialog() = DialogResult.OK Then colours(i, 0).Text = ColorTranslator.ToHtml(cd.Color) : sender.BackColor = cd.Color
+                End Using
+            End If
+        Next
     End Sub
 
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
@@ -208,25 +291,34 @@ Partial Public Class Settings
         loadValues()
     End Sub
 
-    Private Sub saveValue(sender As Object, e As EventArgs) Handles RadioButton13.CheckedChanged, RadioButton14.CheckedChanged, RadioButton15.CheckedChanged, RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged, RadioButton4.CheckedChanged, RadioButton41.CheckedChanged, RadioButton44.CheckedChanged, RadioButton42.CheckedChanged, RadioButton43.CheckedChanged, CheckBox2.CheckedChanged, NumericUpDown1.MouseUp
-        If loadingValues Then Exit Sub
-        If TypeOf sender Is RadioButton AndAlso Not sender.Checked Then Exit Sub
-        Select Case sender.Name
-            Case "RadioButton13" : UserSettings.closeMode = "askMe"
-            Case "RadioButton14" : UserSettings.closeMode = "alwaysDiscard"
-            Case "RadioButton15" : UserSettings.closeMode = "alwaysSave"
-            Case "RadioButton1" : UserSettings.checkForUpdatesOnStart = "never"
-            Case "RadioButton2" : UserSettings.checkForUpdatesOnStart = "startup"
-            Case "RadioButton3" : UserSettings.checkForUpdatesOnStart = "week"
-            Case "RadioButton4" : UserSettings.checkForUpdatesOnStart = "month"
-            Case "RadioButton41" : UserSettings.language = "en-US" : Label104.Visible = True
-            Case "RadioButton44" : UserSettings.language = "es-ES" : Label104.Visible = True
-            Case "RadioButton42" : UserSettings.translator = "Google"
-            Case "RadioButton43" : UserSettings.translator = "Bing"
-            Case "CheckBox2" : UserSettings.autoDlUpd = CheckBox2.Checked
-            Case "NumericUpDown1" : UserSettings.maxTabsNum = CInt(NumericUpDown1.Value)
-        End Select
-        UserSettings.Save()
+    ' Set Custom Font: the font and size pages are drawn with when the custom font is on.
+    Private Sub ExButton1_Click(sender As Object, e As EventArgs) Handles ExButton1.Click
+        Using fd As New FontDialog With {.Font = New Font(UserSettings.customFont, Math.Max(1, CSng(Val(UserSettings.customFontSize))))}
+            If fd.ShowDialog() <> DialogResult.OK Then Exit Sub
+            UserSettings.customFont = fd.Font.Name
+            UserSettings.customFontSize = CInt(fd.Font.Size).ToString()
+            UserSettings.Save()
+        End Using
+    End Sub
+
+    ' Browse...: the picture of the picture theme.
+    Private Sub ExButton25_Click(sender As Object, e As EventArgs) Handles ExButton25.Click
+        Using fd As New OpenFileDialog With {.Filter = "Images|*.png;*.jpg;*.jpeg;*.bmp;*.gif"}
+            If fd.ShowDialog() <> DialogResult.OK Then Exit Sub
+            UserSettings.picloc = fd.FileName
+            UserSettings.Save()
+            loadValues()
+        End Using
+    End Sub
+
+    ' User agent: Use Custom keeps the text; Restart applies it.
+    Private Sub ExButton15_Click(sender As Object, e As EventArgs) Handles ExButton15.Click
+        My.Settings.UA = TextBox16.Text
+        My.Settings.Save()
+    End Sub
+
+    Private Sub ExButton17_Click(sender As Object, e As EventArgs) Handles ExButton17.Click
+        Functions.restartTWBP(MainApplication)
     End Sub
 
     ' "Clear All" ticks or clears every kind of data.
@@ -253,18 +345,15 @@ Partial Public Class Settings
         MainApplication.notifyUser("The selected browsing data has been cleared.", ToolTipIcon.Info)
     End Sub
 
+    ' Check for updates: the result comes as a notification; the update service records the check.
     Private Sub ExButton16_Click(sender As Object, e As EventArgs) Handles ExButton16.Click
         PictureBox13.Visible = True
-        Label96.Text = "Checking for updates..."
+        Label97.Text = "Checking for updates..."
         UpdateService.checkForUpdates(True, MainApplication)
-        UserSettings.lastUpdCheck = Date.Now.ToString
-        UserSettings.Save()
-        Label97.Text = UserSettings.lastUpdCheck
-        Label96.Text = "Not started updating"
         PictureBox13.Visible = False
     End Sub
 
-    Private Sub actionButton_Click(sender As Object, e As EventArgs) Handles ExButton28.Click, ExButton29.Click, ExButton30.Click, ExButton31.Click, ExButton32.Click, ExButton33.Click, ExButton35.Click, ExButton36.Click, ExButton37.Click, ExButton38.Click, ExButton40.Click, ExButton41.Click, ExButton43.Click, ExButton44.Click, ExButton47.Click
+    Private Sub actionButton_Click(sender As Object, e As EventArgs) Handles ExButton28.Click, ExButton29.Click, ExButton30.Click, ExButton31.Click, ExButton32.Click, ExButton33.Click, ExButton35.Click, ExButton36.Click, ExButton37.Click, ExButton38.Click, ExButton40.Click, ExButton41.Click, ExButton43.Click, ExButton44.Click, ExButton47.Click, ExButton52.Click
         Try
             Select Case sender.Name
                 Case "ExButton28" : Functions.toggleFullScreen()
@@ -278,7 +367,7 @@ Partial Public Class Settings
                 Case "ExButton37" : Process.Start("control", "inetcpl.cpl,,3")
                 Case "ExButton38" : Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.Favorites))
                 Case "ExButton40" : MainApplication.ClearRecent()
-                Case "ExButton41" : globalReset()
+                Case "ExButton41", "ExButton52" : globalReset()
                 Case "ExButton43" : MainApplication.TabContainer.AddTab("chrome://plugins", True, MainApplication.TabContainer.TabCount)
                 Case "ExButton44" : About.Show()
                 Case "ExButton47" : MainApplication.openPopupBlocking()

@@ -50,6 +50,7 @@ Partial Public Class TabBar
         Dim t As New Tab With {.Pinned = pin}
         Dim page As Control
         Dim pageType As Type = findPageType(url)
+        If pageType Is Nothing AndAlso UserSettings.maxTabs AndAlso TabCount >= UserSettings.maxTabsNum Then MainApplication.openTabLimit() : Exit Sub
         If pageType IsNot Nothing Then
             page = CType(Activator.CreateInstance(pageType), Control)
             t.TpName = pageType.Name

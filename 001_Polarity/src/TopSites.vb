@@ -63,7 +63,9 @@ Public Class TopSites
     Private Sub savePic()
         If pendingSlot < 0 OrElse thePic Is Nothing Then Exit Sub
         IO.File.Delete(GLOBAL_CONF_FOLDER & "\" & pendingSlot & ".jpg")
-        thePic.Save(GLOBAL_CONF_FOLDER & "\" & pendingSlot & ".png", Imaging.ImageFormat.Png)
+        Using f As IO.Stream = IO.File.Create(GLOBAL_CONF_FOLDER & "\" & pendingSlot & ".png")
+            thePic.Save(f, Imaging.ImageFormat.Png)
+        End Using
         pendingSlot = -1
         My.Forms.MainApplication.resaveNewTabPage()
     End Sub

@@ -29,6 +29,8 @@ Namespace CefSharp
         Function GetZoomLevelAsync() As Task(Of Double)
         Sub SetZoomLevel(zoomLevel As Double)
         Sub ShowDevTools()
+        Sub Find(identifier As Integer, searchText As String, forward As Boolean, matchCase As Boolean, findNext As Boolean)
+        Sub StopFinding(clearSelection As Boolean)
     End Interface
 
     Public Interface IFrame

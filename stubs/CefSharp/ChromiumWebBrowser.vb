@@ -47,7 +47,7 @@ Namespace CefSharp.WinForms
         Private navigation As Integer
         Private pendingAddress As String
         Private ReadOnly page As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical,
-            .Dock = DockStyle.Fill, .BackColor = Color.White, .BorderStyle = BorderStyle.None}
+            .Dock = DockStyle.Fill, .BackColor = Color.White, .BorderStyle = BorderStyle.None, .HideSelection = False}
         Private ReadOnly baseFontSize As Single
         Private ReadOnly core As BrowserCore
 
@@ -100,6 +100,7 @@ Namespace CefSharp.WinForms
 
         Public Sub Load(url As String)
             pendingAddress = Nothing
+            If url IsNot Nothing AndAlso url.StartsWith("javascript:", StringComparison.OrdinalIgnoreCase) Then ExecutedScripts.Add(Uri.UnescapeDataString(url.Substring(11))) : Return ' runs on the page shown
             If Navigate(url) AndAlso (historyIndex < 0 OrElse history(historyIndex) <> _address) Then
                 If historyIndex < history.Count - 1 Then history.RemoveRange(historyIndex + 1, history.Count - historyIndex - 1)
                 history.Add(_address)
@@ -175,6 +176,7 @@ Namespace CefSharp.WinForms
         Friend Sub SetZoom(level As Double)
             _ZoomLevel = level
             page.Font = New Font(page.Font.FontFamily, CSng(Math.Max(1, baseFontSize * Math.Pow(1.2, level))))
+            PerformLayout() ' Mono gives a text box its one-line height on a new font: dock it again
         End Sub
 
         Friend Sub Cut()
@@ -185,6 +187,27 @@ Namespace CefSharp.WinForms
         End Sub
         Friend Sub Paste()
             page.Paste()
+        End Sub
+
+        ''' <summary>Find in page: selects the match of text after (forward) or before the current selection,
+        ''' wrapping round; findNext moves on from the current match, a new search may keep it.</summary>
+        Friend Sub FindText(text As String, forward As Boolean, matchCase As Boolean, findNext As Boolean)
+            Dim hits As New List(Of Integer), cmp = If(matchCase, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
+            Dim i = If(text = "", -1, page.Text.IndexOf(text, cmp))
+            While i >= 0
+                hits.Add(i)
+                i = page.Text.IndexOf(text, i + 1, cmp)
+            End While
+            If hits.Count = 0 Then page.Select(page.SelectionStart, 0) : Return
+            Dim at = page.SelectionStart
+            Dim k = If(forward, hits.FindIndex(Function(h) h > at OrElse (h = at AndAlso Not findNext)), hits.FindLastIndex(Function(h) h < at))
+            If k < 0 Then k = If(forward, 0, hits.Count - 1)
+            page.Select(hits(k), text.Length)
+            page.ScrollToCaret()
+        End Sub
+
+        Friend Sub StopFind(clearSelection As Boolean)
+            If clearSelection Then page.Select(page.SelectionStart, 0)
         End Sub
 
         Private Sub SetLoading(value As Boolean)
@@ -357,6 +380,12 @@ Namespace CefSharp.WinForms
             End Sub
             ''' <summary>There are no developer tools without the engine.</summary>
             Public Sub ShowDevTools() Implements IBrowserHost.ShowDevTools
+            End Sub
+            Public Sub Find(identifier As Integer, searchText As String, forward As Boolean, matchCase As Boolean, findNext As Boolean) Implements IBrowserHost.Find
+                owner.FindText(searchText, forward, matchCase, findNext)
+            End Sub
+            Public Sub StopFinding(clearSelection As Boolean) Implements IBrowserHost.StopFinding
+                owner.StopFind(clearSelection)
             End Sub
 
             Public Sub ExecuteJavaScriptAsync(code As String, Optional scriptUrl As String = "about:blank", Optional startLine As Integer = 1) Implements IFrame.ExecuteJavaScriptAsync

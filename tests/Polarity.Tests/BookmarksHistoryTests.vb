@@ -49,9 +49,12 @@ Public Class BookmarksHistoryTests
         main.TabContainer.AddTab(address, True, main.TabContainer.TabCount)
         Dim p = CType(main.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication)
         p.Navigate(address)
-        GetType(UserControl).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p, {EventArgs.Empty})
+        Raise(p, "OnLoad")
         Return p
     End Function
+    Private Shared Sub Raise(c As Control, method As String)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    End Sub
     Private Shared Function Bar(p As BrowserApplication) As List(Of String)
         Dim r As New List(Of String)
         For Each c As Control In p.favoritesBar.Controls
@@ -70,15 +73,18 @@ Public Class BookmarksHistoryTests
         main.BookmarkItem(New MenuItem() With {.Tag = main.TabContainer.getSelectedTab}, EventArgs.Empty)
         Dim b = OpenPage(Url("b.html"))
         b.addBookmark(False)
-        Assert.AreEqual("|Page A|Page B|", Ini("favorites.ini"))
-        Assert.AreEqual("|" & Url("a.html") & "|" & Url("b.html") & "|", Ini("favURLs.ini"))
-        Assert.AreEqual({"FavoritesBarItem:Page A", "FavoritesBarItem:Page B"}, Bar(a))
-        Assert.AreEqual(Bar(a), Bar(b))
+        Dim h = b.Handle
+        Call New FavAPI(b).add("Page C", "http://c.example/")
+        Assert.AreEqual("|Page A|Page B|Page C|", Ini("favorites.ini"))
+        Assert.AreEqual("|" & Url("a.html") & "|" & Url("b.html") & "|http://c.example/|", Ini("favURLs.ini"))
+        Dim all = {"FavoritesBarItem:Page A", "FavoritesBarItem:Page B", "FavoritesBarItem:Page C"}
+        Assert.AreEqual(all, Bar(a))
+        Assert.AreEqual(all, Bar(b))
         Assert.AreEqual("Page B", main.favsMenu.Items(1).Text)
         main.Dispose()
         main = Polarity.My.MyProject.Forms.MainApplication
-        Assert.AreEqual({"FavoritesBarItem:Page A", "FavoritesBarItem:Page B"}, Bar(OpenPage(Url("a.html"))))
-        Assert.AreEqual(2, main.favsMenu.Items.Count)
+        Assert.AreEqual(all, Bar(OpenPage(Url("a.html"))))
+        Assert.AreEqual(3, main.favsMenu.Items.Count)
     End Sub
 
     ' A folder entry is the address of a directory with its own two files; an empty entry is
@@ -133,6 +139,19 @@ Public Class BookmarksHistoryTests
     End Sub
 
     <Test>
+    Public Sub MenuPanelOpensTheBookmarksPageWhichOpensTheChosenOne()
+        WriteFavs(dir, "|" & Url("a.html") & "|" & Url("b.html") & "|", "|A|B|")
+        OpenPage(Url("a.html"))
+        Raise(main._0_MainMenu1.Button13, "OnClick")
+        Dim page = CType(main.TabContainer.getSelectedTab.AssociatedInstance, Bookmarks)
+        Raise(page, "OnLoad")
+        Assert.AreEqual({"A", "B"}, page.ListBox1.Items.Cast(Of String).ToArray)
+        page.ListBox1.SelectedIndex = 1
+        Raise(page.ExButton1, "OnClick")
+        Assert.AreEqual(Url("b.html"), CType(main.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.Address)
+    End Sub
+
+    <Test>
     Public Sub OmnibarSuggestsFromHistoryBookmarksAndAliases()
         File.WriteAllText(Path.Combine(dir, "history.ini"), "|http://hist.example/|")
         File.WriteAllText(Path.Combine(dir, "history_names.ini"), "|Hist|")
@@ -163,7 +182,7 @@ Public Class BookmarksHistoryTests
         Assert.AreEqual(names.Count, page.FlowLayoutPanel1.Controls.OfType(Of MostRecentItem).Count)
         page.openEntry(CStr(page.ListView1.Items(names.Count - 1).Tag))
         Assert.AreEqual(Url("a.html"), CType(main.TabContainer.TabCollection(2).AssociatedInstance, BrowserApplication).getGWBHook.Address)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.ExButton1, {EventArgs.Empty})
+        Raise(page.ExButton1, "OnClick")
         Assert.AreEqual(1, page.ListView1.Items.Count)
         Assert.AreEqual("|https://browser-home.example/|", Ini("history.ini"))
     End Sub
@@ -180,7 +199,7 @@ Public Class BookmarksHistoryTests
         PLHistory.HistoryCollection.Clear()
         PLHistory.LoadItemsFromHistory()
         Assert.AreEqual("1/2/2026, 3:04 PM", PLHistory.HistoryCollection("XY").Time)
-        PLHistory.DeleteHistory()
+        Call New HistAPI(Nothing).clear()
         Assert.AreEqual({"Polarity - Home"}, PLHistory.HistoryCollection.Keys.ToArray)
         Assert.AreEqual("|Polarity|", Ini("history_names.ini"))
         StringAssert.IsMatch("^\d\d/\d\d/\d{4}, \d{1,2}:\d\d [AP]M$", PLHistory.ReturnTimeString())

@@ -23,6 +23,24 @@ Public Class SettingsPageTests
         Directory.Delete(folder, True)
         UserSettings.closeMode = "askMe" : UserSettings.maxTabsNum = 10
         UserSettings.srchEngine = "eco" : UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabs = False
+        UserSettings.checkForUpdatesOnStart = "startup" : UserSettings.proxyString = "none" : UserSettings.parallelSessions = False
+        UserSettings.picOp = "1.0" : UserSettings.allowAPI = "ask" : UserSettings.useManager = True : UserSettings.tabSleeperMin = 5 : Functions.setDefaultTheme()
+    End Sub
+
+    ' Calls a control's protected On<event> as a user's action would.
+    Private Sub raise(c As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ' Answers the next message box the page shows, as its OK button would.
+    Private Sub answerMessageBox()
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBox" Then t.Stop() : f.Close() : Exit For
+                               Next
+                           End Sub
+        t.Start()
     End Sub
 
     <Test>
@@ -47,6 +65,50 @@ Public Class SettingsPageTests
     End Sub
 
     <Test>
+    Public Sub UpdateFrequencyIsOneTheStartCheckKnows()
+        page.RadioButton3.Checked = True
+        UserSettings.checkForUpdatesOnStart = "never"
+        UserSettings.Load()
+        Assert.AreEqual("weekly", UserSettings.checkForUpdatesOnStart, "Load keeps only never/startup/weekly/monthly")
+        page.loadValues()
+        Assert.IsTrue(page.RadioButton3.Checked)
+    End Sub
+
+    <Test>
+    Public Sub ThemeColoursApplyOnlyWhenEveryOneIsAColour()
+        page.TextBox1.Text = "#123456" : page.TextBox18.Text = "no colour"
+        answerMessageBox()
+        raise(page.Button15, "OnClick", EventArgs.Empty)
+        Assert.AreEqual("#FFFFFF", UserSettings.windowHex1, "a bad colour keeps every colour")
+        page.TextBox18.Text = "#000000"
+        raise(page.Button15, "OnClick", EventArgs.Empty)
+        Assert.AreEqual(Color.FromArgb(&H12, &H34, &H56).ToArgb(), page.Panel19.BackColor.ToArgb(), "the swatch shows it")
+        UserSettings.windowHex1 = "" : UserSettings.Load()
+        Assert.AreEqual("#123456", UserSettings.windowHex1)
+        raise(page.Button16, "OnClick", EventArgs.Empty)
+        Assert.AreEqual("#FFFFFF", page.TextBox1.Text, "Default Colors")
+    End Sub
+
+    <Test>
+    Public Sub AdvancedValuesOfEveryKindAreShownAndSaved()
+        UserSettings.picOp = "0.5" : UserSettings.allowAPI = "never" : UserSettings.tabSleeperMin = 99
+        page.loadValues()
+        Assert.AreEqual("50%", page.ComboBox1.Text)
+        Assert.IsTrue(page.RadioButton38.Checked)
+        Assert.AreEqual(60, page.StyledNumericUpDown1.Value, "kept in the control's range")
+        page.ComboBox1.SelectedItem = "80%"
+        page.ToggleSwitch13.Checked = True
+        page.StyledNumericUpDown1.Value = 12
+        page.ToggleSwitch12.Checked = True
+        page.txtIP.Text = "proxy.local" : page.txtPort.Text = "3128"
+        raise(page.ExButton45, "OnClick", EventArgs.Empty)
+        UserSettings.Load()
+        Assert.AreEqual({"0.8", "True", "12", "proxy.local:3128"}, {UserSettings.picOp, UserSettings.parallelSessions.ToString(), UserSettings.tabSleeperMin.ToString(), UserSettings.proxyString})
+        page.ToggleSwitch12.Checked = False
+        Assert.AreEqual("none", UserSettings.proxyString, "proxy switched off")
+    End Sub
+
+    <Test>
     Public Sub TabLimitIsKeptInRangeAndSaved()
         UserSettings.maxTabsNum = 500
         page.loadValues()
@@ -54,6 +116,23 @@ Public Class SettingsPageTests
         page.NumericUpDown1.Value = 7
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(page.NumericUpDown1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Assert.AreEqual(7, UserSettings.maxTabsNum)
+    End Sub
+
+    <Test>
+    Public Sub TabLimitOpensTheSettingsInsteadOfAnotherPage()
+        UserSettings.maxTabs = True : UserSettings.maxTabsNum = 2 : UserSettings.useManager = False
+        File.WriteAllText(Path.Combine(folder, "a.html"), "<html><title>A</title>a</html>")
+        Dim main As New MainApplication()
+        Try
+            For i As Integer = 1 To 3
+                main.TabContainer.AddTab(New Uri(Path.Combine(folder, "a.html")).AbsoluteUri, True, main.TabContainer.TabCount)
+            Next
+            Assert.AreEqual(3, main.TabContainer.TabCount, "two pages, then the settings")
+            Dim s As Settings = main.TabContainer.getSelectedTab.AssociatedInstance
+            Assert.AreNotEqual(s.PanelEx7.BackColor, s.PanelEx9.BackColor, "opened at the tab limit's entry")
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
     <Test>
@@ -66,7 +145,6 @@ Public Class SettingsPageTests
 
     <Test>
     Public Sub SearchEngineTogglesAndHomePageAreSavedAndUsed()
-        page.CreateControl()
         page.RadioButton8.Checked = True
         Assert.AreEqual("ddg", UserSettings.srchEngine)
         StringAssert.StartsWith("https://duckduckgo.com/", Functions.returnSearchStr("polar bears"), "the omnibar searches with the new engine")
@@ -74,6 +152,9 @@ Public Class SettingsPageTests
         Assert.AreEqual(page.ToggleSwitch9.Checked, UserSettings.maxTabs)
         page.setHomePage(" https://example.org/ ")
         Assert.AreEqual("https://example.org/", page.Label46.Text)
+        answerMessageBox()
+        page.setHomePage("  ")
+        Assert.AreEqual("https://example.org/", UserSettings.homePage, "an empty home page is refused")
         UserSettings.srchEngine = "eco" : UserSettings.homePage = ""
         UserSettings.Load()
         Assert.AreEqual("ddg", UserSettings.srchEngine)

@@ -1,0 +1,281 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Net
+Imports System.Threading
+
+' Issue 6: each test starts the main window through MainApplication_Load (the default instance, as
+' CloseWind and the modules reach it) on a temporary config folder. isDeletingCache stays set, so
+' FormClosed does not end the test runner.
+<TestFixture>
+Public Class SessionTests
+    Private main As MainApplication
+    Private dir, oldFolder, asked As String
+
+    <SetUp>
+    Public Sub NewFolder()
+        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(dir)
+        For Each n In {"a", "b", "c"}
+            File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>" & n & "</title></html>")
+        Next
+        oldFolder = Constants.GLOBAL_CONF_FOLDER
+        Constants.GLOBAL_CONF_FOLDER = dir
+        MainApplication.isDeletingCache = True
+        MainApplication.canclose = False
+        Prefs()
+    End Sub
+
+    <TearDown>
+    Public Sub Done()
+        Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
+        Global.Polarity.My.MyProject.Forms.DevConsole.Hide()
+        Global.Polarity.My.Settings.safeMode = False
+        MainApplication.originalSafeMode = False
+        MainApplication.isDeletingCache = False
+        MainApplication.CLISite = Nothing
+        UserSettings.useManager = True
+        UserSettings.debugMode = False
+        Constants.GLOBAL_CONF_FOLDER = oldFolder
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Function Url(n As String) As String
+        Return New Uri(Path.Combine(dir, n & ".html")).AbsoluteUri
+    End Function
+
+    ' preferences.ini: what every start here needs, then the given lines (a later line wins).
+    Private Sub Prefs(ParamArray lines As String())
+        File.WriteAllLines(Path.Combine(dir, "preferences.ini"), {"useManager=False", "hasChangedSearch=True", "checkForUpdatesOnStart=never", "lastUpdCheck=1/1/2026", "debugMode=False", "homePage=" & Url("a"), "closeMode=alwaysSave"}.Concat(lines))
+    End Sub
+    Private Function Saved() As String
+        Return File.ReadAllText(Path.Combine(dir, "savedTabs.ini"))
+    End Function
+
+    Private Function Start(Optional cli As String = Nothing) As MainApplication
+        Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
+        MainApplication.messagePanels = Nothing
+        MainApplication.CLISite = cli
+        main = Global.Polarity.My.MyProject.Forms.MainApplication
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+    Private Sub CloseMain()
+        main.Close()
+        Assert.IsTrue(Pump(Function() main.IsDisposed), "window closed")
+    End Sub
+
+    Private Function Addresses() As String()
+        Return main.TabContainer.TabCollection.Select(Function(t) CType(t.AssociatedInstance, BrowserApplication).getGWBHook.Address).ToArray()
+    End Function
+    Private Function Notices() As String()
+        Return If(MainApplication.messagePanels, {}).Where(Function(p) p IsNot Nothing AndAlso Not p.IsDisposed).Select(Function(p) p.Label1.Text).ToArray()
+    End Function
+    Private Shared Function Pump(done As Func(Of Boolean)) As Boolean
+        Dim t = Stopwatch.StartNew()
+        While Not done() AndAlso t.Elapsed.TotalSeconds < 20
+            Application.DoEvents() : Thread.Sleep(5)
+        End While
+        Return done()
+    End Function
+    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
+    End Function
+
+    ' Clicks the button so labelled in the next modal dialog, from inside its loop; its title goes to asked.
+    Private Sub Answer(button As String)
+        asked = Nothing
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing Then Return
+                               t.Dispose()
+                               asked = f.Text
+                               All(f).OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ' A pipe command sent as TrayApp sends it; sent again while an earlier window's listener takes it.
+    Private Sub Command(cmd As String)
+        Dim t = Stopwatch.StartNew()
+        While Not main.IsDisposed AndAlso t.Elapsed.TotalSeconds < 20
+            Try
+                Call New TrayApp.PipeSender().Send(cmd, "Polarity2", 1000)
+            Catch ex As TimeoutException
+            End Try
+            Dim w = Stopwatch.StartNew()
+            While Not main.IsDisposed AndAlso w.Elapsed.TotalSeconds < 3
+                Application.DoEvents() : Thread.Sleep(5)
+            End While
+        End While
+        Assert.IsTrue(main.IsDisposed, cmd)
+    End Sub
+
+    <Test>
+    Public Sub AlwaysSaveBringsBackTheTabsWithPinnedAndViewSourceAndTheSelection()
+        Start()
+        main.TabContainer.AddTab("pinned:" & Url("b"), False, 1)
+        main.TabContainer.AddTab("view-source:" & Url("c"), False, 2)
+        main.TabContainer.SelectTab(2)
+        CloseMain()
+        Assert.AreEqual("|" & Url("a") & "|pinned:" & Url("b") & "|view-source:" & Url("c") & "|", Saved())
+
+        Start()
+        Assert.AreEqual({Url("a"), Url("b"), "view-source:" & Url("c")}, Addresses())
+        Assert.IsTrue(main.TabContainer.TabCollection(1).IsPinned)
+        Assert.AreEqual(2, main.TabContainer.getSelectedIndex)
+    End Sub
+
+    <Test>
+    Public Sub AlwaysDiscardOpensTheCommandLineAddressOrTheHomePageAndKeepsOnlyPinnedTabs()
+        Prefs("closeMode=alwaysDiscard")
+        File.WriteAllText(Path.Combine(dir, "savedTabs.ini"), "|" & Url("b") & "|")
+        Start(Url("c"))
+        Assert.AreEqual({Url("c")}, Addresses())
+        main.TabContainer.AddTab("pinned:" & Url("b"), False, 1)
+        CloseMain()
+        Assert.AreEqual("|pinned:" & Url("b") & "|", Saved())
+        Start()
+        Assert.AreEqual({Url("a")}, Addresses())
+    End Sub
+
+    <Test>
+    Public Sub AskMeSavesOrDiscardsAsChosenAndKeepsAsking()
+        Prefs("closeMode=askMe")
+        Start()
+        main.TabContainer.AddTab(Url("b"), True, 1)
+        Answer("Save and close")
+        CloseMain()
+        Assert.AreEqual("Close Polarity", asked)
+        Assert.AreEqual("|" & Url("a") & "|" & Url("b") & "|", Saved())
+        Assert.AreEqual("askMe", UserSettings.closeMode)
+
+        MainApplication.canclose = False
+        Start()
+        Assert.AreEqual({Url("a"), Url("b")}, Addresses())
+        Assert.AreEqual(1, main.TabContainer.getSelectedIndex)
+        Answer("Close")
+        CloseMain()
+        Assert.AreEqual("|", Saved())
+        StringAssert.Contains("closeMode=askMe", File.ReadAllText(Path.Combine(dir, "preferences.ini")))
+    End Sub
+
+    <Test>
+    Public Sub SavedTabsWithoutEntriesOpenTheHomePageAndAnUnreadableFileTellsSo()
+        For Each content In {vbCrLf, "|", " | ||"}
+            File.WriteAllText(Path.Combine(dir, "savedTabs.ini"), content)
+            Start()
+            Assert.AreEqual({Url("a")}, Addresses(), content)
+            Assert.IsEmpty(Notices(), content)
+        Next
+        File.WriteAllText(Path.Combine(dir, "savedTabs.ini"), "")
+        Start()
+        Assert.AreEqual({Url("a")}, Addresses())
+        Assert.AreEqual({"The saved tab file was corrupted and Polarity was unable to recover the session. Please restart."}, Notices())
+        CloseMain()
+        Assert.AreEqual("|" & Url("a") & "|", Saved())
+    End Sub
+
+    <Test>
+    Public Sub SafeModeSkipsTheSettingsAndTheSessionAndSavesNothing()
+        Prefs("homePage=" & Url("b"), "savedTabPos=0")
+        File.WriteAllText(Path.Combine(dir, "savedTabs.ini"), "|" & Url("c") & "|")
+        Dim prefsBefore = File.ReadAllText(Path.Combine(dir, "preferences.ini"))
+        Global.Polarity.My.Settings.safeMode = True
+        Start()
+        StringAssert.StartsWith("Polarity is now browsing in safe mode.", Notices()(0))
+        Assert.IsFalse(Addresses().Contains(Url("b")) Or Addresses().Contains(Url("c")))
+        CloseMain()
+        Assert.AreEqual(prefsBefore, File.ReadAllText(Path.Combine(dir, "preferences.ini")))
+    End Sub
+
+    <Test>
+    Public Sub FirstStartShowsWelcomeAndSavesTheSettingsSoTheNextStartDoesNot()
+        File.Delete(Path.Combine(dir, "preferences.ini"))
+        UserSettings.useManager = False : UserSettings.checkForUpdatesOnStart = "never" : UserSettings.lastUpdCheck = "1/1/2026"
+        Answer("Get started")
+        Start()
+        Assert.AreEqual("Welcome", asked)
+        Assert.IsTrue(File.Exists(Path.Combine(dir, "preferences.ini")))
+        Assert.IsTrue(File.Exists(Path.Combine(dir, "new_tab.html")))
+        Answer("Get started")
+        Start()
+        Assert.IsNull(asked)
+    End Sub
+
+    <Test>
+    Public Sub NotificationsAlsoGoToTrayAppWhenUseManagerIsOn()
+        Dim tray As New TrayApp.MainForm()
+        tray.Show()
+        Prefs("useManager=True")
+        Start()
+        main.notifyUser("sent to the manager", ToolTipIcon.Info)
+        Assert.IsTrue(Pump(Function() All(tray).OfType(Of Label).Any(Function(l) l.Text = "sent to the manager")))
+        tray.Dispose()
+    End Sub
+
+    <Test>
+    Public Sub PipeCommandsForceCloseAndRestartSaveTheSessionAndClose()
+        Prefs("useManager=True")
+        Start()
+        main.TabContainer.AddTab(Url("b"), True, 1)
+        Command("polarity.forceClose()")
+        Assert.AreEqual("|" & Url("a") & "|" & Url("b") & "|", Saved())
+
+        ' Restart starts the program's executable again: here the test runner, which prints its help and ends.
+        MainApplication.canclose = False
+        Start()
+        main.TabContainer.RemoveTab(1)
+        Command("polarity.Restart()")
+        Assert.AreEqual("|" & Url("b") & "|", Saved())
+    End Sub
+
+    <Test>
+    Public Sub DebugModeShowsTheConsoleWithTheLoadMessagesAndAliasesAreLoaded()
+        Prefs("debugMode=True")
+        File.WriteAllText(Path.Combine(dir, "aliases.ini"), "g@https://www.google.com/|w@" & Url("c") & vbCrLf)
+        Start()
+        Dim console = Global.Polarity.My.MyProject.Forms.DevConsole
+        Assert.IsTrue(console.Visible)
+        StringAssert.Contains("looking at saved tabs dump first", console.RichTextBox1.Text)
+        StringAssert.Contains("reverting to home page", console.RichTextBox1.Text)
+        Assert.AreEqual(Url("c"), PLAliases.Aliases("w"))
+        Assert.AreEqual("https://www.google.com/", PLAliases.Aliases("g"))
+    End Sub
+
+    <Test>
+    Public Sub UpdateCheckTellsOfANewerVersionOnTheLocalServerAndOnlyLogsWhenThereIsNone()
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim site = "http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port & "/polarity/"
+        l.Stop()
+        Dim server As New HttpListener()
+        server.Prefixes.Add(site)
+        server.Start()
+        server.BeginGetContext(Sub(r)
+                                   Dim c = server.EndGetContext(r), b = Text.Encoding.UTF8.GetBytes("10.1.0" & vbLf & site & "setup.exe")
+                                   c.Response.OutputStream.Write(b, 0, b.Length)
+                                   c.Response.Close()
+                               End Sub, Nothing)
+        Dim oldServer = Global.Polarity.My.Settings.UpdateServer
+        Global.Polarity.My.Settings.UpdateServer = site
+        Try
+            Prefs("lastUpdCheck=never", "autoDlUpd=False", "debugMode=True")
+            Start()
+            Assert.IsTrue(Pump(Function() Notices().Length > 0))
+            Assert.AreEqual({"Polarity 10.1.0 is available. Download it from " & site & "setup.exe"}, Notices())
+            StringAssert.DoesNotContain("lastUpdCheck=never", File.ReadAllText(Path.Combine(dir, "preferences.ini")))
+
+            server.Close()
+            Prefs("lastUpdCheck=never", "debugMode=True")
+            Start()
+            Dim console = Global.Polarity.My.MyProject.Forms.DevConsole
+            Assert.IsTrue(Pump(Function() console.RichTextBox1.Text.Contains("update check failed")))
+            Assert.IsEmpty(Notices())
+        Finally
+            Global.Polarity.My.Settings.UpdateServer = oldServer
+            server.Close()
+        End Try
+    End Sub
+End Class
