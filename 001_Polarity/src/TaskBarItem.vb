@@ -176,7 +176,7 @@ Public Class TaskBarItem
         Try
             popup.Icon = Drawing.Icon.FromHandle(New Drawing.Bitmap(Me.Image).GetHicon)
             openWindowCollection.Add(popup)
-            Dim newWindowButton As New ToolStripMenuItem(popup.Text, New Drawing.ImageConverter().ConvertFrom(popup.Icon))
+            Dim newWindowButton As New ToolStripMenuItem(popup.Text, popup.Icon.ToBitmap())
             popup.associatedTaskBarItem = newWindowButton
             popup.associatedAppItem = Me
         Catch e As Exception

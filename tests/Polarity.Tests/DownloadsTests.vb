@@ -21,14 +21,7 @@ Public Class DownloadsTests
         server = New HttpListener()
         server.Prefixes.Add(site)
         server.Start()
-        Call New Thread(Sub()
-                            While server.IsListening
-                                Try
-                                    ThreadPool.QueueUserWorkItem(AddressOf Serve, server.GetContext())
-                                Catch
-                                End Try
-                            End While
-                        End Sub) With {.IsBackground = True}.Start()
+        server.BeginGetContext(AddressOf Serve, Nothing)
     End Sub
 
     <OneTimeTearDown>
@@ -36,9 +29,11 @@ Public Class DownloadsTests
         server.Close()
     End Sub
 
-    Private Sub Serve(o As Object)
-        Dim c = CType(o, HttpListenerContext), from = 0
+    Private Sub Serve(ar As IAsyncResult)
+        Dim c As HttpListenerContext, from = 0
         Try
+            c = server.EndGetContext(ar)
+            server.BeginGetContext(AddressOf Serve, Nothing)
             If Not c.Request.Url.AbsolutePath.EndsWith(".bin") Then c.Response.StatusCode = 404 : c.Response.Close() : Return
             lastRange = c.Request.Headers("Range")
             If lastRange IsNot Nothing Then
@@ -111,13 +106,15 @@ Public Class DownloadsTests
         asked = Nothing
         Dim t As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
                                If f Is Nothing Then Return
+                               Dim name = All(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                               Dim button = All(f).OfType(Of Button).FirstOrDefault(Function(b) b.CanSelect AndAlso b.Text = If(name Is Nothing, "Cancel", "Save"))
+                               If button Is Nothing Then Return
                                t.Dispose()
                                asked = f.Text
-                               Dim name = All(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
                                If name IsNot Nothing Then proposed = name.Text : name.Text = savePath
-                               All(f).OfType(Of Button).First(Function(b) b.Text = If(name Is Nothing, "Cancel", "Save")).PerformClick()
+                               button.PerformClick()
                            End Sub
         t.Start()
     End Sub

@@ -4,8 +4,9 @@ Imports System.Net
 Imports System.Threading
 
 ' Issue 6: each test starts the main window through MainApplication_Load (the default instance, as
-' CloseWind and the modules reach it) on a temporary config folder. isDeletingCache stays set, so
-' FormClosed does not end the test runner.
+' CloseWind and the modules reach it). Load puts the config folder beside the running program (here
+' the test runner), so it is made afresh there. isDeletingCache stays set, so FormClosed does not end
+' the test runner.
 <TestFixture>
 Public Class SessionTests
     Private main As MainApplication
@@ -13,7 +14,8 @@ Public Class SessionTests
 
     <SetUp>
     Public Sub NewFolder()
-        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        dir = Path.Combine(Application.StartupPath, "Polarity_Config")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
         For Each n In {"a", "b", "c"}
             File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>" & n & "</title></html>")

@@ -70,12 +70,16 @@ Public Class WindowsAppsTests
         Dim s As New ShellShortcut(Path.Combine(dir, "OnApps", name & ".lnk")) With {.Arguments = args, .Description = name}
         s.Save()
     End Sub
+    Private Shared Function MenuItem(app As TaskBarItem, name As String) As ToolStripMenuItem
+        Return CType(GetType(TaskBarItem).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), ToolStripMenuItem)
+    End Function
     Private Function Apps() As TaskBarItem()
         Return main.TaskBar.Controls.OfType(Of TaskBarItem).ToArray()
     End Function
 
     <Test>
     Public Sub ALinkAndATabOpenInANewWindowWithItsSideMenu()
+        ' theURL: the link the page's context menu would keep (nothing sets it yet)
         MainApplication.theURL = Url("b")
         main.openInNewWindow()
         Pump()
@@ -90,6 +94,8 @@ Public Class WindowsAppsTests
         w.WebControl.OpenPopup(Url("c"))
         Pump()
         Assert.AreEqual(Url("c"), w.WebControl.Address)
+        main.openTabNW(New MenuItem() With {.Tag = bar.TabCollection(0)}, EventArgs.Empty)
+        Assert.AreEqual(Url("a"), NewPopup().WebControl.Address)
     End Sub
 
     <Test>
@@ -105,10 +111,15 @@ Public Class WindowsAppsTests
         Assert.AreEqual("Web", w.Text)
         Assert.IsFalse(w.SideMenu.Visible)
         Assert.AreEqual({w}, web.openWindowCollection.ToArray())
+        Assert.AreSame(w.associatedTaskBarItem, CType(GetType(TaskBarItem).GetField("_MainMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(web), ContextMenuStrip).Items(2))
+        w.Close()
+        Assert.AreEqual(0, web.openWindowCollection.Count)
+        MenuItem(web, "_newTab").PerformClick()
+        Assert.AreEqual(Url("c"), Page(3).getGWBHook.Address)
         Raise(script, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
-        Assert.AreEqual("document.title='x'", Page(0).getGWBHook.ExecutedScripts.Last())
+        Assert.AreEqual("document.title='x'", Page(3).getGWBHook.ExecutedScripts.Last())
         Raise(script, "OnMouseEnter", EventArgs.Empty)
-        CType(GetType(TaskBarItem).GetField("_delete", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(script), ToolStripMenuItem).PerformClick()
+        MenuItem(script, "_delete").PerformClick()
         Pump()
         Assert.IsFalse(File.Exists(Path.Combine(dir, "OnApps", "Script.lnk")))
         Assert.AreEqual({"Web", "Add more apps through the Polarity Store."}, Apps().Select(Function(a) a.tempDesc).ToArray())
@@ -230,6 +241,7 @@ Public Class WindowsAppsTests
 
     <Test>
     Public Sub ThePopUpExceptionFormTakesThePageAddressAndLetsItsPopUpsThrough()
+        UserSettings.blockPopups = True
         Page(0).Navigate(site & "w.html")
         Pump()
         Assert.IsNull(Page(0).getGWBHook.OpenPopup(site & "p.html"))
