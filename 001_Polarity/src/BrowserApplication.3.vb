@@ -294,11 +294,11 @@ Partial Public Class BrowserApplication
         MainApplication.TabContainer.AddTab("polarity://bookmarks", True, MainApplication.TabContainer.TabCount)
     End Sub
 
-    'Rewrites the files of path (a bookmark folder, else the config folder) as "|a|b|", without
+    'Rewrites the files of path (a bookmark folder) and of the config folder as "|a|b|", without
     'empty entries, so that bookmark i sits at place i + 1 as the remove code expects; then the
     'favourites menu and every tab's bar are built again
     Public Sub reconstructData(Optional path As String = Nothing)
-        compactFavorites(If(String.IsNullOrEmpty(path), MainApplication.globalConfigFolder, path))
+        If Not String.IsNullOrEmpty(path) AndAlso Directory.Exists(path) Then compactFavorites(path)
         MainApplication.needToUpdateFav = True
         Dim bars As New List(Of BrowserApplication) From {Me}
         For Each t As Tab In MainApplication.TabContainer.TabCollection
@@ -314,7 +314,8 @@ Partial Public Class BrowserApplication
         Dim urls As String() = readFavLine(folder & "\favURLs.ini"), names As String() = readFavLine(folder & "\favorites.ini")
         Dim u As String = "|", t As String = "|"
         For i As Integer = 0 To urls.Length - 1
-            If urls(i).Trim <> "" Then
+            'A folder whose directory was deleted with its last bookmark is dropped too
+            If urls(i).Trim <> "" AndAlso (urls(i).Contains("://") OrElse Not IO.Path.IsPathRooted(urls(i)) OrElse Directory.Exists(urls(i)) OrElse File.Exists(urls(i))) Then
                 u &= urls(i) & "|"
                 t &= If(i < names.Length AndAlso names(i).Trim <> "", names(i), urls(i)) & "|"
             End If
@@ -330,6 +331,7 @@ Partial Public Class BrowserApplication
     End Function
 
     Public Sub refreshFavoritesBar()
+        compactFavorites(MainApplication.globalConfigFolder)
         rebuildFavoritesMenu()
     End Sub
 

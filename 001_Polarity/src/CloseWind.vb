@@ -35,9 +35,12 @@ Public Class CloseWind
         End If
         MainApplication.canclose = True
         If Modal Then
-            ' Called from inside FormClosing: the window closes once that handler has returned.
+            ' Called from inside FormClosing: the window closes once that handler has returned (a close
+            ' run while this dialog's own loop still turns would skip FormClosing and save nothing).
             Close()
-            main.BeginInvoke(New Action(AddressOf main.Close))
+            Dim closeMain As Action = Nothing
+            closeMain = Sub() If Visible Then main.BeginInvoke(closeMain) Else main.Close()
+            main.BeginInvoke(closeMain)
         Else
             main.Close()
         End If

@@ -7,7 +7,7 @@ Imports System.Reflection
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class BookmarksHistoryTests
     Private main As MainApplication
-    Private dir, oldFolder As String
+    Private dir, oldFolder, oldHome As String
 
     <SetUp>
     Public Sub OpenWindow()
@@ -17,6 +17,7 @@ Public Class BookmarksHistoryTests
             File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>Page " & n.ToUpper & "</title>" & n & "</html>")
         Next
         oldFolder = Constants.GLOBAL_CONF_FOLDER
+        oldHome = UserSettings.homePage
         Constants.GLOBAL_CONF_FOLDER = dir
         UserSettings.useManager = False
         UserSettings.privateMode = False
@@ -31,6 +32,7 @@ Public Class BookmarksHistoryTests
         Constants.GLOBAL_CONF_FOLDER = oldFolder
         UserSettings.useManager = True
         UserSettings.privateMode = False
+        UserSettings.homePage = oldHome
         Directory.Delete(dir, True)
     End Sub
 
@@ -104,6 +106,12 @@ Public Class BookmarksHistoryTests
         Menu(p.favoritesBar.Controls(2), "mnuRemove")
         Assert.AreEqual("|" & Url("a.html") & "|" & work & "|", Ini("favURLs.ini"))
         Assert.AreEqual({"FavoritesBarItem:A", "FolderBarItem:Work"}, Bar(p))
+        Dim h = p.favoritesBar.Handle
+        Menu(CType(main.favsMenu.Items(1), FolderToolStripItem).DropDownItems(0), "mnuRemove")
+        Application.DoEvents()
+        Assert.IsFalse(Directory.Exists(work))
+        Assert.AreEqual("|A|", Ini("favorites.ini"))
+        Assert.AreEqual({"FavoritesBarItem:A"}, Bar(p))
     End Sub
 
     <Test>

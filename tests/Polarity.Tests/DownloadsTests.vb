@@ -6,12 +6,14 @@ Imports System.Reflection
 Imports System.Threading
 
 ' Issue 10: downloads from a server on 127.0.0.1 (x.bin: a file of 300000 bytes, answering ranges with 206;
-' slow/x.bin: the same, sent slowly; anything else: 404) into the main window's downloads bar.
+' slow/x.bin: the same, its second half held back until a test opens the gate; anything else: 404) into the
+' main window's downloads bar.
 <TestFixture>
 Public Class DownloadsTests
     Private Shared ReadOnly data As Byte() = Enumerable.Range(0, 300000).Select(Function(i) CByte(i * 7 Mod 251)).ToArray()
+    Private ReadOnly gate As New ManualResetEvent(False)
     Private server As HttpListener
-    Private site, dir, oldFolder, lastRange, asked, proposed As String
+    Private site, dir, oldFolder, oldCwd, lastRange, asked, proposed As String
     Private main As MainApplication
 
     <OneTimeSetUp>
@@ -44,7 +46,7 @@ Public Class DownloadsTests
             c.Response.ContentLength64 = data.Length - from
             For i = from To data.Length - 1 Step 4096
                 c.Response.OutputStream.Write(data, i, Math.Min(4096, data.Length - i))
-                If c.Request.Url.AbsolutePath.StartsWith("/slow/") Then Thread.Sleep(40)
+                If c.Request.Url.AbsolutePath.StartsWith("/slow/") AndAlso i >= data.Length \ 2 Then gate.WaitOne(30000)
             Next
             c.Response.Close()
         Catch
@@ -56,21 +58,27 @@ Public Class DownloadsTests
         dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(dir)
         File.WriteAllText(Path.Combine(dir, "a.html"), "<html><title>A</title>a</html>")
+        ' A file dialog opens in the current folder; one without images spares Mono's thumbnail thread.
+        oldCwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = dir
         oldFolder = Constants.GLOBAL_CONF_FOLDER
         Constants.GLOBAL_CONF_FOLDER = dir
         UserSettings.useManager = False
         UserSettings.privateMode = False
         main = New MainApplication()
         main.Handle.ToInt32()
+        gate.Reset()
     End Sub
 
     <TearDown>
     Public Sub CloseWindow()
+        gate.Set()
         For Each d In Bar()
             If d.isRunning Then Click(d.CloseButton)
         Next
         Pump(Function() Not Bar().Any(Function(d) d.isRunning))
         main.Dispose()
+        Environment.CurrentDirectory = oldCwd
         Constants.GLOBAL_CONF_FOLDER = oldFolder
         UserSettings.useManager = True
         Directory.Delete(dir, True)
@@ -150,6 +158,7 @@ Public Class DownloadsTests
         Dim a = Add(site & "slow/one.bin"), b = Add(site & "slow/two.bin")
         Assert.IsTrue(Pump(Function() a.ProgressBar1.Value > 0 AndAlso b.ProgressBar1.Value > 0))
         Assert.IsTrue(a.isRunning AndAlso b.isRunning)
+        gate.Set()
         Assert.IsTrue(Pump(Function() a.downloadFinished AndAlso b.downloadFinished))
         Assert.AreEqual(data, Saved(a))
         Assert.AreEqual(data, Saved(b))
@@ -162,6 +171,7 @@ Public Class DownloadsTests
         Assert.IsTrue(Pump(Function() panel.Height >= 60 AndAlso d.ProgressBar1.Value > 0))
         StringAssert.Contains(" of 292.97 KB, ", d.StatusLabel.Text)
         StringAssert.EndsWith(" left", d.StatusLabel.Text)
+        gate.Set()
         Assert.IsTrue(Pump(Function() d.downloadFinished))
         Assert.AreEqual("Done, 292.97 KB", d.StatusLabel.Text)
         Assert.AreEqual(100, d.ProgressBar1.Value)
@@ -183,6 +193,7 @@ Public Class DownloadsTests
         Dim d = Add(site & "slow/c.bin")
         Assert.IsTrue(Pump(Function() d.ProgressBar1.Value > 0))
         Click(d.CloseButton)
+        gate.Set()
         Assert.IsTrue(Pump(Function() Not d.isRunning))
         Assert.AreEqual("Cancelled - click to resume", d.StatusLabel.Text)
         Dim part = Saved(d).Length

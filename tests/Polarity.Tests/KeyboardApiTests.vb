@@ -40,6 +40,25 @@ Public Class KeyboardApiTests
         Assert.AreEqual(0, main.recentlyClosedTabNum)
     End Sub
 
+    ' A page's request to close its tab asks first; only OK closes it.
+    <Test>
+    Public Sub PageRequestToCloseTheTabIsConfirmed()
+        Dim answer As DialogResult
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each box In Application.OpenForms.OfType(Of Polarity.MessageBox)().ToArray()
+                                       box.DialogResult = answer
+                                   Next
+                               End Sub
+        timer.Start()
+        For Each answer In {DialogResult.Cancel, DialogResult.OK}
+            PageCall("keyboardAPI", "jsCloseTab")
+        Next
+        timer.Dispose()
+        Assert.AreEqual("b c", Tabs())
+        Assert.AreEqual(1, main.recentlyClosedTabNum)
+    End Sub
+
     <Test>
     Public Sub PageKeysOpenTheInternalPages()
         PageCall("keyboardAPI", "showDownloads")

@@ -4,7 +4,7 @@ Imports System.Reflection
 ' The settings page (Settings.9.vb) through the Settings control and UserSettings.
 <TestFixture>
 Public Class SettingsPageTests
-    Private folder As String, oldFolder As String, page As Settings
+    Private folder As String, oldFolder As String, page As Settings, answering As Timer
 
     <SetUp>
     Public Sub NewPage()
@@ -18,6 +18,7 @@ Public Class SettingsPageTests
 
     <TearDown>
     Public Sub Cleanup()
+        If answering IsNot Nothing Then answering.Dispose()
         page.Dispose()
         Constants.GLOBAL_CONF_FOLDER = oldFolder
         Directory.Delete(folder, True)
@@ -35,6 +36,7 @@ Public Class SettingsPageTests
     ' Answers the next message box the page shows, as its OK button would.
     Private Sub answerMessageBox()
         Dim t As New Timer With {.Interval = 100}
+        answering = t
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    If f.GetType().Name = "MessageBox" Then t.Stop() : f.Close() : Exit For
@@ -114,7 +116,7 @@ Public Class SettingsPageTests
         page.loadValues()
         Assert.AreEqual(page.NumericUpDown1.Maximum, page.NumericUpDown1.Value)
         page.NumericUpDown1.Value = 7
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(page.NumericUpDown1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        raise(page.NumericUpDown1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.AreEqual(7, UserSettings.maxTabsNum)
     End Sub
 
