@@ -38,9 +38,13 @@ Public Class CloseWind
             ' Called from inside FormClosing: the window closes once that handler has returned (a close
             ' run while this dialog's own loop still turns would skip FormClosing and save nothing).
             Close()
-            Dim closeMain As Action = Nothing
-            closeMain = Sub() If Visible Then main.BeginInvoke(closeMain) Else main.Close()
-            main.BeginInvoke(closeMain)
+            Dim later As New Timer With {.Interval = 10}
+            AddHandler later.Tick, Sub()
+                                       If Modal Then Return
+                                       later.Dispose()
+                                       main.Close()
+                                   End Sub
+            later.Start()
         Else
             main.Close()
         End If

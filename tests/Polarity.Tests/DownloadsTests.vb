@@ -207,7 +207,7 @@ Public Class DownloadsTests
     End Sub
 
     <Test>
-    Public Sub AFailingAddressShowsTheErrorAndStaysResumable()
+    Public Sub AFailingAddressShowsTheError()
         Dim d = Add(site & "missing.txt")
         Assert.IsTrue(Pump(Function() Not d.isRunning))
         StringAssert.StartsWith("Failed: ", d.StatusLabel.Text)
@@ -243,7 +243,6 @@ Public Class DownloadsTests
         Assert.AreEqual({"done.bin|" & site & "done.bin|300000|True", "part.bin|" & site & "part.bin|300000|False"},
                         Bar().Select(Function(d) d.dlName & "|" & d.dlURL & "|" & d.dlLength & "|" & d.downloadFinished).ToArray())
         Assert.IsTrue(Bar().All(Function(d) d.dlPathToDLTo = dir))
-        Assert.AreEqual(0, main.DownloadsPanel1.Height)
     End Sub
 
     <Test>

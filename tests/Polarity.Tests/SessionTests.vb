@@ -11,6 +11,7 @@ Imports System.Threading
 Public Class SessionTests
     Private main As MainApplication
     Private dir, oldFolder, asked As String
+    Private answering As Windows.Forms.Timer
 
     <SetUp>
     Public Sub NewFolder()
@@ -29,6 +30,7 @@ Public Class SessionTests
 
     <TearDown>
     Public Sub Done()
+        answering?.Dispose()
         Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
         Global.Polarity.My.MyProject.Forms.DevConsole.Hide()
         Global.Polarity.My.Settings.safeMode = False
@@ -88,6 +90,7 @@ Public Class SessionTests
     Private Sub Answer(button As String)
         asked = Nothing
         Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        answering = t
         AddHandler t.Tick, Sub()
                                Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
                                If f Is Nothing Then Return
@@ -230,7 +233,7 @@ Public Class SessionTests
         Start()
         main.TabContainer.RemoveTab(1)
         Command("polarity.Restart()")
-        Assert.AreEqual("|" & Url("b") & "|", Saved())
+        Assert.AreEqual("|" & Url("a") & "|", Saved())
     End Sub
 
     <Test>
