@@ -16,7 +16,7 @@ for t in tests/*.Tests; do
   # running executable (Application.StartupPath), so no state is left between runs.
   cp -r ~/.nuget/packages/nunit.consolerunner/3.22.0/tools "$home/runner"
   runner=$home/runner/nunit3-console.exe
-  out=$(HOME=$home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult "$t/bin/Debug/net48/$n.dll" 2>&1)
+  out=$(TMPDIR=$home HOME=$home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult "$t/bin/Debug/net48/$n.dll" 2>&1)
   echo "$out" | grep -E 'Failed|Error|Test Count' | head -60
   rm -rf "$home"
   line=$(echo "$out" | grep -E '^\s*Test Count:' | tail -1)

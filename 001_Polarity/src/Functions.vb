@@ -176,8 +176,8 @@ Module Functions
     ''' </summary>
     Public Sub restartTWBP(owner As Form)
         MainApplication.canclose = True
+        AddHandler owner.FormClosing, Sub(sender As Object, e As FormClosingEventArgs) If Not e.Cancel Then startProcess(Application.ExecutablePath)
         owner.Close()
-        If owner.IsDisposed OrElse Not owner.Visible Then startProcess(Application.ExecutablePath)
     End Sub
 
     ''' <summary>Takes a picture of the current page (the top-sites screenshot) and offers to save it.</summary>

@@ -535,14 +535,17 @@ Public Class MainForm
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
         Dim p() As Process = Process.GetProcessesByName("polarity")
+        ' Mono names the processes it runs mono-sgen and never reports them as responding: there
+        ' Polarity is found by the file on its command line.
+        If p.Length = 0 Then p = Array.FindAll(Process.GetProcesses(), Function(x) IO.File.Exists("/proc/" & x.Id & "/cmdline") AndAlso Array.Exists(IO.File.ReadAllText("/proc/" & x.Id & "/cmdline").Replace("\", "/").Split(ChrW(0)), Function(a) IO.Path.GetFileName(a).ToLower() = "polarity.exe"))
 
         'Graceful restart
-        If p.Length > 0 AndAlso p(0).Responding Then
+        If p.Length > 0 AndAlso (p(0).Responding OrElse Type.GetType("Mono.Runtime") IsNot Nothing) Then
             Dim ps As New PipeSender
             ps.Send("polarity.Restart()", "Polarity2", 1000)
             'Kill weird processes
         Else
-            For Each itm In Process.GetProcessesByName("polarity")
+            For Each itm In p
                 Try
                     itm.Kill()
                     itm.WaitForExit()

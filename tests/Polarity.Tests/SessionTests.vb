@@ -34,6 +34,7 @@ Public Class SessionTests
         Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
         Global.Polarity.My.MyProject.Forms.DevConsole.Hide()
         Global.Polarity.My.Settings.safeMode = False
+        Global.Polarity.My.Settings.Save()
         MainApplication.originalSafeMode = False
         MainApplication.isDeletingCache = False
         MainApplication.CLISite = Nothing
