@@ -11,12 +11,12 @@ passed=0; failed=0
 for t in tests/*.Tests; do
   n=$(basename "$t")
   if ! dotnet build "$t/$n.vbproj" -nologo -v q -clp:ErrorsOnly; then failed=$((failed+1)); continue; fi
-  home=$(mktemp -d)
+  home=$(mktemp -d); mkdir "$home/home"
   # A fresh copy of the runner each time: the program keeps its config folder beside the
   # running executable (Application.StartupPath), so no state is left between runs.
   cp -r ~/.nuget/packages/nunit.consolerunner/3.22.0/tools "$home/runner"
   runner=$home/runner/nunit3-console.exe
-  out=$(TMPDIR=$home HOME=$home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult "$t/bin/Debug/net48/$n.dll" 2>&1)
+  out=$(TMPDIR=$home HOME=$home/home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult "$t/bin/Debug/net48/$n.dll" 2>&1)
   echo "$out" | grep -E 'Failed|Error|Test Count' | head -60
   rm -rf "$home"
   line=$(echo "$out" | grep -E '^\s*Test Count:' | tail -1)

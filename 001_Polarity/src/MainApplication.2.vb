@@ -226,7 +226,10 @@ Partial Public Class MainApplication
             Dim screenh As Double = My.Computer.Screen.WorkingArea.Height * 0.32
             Dim blackpic As New Bitmap(CInt(screenw), CInt(screenh))
 
-            blackpic.Save(GLOBAL_CONF_FOLDER + "\pic_disabled.jpg")
+            ' Through a stream: libgdiplus takes a path's backslashes as part of the file name.
+            Using f As IO.Stream = IO.File.Create(GLOBAL_CONF_FOLDER + "\pic_disabled.jpg")
+                blackpic.Save(f, Imaging.ImageFormat.Png)
+            End Using
             ' Slots 0 to 7 are checked in both .jpg and .png form.
             For a = 0 To 7
                 Dim builder As StringBuilder = _builder

@@ -106,7 +106,7 @@ Partial Public Class MainApplication
 
     Sub openPolarSync()
         Try
-            Process.Start(Application.StartupPath & "\" & "PolarSync.exe")
+            Process.Start(Application.StartupPath & "\" & "polarsync.exe")
             CloseWind.Button2_Click(CloseWind.Button2, New EventArgs)
         Catch ex As Exception
             notifyUser("Unable to find PolarSync in directory. Please try again or reinstall Polarity.", ToolTipIcon.Error)

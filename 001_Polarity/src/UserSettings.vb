@@ -12,7 +12,6 @@ Module UserSettings
     Public maxTabsNum As Integer = 10
     Public srchEngine As String = "eco"
     Public blockPopups As Boolean = True
-    Public allowPopups As Boolean = False
     Public checkForUpdatesOnStart As String = "startup"
     Public lastUpdCheck As String = "never"
     Public autoDlUpd As Boolean = True
