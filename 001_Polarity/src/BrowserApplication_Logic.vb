@@ -191,7 +191,41 @@ Partial Public Class BrowserApplication
     End Sub
 
     Private Function RunContextMenu(browser As IWebBrowser, frame As IFrame, params As IContextMenuParams, model As IMenuModel, callback As IRunContextMenuCallback) As Boolean Implements IMenuHandler.RunContextMenu
+        Dim c As Control = CType(browser, Control)
+        buildPageContextMenu(params).Show(c, c.PointToClient(Control.MousePosition))
+        Return True
+    End Function
 
+    ' The page's menu: what was clicked is handed to MainApplication's context actions.
+    Friend Function buildPageContextMenu(params As IContextMenuParams) As ContextMenu
+        Dim main As MainApplication = MainApplication
+        MainApplication.theURL = params.LinkUrl
+        MainApplication.theSRC = params.SourceUrl
+        MainApplication.selectionText = params.SelectionText
+        Dim en As Boolean = UserSettings.language.Equals("en-US")
+        Dim pageMenu As New ContextMenu
+        If params.LinkUrl <> "" Then
+            AddHandler pageMenu.MenuItems.Add(If(en, "Open link in new tab", MainApplication.m_Resource.GetString("contextOpenInNewTab"))).Click, Sub() main.openInNewTab()
+            AddHandler pageMenu.MenuItems.Add(If(en, "Open link in new window", MainApplication.m_Resource.GetString("contextOpenNewWindow"))).Click, Sub() main.openInNewWindow()
+            AddHandler pageMenu.MenuItems.Add(If(en, "Copy link", MainApplication.m_Resource.GetString("contextCopyLink"))).Click, Sub() main.copyLink()
+            AddHandler pageMenu.MenuItems.Add("Save target as...").Click, Sub() main.saveTarget()
+            pageMenu.MenuItems.Add("-")
+        End If
+        If params.SourceUrl <> "" Then
+            AddHandler pageMenu.MenuItems.Add("Copy image").Click, Sub() main.CopyImage()
+            AddHandler pageMenu.MenuItems.Add("Save image as...").Click, Sub() main.saveImageAs()
+            AddHandler pageMenu.MenuItems.Add("Copy image location").Click, Sub() main.CopyImageLocation()
+            AddHandler pageMenu.MenuItems.Add("Set image as theme").Click, Sub() main.setImgAsTheme()
+            pageMenu.MenuItems.Add("-")
+        End If
+        If params.SelectionText <> "" Then
+            AddHandler pageMenu.MenuItems.Add("Search for this").Click, Sub() main.searchForThis()
+            AddHandler pageMenu.MenuItems.Add("Speak").Click, Sub() main.speakText()
+            AddHandler pageMenu.MenuItems.Add("Translate").Click, Sub() main.translateSelectedText()
+            pageMenu.MenuItems.Add("-")
+        End If
+        AddHandler pageMenu.MenuItems.Add(If(en, "View source", MainApplication.m_Resource.GetString("contextSource"))).Click, Sub() main.sourceCode()
+        Return pageMenu
     End Function
 
     Public Function loadBookmarks() As Boolean

@@ -96,7 +96,21 @@ Namespace CefSharp
     Public Interface IGeolocationCallback
     End Interface
     Public Interface IContextMenuParams
+        ReadOnly Property LinkUrl As String
+        ReadOnly Property SourceUrl As String
+        ReadOnly Property SelectionText As String
     End Interface
+
+    ''' <summary>What a right click on the page was on: a link, an image, a selection.</summary>
+    Public Class ContextMenuParams
+        Implements IContextMenuParams
+        Public Sub New(linkUrl As String, sourceUrl As String, selectionText As String)
+            _LinkUrl = If(linkUrl, "") : _SourceUrl = If(sourceUrl, "") : _SelectionText = If(selectionText, "")
+        End Sub
+        Public ReadOnly Property LinkUrl As String Implements IContextMenuParams.LinkUrl
+        Public ReadOnly Property SourceUrl As String Implements IContextMenuParams.SourceUrl
+        Public ReadOnly Property SelectionText As String Implements IContextMenuParams.SelectionText
+    End Class
 
     Public Interface IBeforeDownloadCallback
         Inherits IDisposable

@@ -56,6 +56,9 @@ Namespace CefSharp.WinForms
             core = New BrowserCore(Me)
             baseFontSize = page.Font.Size
             Controls.Add(page)
+            ' A right click asks the MenuHandler for the page's menu; a selected address counts as a link.
+            page.ContextMenu = New ContextMenu()
+            AddHandler page.MouseUp, Sub(s, e) If e.Button = MouseButtons.Right Then ShowContextMenu(If(Uri.IsWellFormedUriString(page.SelectedText.Trim(), UriKind.Absolute), page.SelectedText.Trim(), ""), "")
             pendingAddress = address
             _address = If(address, "")
         End Sub
@@ -68,6 +71,12 @@ Namespace CefSharp.WinForms
                 Load(a)
             End If
         End Sub
+
+        ''' <summary>The renderer's side of a right click on a link or an image: the MenuHandler runs the page's menu.</summary>
+        Public Function ShowContextMenu(linkUrl As String, sourceUrl As String) As Boolean
+            If MenuHandler Is Nothing Then Return False
+            Return MenuHandler.RunContextMenu(Me, GetBrowser().MainFrame, New ContextMenuParams(linkUrl, sourceUrl, page.SelectedText), Nothing, Nothing)
+        End Function
 
         Public ReadOnly Property Address As String Implements IWebBrowser.Address
             Get

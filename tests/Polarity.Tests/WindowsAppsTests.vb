@@ -79,9 +79,8 @@ Public Class WindowsAppsTests
 
     <Test>
     Public Sub ALinkAndATabOpenInANewWindowWithItsSideMenu()
-        ' theURL: the link the page's context menu would keep (nothing sets it yet)
-        MainApplication.theURL = Url("b")
-        main.openInNewWindow()
+        ' A right click on a link: the page's menu opens it in a new window
+        Page(0).buildPageContextMenu(New CefSharp.ContextMenuParams(Url("b"), "", "")).MenuItems.Cast(Of MenuItem).First(Function(m) m.Text = "Open link in new window").PerformClick()
         Pump()
         Dim w = NewPopup()
         Assert.AreEqual(Url("b"), w.WebControl.Address)
