@@ -6,39 +6,21 @@ Imports System.Reflection
 ' instance, as the bookmark classes reach it by its name.
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class BookmarksHistoryTests
-    Private main As MainApplication
-    Private dir, oldFolder, oldHome As String
+    Inherits WindowFixture
+    Private oldHome As String
 
-    <SetUp>
-    Public Sub OpenWindow()
-        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        For Each n In {"a", "b"}
-            File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>Page " & n.ToUpper & "</title>" & n & "</html>")
-        Next
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
+    Protected Overrides Function NewWindow() As MainApplication
         oldHome = UserSettings.homePage
-        Constants.GLOBAL_CONF_FOLDER = dir
-        UserSettings.useManager = False
-        UserSettings.privateMode = False
         UserSettings.showBookmarksBar = True
         PLHistory.HistoryCollection.Clear()
-        main = Polarity.My.MyProject.Forms.MainApplication
-    End Sub
+        Return Polarity.My.MyProject.Forms.MainApplication
+    End Function
 
     <TearDown>
-    Public Sub CloseWindow()
-        main.Dispose()
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        UserSettings.useManager = True
+    Public Sub RestoreSettings()
         UserSettings.privateMode = False
         UserSettings.homePage = oldHome
-        Directory.Delete(dir, True)
     End Sub
-
-    Private Function Url(name As String) As String
-        Return New Uri(Path.Combine(dir, name)).AbsoluteUri
-    End Function
     Private Function Ini(name As String) As String
         Return File.ReadAllText(Path.Combine(dir, name))
     End Function
@@ -70,22 +52,22 @@ Public Class BookmarksHistoryTests
 
     <Test>
     Public Sub BookmarkedPagesGoOnEveryBarAndTheMenuAndStayAfterARestart()
-        Dim a = OpenPage(Url("a.html"))
+        Dim a = OpenPage(Url("a"))
         Assert.AreEqual({"FavoritesBarItem:Your bookmarks bar is emp..."}, Bar(a))
         main.BookmarkItem(New MenuItem() With {.Tag = main.TabContainer.getSelectedTab}, EventArgs.Empty)
-        Dim b = OpenPage(Url("b.html"))
+        Dim b = OpenPage(Url("b"))
         b.addBookmark(False)
         Dim h = b.Handle
         Call New FavAPI(b).add("Page C", "http://c.example/")
         Assert.AreEqual("|Page A|Page B|Page C|", Ini("favorites.ini"))
-        Assert.AreEqual("|" & Url("a.html") & "|" & Url("b.html") & "|http://c.example/|", Ini("favURLs.ini"))
+        Assert.AreEqual("|" & Url("a") & "|" & Url("b") & "|http://c.example/|", Ini("favURLs.ini"))
         Dim all = {"FavoritesBarItem:Page A", "FavoritesBarItem:Page B", "FavoritesBarItem:Page C"}
         Assert.AreEqual(all, Bar(a))
         Assert.AreEqual(all, Bar(b))
         Assert.AreEqual("Page B", main.favsMenu.Items(1).Text)
         main.Dispose()
         main = Polarity.My.MyProject.Forms.MainApplication
-        Assert.AreEqual(all, Bar(OpenPage(Url("a.html"))))
+        Assert.AreEqual(all, Bar(OpenPage(Url("a"))))
         Assert.AreEqual(3, main.favsMenu.Items.Count)
     End Sub
 
@@ -96,15 +78,15 @@ Public Class BookmarksHistoryTests
         Dim work = Path.Combine(dir, "Work")
         Directory.CreateDirectory(work)
         WriteFavs(work, "|http://w1.example/|", "|W1|")
-        WriteFavs(dir, "|" & Url("a.html") & "||" & work & "|" & Url("b.html") & "|", "|A||Work|B|")
-        Dim p = OpenPage(Url("a.html"))
+        WriteFavs(dir, "|" & Url("a") & "||" & work & "|" & Url("b") & "|", "|A||Work|B|")
+        Dim p = OpenPage(Url("a"))
         Assert.AreEqual({"FavoritesBarItem:A", "FolderBarItem:Work", "FavoritesBarItem:B"}, Bar(p))
         Assert.AreEqual("W1", CType(p.favoritesBar.Controls(1), FolderBarItem).siteMenu.Items(0).Text)
         Assert.AreEqual("W1", CType(main.favsMenu.Items(1), FolderToolStripItem).DropDownItems(0).Text)
         p.reconstructData()
         Assert.AreEqual("|A|Work|B|", Ini("favorites.ini"))
         Menu(p.favoritesBar.Controls(2), "mnuRemove")
-        Assert.AreEqual("|" & Url("a.html") & "|" & work & "|", Ini("favURLs.ini"))
+        Assert.AreEqual("|" & Url("a") & "|" & work & "|", Ini("favURLs.ini"))
         Assert.AreEqual({"FavoritesBarItem:A", "FolderBarItem:Work"}, Bar(p))
         Dim h = p.favoritesBar.Handle
         Menu(CType(main.favsMenu.Items(1), FolderToolStripItem).DropDownItems(0), "mnuRemove")
@@ -116,22 +98,22 @@ Public Class BookmarksHistoryTests
 
     <Test>
     Public Sub AFavouritesMenuOpensCopiesSetsHomeRenamesAndRemoves()
-        WriteFavs(dir, "|" & Url("a.html") & "|" & Url("b.html") & "|", "|A|B|")
-        Dim p = OpenPage(Url("a.html"))
+        WriteFavs(dir, "|" & Url("a") & "|" & Url("b") & "|", "|A|B|")
+        Dim p = OpenPage(Url("a"))
         Dim h = p.favoritesBar.Handle
         Menu(p.favoritesBar.Controls(1), "mnuOpen")
-        Assert.AreEqual(Url("b.html"), p.getGWBHook.Address)
+        Assert.AreEqual(Url("b"), p.getGWBHook.Address)
         Menu(p.favoritesBar.Controls(0), "mnuNewTab")
         Assert.AreEqual(2, main.TabContainer.TabCount)
-        Assert.AreEqual(Url("a.html"), CType(main.TabContainer.TabCollection(1).AssociatedInstance, BrowserApplication).getGWBHook.Address)
+        Assert.AreEqual(Url("a"), CType(main.TabContainer.TabCollection(1).AssociatedInstance, BrowserApplication).getGWBHook.Address)
         Menu(p.favoritesBar.Controls(0), "mnuNewWindow")
         Dim w = Application.OpenForms.OfType(Of Popup).Last
-        Assert.AreEqual(Url("a.html"), w.WebControl.Address)
+        Assert.AreEqual(Url("a"), w.WebControl.Address)
         w.Close()
         Menu(p.favoritesBar.Controls(1), "mnuCopy")
-        Assert.AreEqual(Url("b.html"), Clipboard.GetText())
+        Assert.AreEqual(Url("b"), Clipboard.GetText())
         Menu(p.favoritesBar.Controls(1), "mnuSetHome")
-        Assert.AreEqual(Url("b.html"), UserSettings.homePage)
+        Assert.AreEqual(Url("b"), UserSettings.homePage)
         Menu(p.favoritesBar.Controls(0), "mnuRename")
         Polarity.My.MyProject.Forms.RenameBookmark.TextBox1.Text = "First"
         Polarity.My.MyProject.Forms.RenameBookmark.Button1.PerformClick()
@@ -141,22 +123,22 @@ Public Class BookmarksHistoryTests
         Menu(main.favsMenu.Items(0), "mnuRemove")
         Application.DoEvents()
         Assert.AreEqual("|B|", Ini("favorites.ini"))
-        Assert.AreEqual("|" & Url("b.html") & "|", Ini("favURLs.ini"))
+        Assert.AreEqual("|" & Url("b") & "|", Ini("favURLs.ini"))
         Assert.AreEqual({"FavoritesBarItem:B"}, Bar(p))
         Assert.AreEqual(1, main.favsMenu.Items.Count)
     End Sub
 
     <Test>
     Public Sub MenuPanelOpensTheBookmarksPageWhichOpensTheChosenOne()
-        WriteFavs(dir, "|" & Url("a.html") & "|" & Url("b.html") & "|", "|A|B|")
-        OpenPage(Url("a.html"))
+        WriteFavs(dir, "|" & Url("a") & "|" & Url("b") & "|", "|A|B|")
+        OpenPage(Url("a"))
         Raise(main._0_MainMenu1.Button13, "OnClick")
         Dim page = CType(main.TabContainer.getSelectedTab.AssociatedInstance, Bookmarks)
         Raise(page, "OnLoad")
         Assert.AreEqual({"A", "B"}, page.ListBox1.Items.Cast(Of String).ToArray)
         page.ListBox1.SelectedIndex = 1
         Raise(page.ExButton1, "OnClick")
-        Assert.AreEqual(Url("b.html"), CType(main.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.Address)
+        Assert.AreEqual(Url("b"), CType(main.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.Address)
     End Sub
 
     <Test>
@@ -167,7 +149,7 @@ Public Class BookmarksHistoryTests
         PLHistory.LoadItemsFromHistory()
         WriteFavs(dir, "|http://fav.example/|", "|Fav|")
         File.WriteAllText(Path.Combine(dir, "aliases.ini"), "exa@http://alias.example/|")
-        Dim p = OpenPage(Url("a.html"))
+        Dim p = OpenPage(Url("a"))
         p.WaterMarkTextBox1.Text = "exa"
         p.WatermarkBoxUpdate()
         Dim shown As New List(Of String)
@@ -179,7 +161,7 @@ Public Class BookmarksHistoryTests
 
     <Test>
     Public Sub PagesAndSearchesAreListedOnTheHistoryPageOpenedAndCleared()
-        Dim p = OpenPage(Url("a.html"))
+        Dim p = OpenPage(Url("a"))
         p.omnibarGo("blue whales")
         main.TabContainer.AddTab("polarity://history", True, 1)
         Dim page = CType(main.TabContainer.getSelectedTab.AssociatedInstance, History)
@@ -189,7 +171,7 @@ Public Class BookmarksHistoryTests
         Assert.AreEqual(names.Count - 2, names.IndexOf("Search term: blue whales"))
         Assert.AreEqual(names.Count, page.FlowLayoutPanel1.Controls.OfType(Of MostRecentItem).Count)
         page.openEntry(CStr(page.ListView1.Items(names.Count - 1).Tag))
-        Assert.AreEqual(Url("a.html"), CType(main.TabContainer.TabCollection(2).AssociatedInstance, BrowserApplication).getGWBHook.Address)
+        Assert.AreEqual(Url("a"), CType(main.TabContainer.TabCollection(2).AssociatedInstance, BrowserApplication).getGWBHook.Address)
         Raise(page.ExButton1, "OnClick")
         Assert.AreEqual(1, page.ListView1.Items.Count)
         Assert.AreEqual("|https://browser-home.example/|", Ini("history.ini"))
@@ -241,7 +223,7 @@ Public Class BookmarksHistoryTests
         Dim ts As New TopSites()
         ts.Show()
         ts.TextBox1.Text = "Page A"
-        ts.TextBox2.Text = Url("a.html")
+        ts.TextBox2.Text = Url("a")
         ts.Button1.PerformClick()
         Assert.IsTrue(File.Exists(Path.Combine(dir, "0.png")))
         StringAssert.Contains("Page A", Ini("new_tab.html"))

@@ -10,19 +10,15 @@ Imports System.Threading
 ' main window's downloads bar.
 <TestFixture>
 Public Class DownloadsTests
+    Inherits WindowFixture
     Private Shared ReadOnly data As Byte() = Enumerable.Range(0, 300000).Select(Function(i) CByte(i * 7 Mod 251)).ToArray()
     Private ReadOnly gate As New ManualResetEvent(False)
     Private server As HttpListener
-    Private site, dir, oldFolder, oldCwd, lastRange, asked, proposed As String
-    Private main As MainApplication
+    Private site, oldCwd, lastRange, asked, proposed As String
 
     <OneTimeSetUp>
-    Public Sub StartServer()
-        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        l.Start() : site = "http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port & "/" : l.Stop()
-        server = New HttpListener()
-        server.Prefixes.Add(site)
-        server.Start()
+    Public Sub StartSite()
+        server = WindowHelpers.StartServer(site)
         server.BeginGetContext(AddressOf Serve, Nothing)
     End Sub
 
@@ -54,34 +50,22 @@ Public Class DownloadsTests
     End Sub
 
     <SetUp>
-    Public Sub OpenWindow()
-        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        File.WriteAllText(Path.Combine(dir, "a.html"), "<html><title>A</title>a</html>")
+    Public Sub OpenDownloads()
         ' A file dialog opens in the current folder; one without images spares Mono's thumbnail thread.
         oldCwd = Environment.CurrentDirectory
         Environment.CurrentDirectory = dir
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        Constants.GLOBAL_CONF_FOLDER = dir
-        UserSettings.useManager = False
-        UserSettings.privateMode = False
-        main = New MainApplication()
         main.Handle.ToInt32()
         gate.Reset()
     End Sub
 
     <TearDown>
-    Public Sub CloseWindow()
+    Public Sub StopDownloads()
         gate.Set()
         For Each d In Bar()
             If d.isRunning Then Click(d.CloseButton)
         Next
         Pump(Function() Not Bar().Any(Function(d) d.isRunning))
-        main.Dispose()
         Environment.CurrentDirectory = oldCwd
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        UserSettings.useManager = True
-        Directory.Delete(dir, True)
     End Sub
 
     Private Function Bar() As downloadInstance()
@@ -93,19 +77,6 @@ Public Class DownloadsTests
     End Function
     Private Function Saved(d As downloadInstance) As Byte()
         Return File.ReadAllBytes(Path.Combine(dir, d.dlName))
-    End Function
-    Private Shared Function Pump(done As Func(Of Boolean)) As Boolean
-        Dim t = Stopwatch.StartNew()
-        While Not done() AndAlso t.Elapsed.TotalSeconds < 20
-            Application.DoEvents() : Thread.Sleep(5)
-        End While
-        Return done()
-    End Function
-    Private Shared Sub Click(c As Control)
-        c.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
     End Function
 
     ' Answers the next modal dialog from inside its loop: a file dialog saves as savePath (its proposed name is
@@ -129,10 +100,9 @@ Public Class DownloadsTests
 
     <Test>
     Public Sub BrowserDownloadAsksWhereWithTheSuggestedNameAndFetchesTheFile()
-        main.TabContainer.AddTab(New Uri(Path.Combine(dir, "a.html")).AbsoluteUri, True, 0)
-        Dim page = CType(main.TabContainer.TabCollection(0).AssociatedInstance, BrowserApplication)
+        main.TabContainer.AddTab(Url("a"), True, 0)
         AnswerDialog(Path.Combine(dir, "saved.bin"))
-        Dim fetch = page.getGWBHook.StartDownload(site & "report.bin").Fetch
+        Dim fetch = Page(0).getGWBHook.StartDownload(site & "report.bin").Fetch
         Assert.AreEqual("report.bin", proposed)
         Assert.IsTrue(Pump(Function() fetch.IsCompleted))
         Assert.AreEqual(data, File.ReadAllBytes(Path.Combine(dir, "saved.bin")))

@@ -1,19 +1,11 @@
 <TestFixture>
 Public Class FormsTests
-    Private main As MainApplication
+    Inherits WindowFixture
 
-    <SetUp>
-    Public Sub NewWindow()
-        UserSettings.useManager = False
+    Protected Overrides Function NewWindow() As MainApplication
         MainApplication.messagePanels = Nothing
-        main = New MainApplication()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseWindow()
-        main.Dispose()
-        UserSettings.useManager = True
-    End Sub
+        Return New MainApplication()
+    End Function
 
     ' Three notifications fill the three slots; the fourth closes the oldest, the other two move
     ' up one slot and the new one takes the last.
@@ -48,7 +40,7 @@ Public Class FormsTests
         Dim ran As Integer = 0
         main.notifyUser("bookmark added", ToolTipIcon.Info, "Edit bookmarks", New Action(Sub() ran += 1))
         Dim panel = MainApplication.messagePanels(0)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(panel.Button1, {EventArgs.Empty})
+        Click(panel.Button1)
 
         Assert.AreEqual(1, ran)
         Assert.IsTrue(panel.IsDisposed)
@@ -65,7 +57,7 @@ Public Class FormsTests
         Dim one = MainApplication.messagePanels(0), two = MainApplication.messagePanels(1), three = MainApplication.messagePanels(2)
         Dim top0 = one.Top
 
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(one.Button2, {EventArgs.Empty})
+        Click(one.Button2)
         main.notifyUser("four", ToolTipIcon.Info)
 
         Assert.IsTrue(one.IsDisposed)

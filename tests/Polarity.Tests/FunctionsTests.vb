@@ -27,14 +27,4 @@ Public Class FunctionsTests
         UserSettings.srchEngine = "ggl"
         Assert.AreEqual(expected, Functions.returnSearchStr(text))
     End Sub
-
-    <Test>
-    Public Sub TryParseBoolReadsGoodTextAndKeepsCurrentOnBadText()
-        Assert.IsTrue(Functions.tryParseBool("True", False))
-        Assert.IsFalse(Functions.tryParseBool(" false ", True))
-        Assert.IsTrue(Functions.tryParseBool("TRUE", False))
-        Assert.IsTrue(Functions.tryParseBool("yes", True))
-        Assert.IsFalse(Functions.tryParseBool("", False))
-        Assert.IsTrue(Functions.tryParseBool(Nothing, True))
-    End Sub
 End Class

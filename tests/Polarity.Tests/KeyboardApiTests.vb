@@ -6,9 +6,6 @@ Imports System.IO
 Public Class KeyboardApiTests
     Inherits WindowWithTabs
 
-    Private Function Page(i As Integer) As BrowserApplication
-        Return CType(bar.TabCollection(i).AssociatedInstance, BrowserApplication)
-    End Function
     Private Function PageCall(api As String, method As String, ParamArray args() As Object) As Object
         Dim result = Page(0).getGWBHook.InvokeBoundObject("polarity." & api, method, args)
         Pump()

@@ -1,58 +1,25 @@
 Imports System.IO
-Imports System.Reflection
 
 ' Issue 5: the main window's tab bar with BrowserApplication pages on the CefSharp stand-in.
 <TestFixture>
 Public Class MainWindowTests
-    Private main As MainApplication
-    Private dir, oldFolder As String
+    Inherits WindowFixture
 
-    <SetUp>
-    Public Sub OpenWindow()
-        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(Path.Combine(dir, "folder"))
-        File.WriteAllText(Path.Combine(dir, "folder", "note.txt"), "n")
-        File.WriteAllText(Path.Combine(dir, "a.html"), "<html><title>Page A</title>a</html>")
-        File.WriteAllText(Path.Combine(dir, "b.html"), "<html><title>Page B</title>b</html>")
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        Constants.GLOBAL_CONF_FOLDER = dir
-        UserSettings.useManager = False
-        UserSettings.privateMode = False
-        main = New MainApplication()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseWindow()
-        main.Dispose()
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        UserSettings.useManager = True
-        Directory.Delete(dir, True)
-    End Sub
-
-    Private Function Url(name As String) As String
-        Return New Uri(Path.Combine(dir, name)).AbsoluteUri
-    End Function
-    Private Function Page(i As Integer) As BrowserApplication
-        Return CType(main.TabContainer.TabCollection(i).AssociatedInstance, BrowserApplication)
-    End Function
-    Private Shared Sub Click(c As Control)
-        c.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     <Test>
     Public Sub AddTabOpensAddressesInBrowserPagesAndPolarityNamesAsTheirPageClass()
         Dim bar = main.TabContainer
-        bar.AddTab(Url("a.html"), True, 0)
+        bar.AddTab(Url("a"), True, 0)
         bar.AddTab("polarity://settings", True, 1)
         bar.AddTab("polarity://nosuchpage", False, 2)
-        bar.AddTab("pinned:" & Url("b.html"), False, 3)
+        bar.AddTab("pinned:" & Url("b"), False, 3)
         Assert.AreEqual("BrowserApplication", bar.TabCollection(0).TpName)
         Assert.AreEqual("Settings", bar.TabCollection(1).TpName)
         Assert.IsInstanceOf(Of Settings)(bar.TabCollection(1).AssociatedInstance)
         Assert.AreSame(bar.TabCollection(1), bar.getSelectedTab)
         Assert.AreEqual("BrowserApplication", bar.TabCollection(2).TpName)
         Assert.IsTrue(bar.TabCollection(3).IsPinned)
-        Assert.AreEqual(Url("b.html"), Page(3).getGWBHook.Address)
+        Assert.AreEqual(Url("b"), Page(3).getGWBHook.Address)
     End Sub
 
     <Test>
@@ -67,24 +34,21 @@ Public Class MainWindowTests
 
     <Test>
     Public Sub TypedAddressLoadsThePageAndItsTitleGoesOnTheTabAndIntoHistory()
-        main.TabContainer.AddTab(Url("a.html"), True, 0)
-        Page(0).WaterMarkTextBox1.Text = Url("b.html")
+        main.TabContainer.AddTab(Url("a"), True, 0)
+        Page(0).WaterMarkTextBox1.Text = Url("b")
         Page(0).omnibarGo(Page(0).WaterMarkTextBox1.Text)
-        Assert.AreEqual(Url("b.html"), Page(0).getGWBHook.Address)
+        Assert.AreEqual(Url("b"), Page(0).getGWBHook.Address)
         Assert.AreEqual("Page B", main.TabContainer.TabCollection(0).Text)
         Assert.IsTrue(PLHistory.HistoryCollection.ContainsKey("Page B"))
     End Sub
 
     <Test>
     Public Sub SearchTermGoesToTheChosenEngineAndIntoHistoryOutsidePrivateMode()
-        main.TabContainer.AddTab(Url("a.html"), True, 0)
-        Dim engines As New Dictionary(Of String, String) From {{"ggl", "https://www.google.com/search?q="}, {"ddg", "https://duckduckgo.com/?q="}}
-        For Each engine In engines
-            UserSettings.srchEngine = engine.Key
-            Page(0).omnibarGo("tab bar " & engine.Key)
-            Assert.AreEqual(engine.Value & "tab%20bar%20" & engine.Key, Page(0).getGWBHook.Address)
-            Assert.IsTrue(PLHistory.HistoryCollection.ContainsKey("Search term: tab bar " & engine.Key))
-        Next
+        main.TabContainer.AddTab(Url("a"), True, 0)
+        UserSettings.srchEngine = "ddg"
+        Page(0).omnibarGo("tab bar")
+        Assert.AreEqual("https://duckduckgo.com/?q=tab%20bar", Page(0).getGWBHook.Address)
+        Assert.IsTrue(PLHistory.HistoryCollection.ContainsKey("Search term: tab bar"))
         UserSettings.privateMode = True
         Page(0).omnibarGo("secret words")
         Assert.IsFalse(PLHistory.HistoryCollection.ContainsKey("Search term: secret words"))
@@ -93,21 +57,21 @@ Public Class MainWindowTests
 
     <Test>
     Public Sub BackAndForwardButtonsWalkThePagesVisited()
-        main.TabContainer.AddTab(Url("a.html"), True, 0)
-        Page(0).Navigate(Url("a.html"))
-        Page(0).Navigate(Url("b.html"))
+        main.TabContainer.AddTab(Url("a"), True, 0)
+        Page(0).Navigate(Url("a"))
+        Page(0).Navigate(Url("b"))
         Click(Page(0).ExButton1)
-        Assert.AreEqual(Url("a.html"), Page(0).getGWBHook.Address)
+        Assert.AreEqual(Url("a"), Page(0).getGWBHook.Address)
         Click(Page(0).ExButton2)
-        Assert.AreEqual(Url("b.html"), Page(0).getGWBHook.Address)
+        Assert.AreEqual(Url("b"), Page(0).getGWBHook.Address)
         Assert.IsTrue(Page(0).IsButtonInRefreshMode)
     End Sub
 
     <Test>
     Public Sub TabsOpenSwitchMoveAndCloseKeepingTheClosedAddress()
         Dim bar = main.TabContainer
-        bar.AddTab(Url("a.html"), True, 0)
-        bar.AddTab(Url("b.html"), False, 1)
+        bar.AddTab(Url("a"), True, 0)
+        bar.AddTab(Url("b"), False, 1)
         bar.AddTab("polarity://settings", True, 2)
         Assert.AreEqual(2, bar.getSelectedIndex)
         bar.SelectTab(0)
@@ -119,17 +83,19 @@ Public Class MainWindowTests
         bar.RemoveTab(1)
         Assert.AreEqual(2, bar.TabCount)
         Assert.AreEqual(1, main.recentlyClosedTabNum)
-        Assert.AreEqual(Url("b.html"), main.recentlyClosedMenuItems(0).Tag)
+        Assert.AreEqual(Url("b"), main.recentlyClosedMenuItems(0).Tag)
         Assert.AreSame(a, bar.getSelectedTab)
         main.RestoreMostRecentClosedTab(Nothing, EventArgs.Empty)
         Assert.AreEqual(0, main.recentlyClosedTabNum)
-        Assert.AreEqual(Url("b.html"), Page(2).getGWBHook.Address)
+        Assert.AreEqual(Url("b"), Page(2).getGWBHook.Address)
     End Sub
 
     <Test>
     Public Sub FileAddressOfAFolderListsItsFiles()
-        main.TabContainer.AddTab(Url("a.html"), True, 0)
-        Dim folder = Url("folder")
+        main.TabContainer.AddTab(Url("a"), True, 0)
+        Directory.CreateDirectory(Path.Combine(dir, "folder"))
+        File.WriteAllText(Path.Combine(dir, "folder", "note.txt"), "n")
+        Dim folder = New Uri(Path.Combine(dir, "folder")).AbsoluteUri
         Page(0).omnibarGo(folder)
         Assert.IsTrue(Page(0).getGWBHook.ExecutedScripts.Exists(Function(s) s.Contains("note.txt")))
         Assert.AreEqual(folder, main.TabContainer.TabCollection(0).Text)

@@ -11,28 +11,19 @@ Public Class MenuToolsTests
             Return main._0_MainMenu1
         End Get
     End Property
-    Private Function Page() As BrowserApplication
+    Private Overloads Function Page() As BrowserApplication
         Return CType(bar.getSelectedTab.AssociatedInstance, BrowserApplication)
     End Function
     ' The page's text as the renderer shows it (its selection is what find and copy work on)
     Private Function PageBox() As TextBox
         Return CType(Page().getGWBHook.Controls(0), TextBox)
     End Function
-    Private Shared Sub Click(c As Control)
-        c.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-        Pump()
-    End Sub
     ' A control's own Visible flag (the window is not shown here, so Visible reads False everywhere)
     Private Shared Function Shown(c As Control) As Boolean
         Return CBool(GetType(Control).GetField("is_visible", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(c))
     End Function
-    Private Shared Function Notices() As String()
-        Return If(MainApplication.messagePanels, {}).Where(Function(p) p IsNot Nothing AndAlso Not p.IsDisposed).Select(Function(p) p.Label1.Text).ToArray()
-    End Function
     Private Shared Sub Press(f As Form, text As String)
-        Dim all As Func(Of Control, IEnumerable(Of Control)) = Nothing
-        all = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(all(x)))
-        all(f).OfType(Of Button).First(Function(b) b.Text = text).PerformClick()
+        All(f).OfType(Of Button).First(Function(b) b.Text = text).PerformClick()
     End Sub
     ' Runs each action on the next modal dialog the program opens, in turn, from inside its loop.
     Private Shared Sub Answer(ParamArray acts As Action(Of Form)())
@@ -217,34 +208,25 @@ Public Class MenuToolsTests
         ext.Close()
     End Sub
 
+    ' Where the system's accounts can't be asked (no vault file yet), the password is refused;
+    ' with the vault, only its master password opens PolarPass.
     <Test>
     Public Sub PolarPassOpensOnlyWithTheMasterPassword()
-        File.WriteAllText(Path.Combine(dir, "mpf.ppef"), Functions.Encrypt("right"))
-        Dim told As String = Nothing
-        Answer(Typed("wrong"), Sub(f)
-                                   told = f.Text
-                                   Press(f, "Ok")
-                               End Sub)
-        Click(Menu.btnPolarPass)
-        Assert.AreEqual("PolarPass", told)
-        Assert.IsEmpty(Application.OpenForms.OfType(Of PolarPass))
+        For Each pass In {"any", "wrong"}
+            Dim told As String = Nothing
+            Answer(Typed(pass), Sub(f)
+                                    told = f.Text
+                                    Press(f, "Ok")
+                                End Sub)
+            Click(Menu.btnPolarPass)
+            Assert.AreEqual("PolarPass", told, pass)
+            Assert.IsEmpty(Application.OpenForms.OfType(Of PolarPass))
+            File.WriteAllText(Path.Combine(dir, "mpf.ppef"), Functions.Encrypt("right"))
+        Next
         Answer(Typed("right"))
         Click(Menu.btnPolarPass)
         Assert.AreEqual(1, Application.OpenForms.OfType(Of PolarPass).Count)
         CloseAll(Of PolarPass)()
-    End Sub
-
-    ' Where the system's accounts can't be asked (no vault file yet), the password is refused.
-    <Test>
-    Public Sub PolarPassWithoutAVaultRefusesAnUncheckedSystemPassword()
-        Dim told As String = Nothing
-        Answer(Typed("any"), Sub(f)
-                                 told = f.Text
-                                 Press(f, "Ok")
-                             End Sub)
-        Click(Menu.btnPolarPass)
-        Assert.AreEqual("PolarPass", told)
-        Assert.IsEmpty(Application.OpenForms.OfType(Of PolarPass))
     End Sub
 
     <Test>

@@ -73,19 +73,6 @@ Public Class SessionTests
     Private Function Addresses() As String()
         Return main.TabContainer.TabCollection.Select(Function(t) CType(t.AssociatedInstance, BrowserApplication).getGWBHook.Address).ToArray()
     End Function
-    Private Function Notices() As String()
-        Return If(MainApplication.messagePanels, {}).Where(Function(p) p IsNot Nothing AndAlso Not p.IsDisposed).Select(Function(p) p.Label1.Text).ToArray()
-    End Function
-    Private Shared Function Pump(done As Func(Of Boolean)) As Boolean
-        Dim t = Stopwatch.StartNew()
-        While Not done() AndAlso t.Elapsed.TotalSeconds < 20
-            Application.DoEvents() : Thread.Sleep(5)
-        End While
-        Return done()
-    End Function
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
-    End Function
 
     ' Clicks the button so labelled in the next modal dialog, from inside its loop; its title goes to asked.
     Private Sub Answer(button As String)
@@ -252,13 +239,7 @@ Public Class SessionTests
 
     <Test>
     Public Sub UpdateCheckTellsOfANewerVersionOnTheLocalServerAndOnlyLogsWhenThereIsNone()
-        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim site = "http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port & "/polarity/"
-        l.Stop()
-        Dim server As New HttpListener()
-        server.Prefixes.Add(site)
-        server.Start()
+        Dim site As String = Nothing, server = StartServer(site, "polarity/")
         server.BeginGetContext(Sub(r)
                                    Dim c = server.EndGetContext(r), b = Text.Encoding.UTF8.GetBytes("10.1.0" & vbLf & site & "setup.exe")
                                    c.Response.OutputStream.Write(b, 0, b.Length)

@@ -4,14 +4,11 @@ Imports System.Reflection
 ' The settings page (Settings.9.vb) through the Settings control and UserSettings.
 <TestFixture>
 Public Class SettingsPageTests
-    Private folder As String, oldFolder As String, page As Settings, answering As Timer
+    Inherits ConfigFolderFixture
+    Private page As Settings, answering As Timer
 
     <SetUp>
     Public Sub NewPage()
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        folder = Path.Combine(Path.GetTempPath(), "pl_set_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Constants.GLOBAL_CONF_FOLDER = folder
         UserSettings.closeMode = "askMe" : UserSettings.maxTabsNum = 10
         page = New Settings()
     End Sub
@@ -20,8 +17,6 @@ Public Class SettingsPageTests
     Public Sub Cleanup()
         If answering IsNot Nothing Then answering.Dispose()
         page.Dispose()
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        Directory.Delete(folder, True)
         UserSettings.closeMode = "askMe" : UserSettings.maxTabsNum = 10
         UserSettings.srchEngine = "eco" : UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabs = False
         UserSettings.checkForUpdatesOnStart = "startup" : UserSettings.proxyString = "none" : UserSettings.parallelSessions = False
@@ -55,18 +50,6 @@ Public Class SettingsPageTests
     End Sub
 
     <Test>
-    Public Sub CloseModeIsShownAndSaved()
-        UserSettings.closeMode = "alwaysDiscard"
-        page.loadValues()
-        Assert.IsTrue(page.RadioButton14.Checked)
-        page.RadioButton15.Checked = True
-        Assert.AreEqual("alwaysSave", UserSettings.closeMode)
-        UserSettings.closeMode = "askMe"
-        UserSettings.Load()
-        Assert.AreEqual("alwaysSave", UserSettings.closeMode, "written to preferences.ini")
-    End Sub
-
-    <Test>
     Public Sub UpdateFrequencyIsOneTheStartCheckKnows()
         page.RadioButton3.Checked = True
         UserSettings.checkForUpdatesOnStart = "never"
@@ -93,8 +76,11 @@ Public Class SettingsPageTests
 
     <Test>
     Public Sub AdvancedValuesOfEveryKindAreShownAndSaved()
-        UserSettings.picOp = "0.5" : UserSettings.allowAPI = "never" : UserSettings.tabSleeperMin = 99
+        UserSettings.picOp = "0.5" : UserSettings.allowAPI = "never" : UserSettings.tabSleeperMin = 99 : UserSettings.closeMode = "alwaysDiscard"
         page.loadValues()
+        Assert.IsTrue(page.RadioButton14.Checked)
+        page.RadioButton15.Checked = True
+        Assert.AreEqual("alwaysSave", UserSettings.closeMode)
         Assert.AreEqual("50%", page.ComboBox1.Text)
         Assert.IsTrue(page.RadioButton38.Checked)
         Assert.AreEqual(60, page.StyledNumericUpDown1.Value, "kept in the control's range")
@@ -104,8 +90,9 @@ Public Class SettingsPageTests
         page.ToggleSwitch12.Checked = True
         page.txtIP.Text = "proxy.local" : page.txtPort.Text = "3128"
         raise(page.ExButton45, "OnClick", EventArgs.Empty)
+        UserSettings.closeMode = "askMe"
         UserSettings.Load()
-        Assert.AreEqual({"0.8", "True", "12", "proxy.local:3128"}, {UserSettings.picOp, UserSettings.parallelSessions.ToString(), UserSettings.tabSleeperMin.ToString(), UserSettings.proxyString})
+        Assert.AreEqual({"0.8", "True", "12", "proxy.local:3128", "alwaysSave"}, {UserSettings.picOp, UserSettings.parallelSessions.ToString(), UserSettings.tabSleeperMin.ToString(), UserSettings.proxyString, UserSettings.closeMode})
         page.ToggleSwitch12.Checked = False
         Assert.AreEqual("none", UserSettings.proxyString, "proxy switched off")
     End Sub
@@ -123,11 +110,11 @@ Public Class SettingsPageTests
     <Test>
     Public Sub TabLimitOpensTheSettingsInsteadOfAnotherPage()
         UserSettings.maxTabs = True : UserSettings.maxTabsNum = 2 : UserSettings.useManager = False
-        File.WriteAllText(Path.Combine(folder, "a.html"), "<html><title>A</title>a</html>")
+        File.WriteAllText(Path.Combine(dir, "a.html"), "<html><title>A</title>a</html>")
         Dim main As New MainApplication()
         Try
             For i As Integer = 1 To 3
-                main.TabContainer.AddTab(New Uri(Path.Combine(folder, "a.html")).AbsoluteUri, True, main.TabContainer.TabCount)
+                main.TabContainer.AddTab(New Uri(Path.Combine(dir, "a.html")).AbsoluteUri, True, main.TabContainer.TabCount)
             Next
             Assert.AreEqual(3, main.TabContainer.TabCount, "two pages, then the settings")
             Dim s As Settings = main.TabContainer.getSelectedTab.AssociatedInstance

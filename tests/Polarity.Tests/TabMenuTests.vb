@@ -4,25 +4,17 @@ Imports System.Reflection
 ' Issue 7: the main window (the program's own default instance, as the page objects and Functions
 ' reach it) with browser tabs on pages a.html, b.html, c.html in a temporary config folder.
 Public MustInherit Class WindowWithTabs
-    Protected main As MainApplication
+    Inherits WindowFixture
     Protected bar As TabBar
-    Protected dir As String
-    Private oldFolder As String
 
-    <SetUp>
-    Public Sub OpenWindow()
-        dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        For Each n In {"a", "b", "c"}
-            File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>Page " & n.ToUpper & "</title>" & n & "</html>")
-        Next
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        Constants.GLOBAL_CONF_FOLDER = dir
-        UserSettings.useManager = False
-        UserSettings.privateMode = False
+    Protected Overrides Function NewWindow() As MainApplication
         MainApplication.messagePanels = Nothing
-        main = Global.Polarity.My.MyProject.Forms.MainApplication
-        main.Handle.ToInt32()
+        Dim m = Global.Polarity.My.MyProject.Forms.MainApplication
+        m.Handle.ToInt32()
+        Return m
+    End Function
+    <SetUp>
+    Public Sub OpenTabs()
         bar = main.TabContainer
         For Each n In {"c", "b", "a"}
             bar.AddTab(Url(n), True, 0)
@@ -30,24 +22,10 @@ Public MustInherit Class WindowWithTabs
         Pump()
     End Sub
 
-    <TearDown>
-    Public Sub CloseWindow()
-        main.Dispose()
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        UserSettings.useManager = True
-        Directory.Delete(dir, True)
-    End Sub
-
-    Protected Function Url(name As String) As String
-        Return New Uri(Path.Combine(dir, name & ".html")).AbsoluteUri
-    End Function
     ' What each tab shows: the page's address, or polarity://name for an internal page
     Protected Function Tabs() As String
         Return String.Join(" ", bar.TabCollection.Select(Function(t) If(t.TpName = "BrowserApplication", CType(t.AssociatedInstance, BrowserApplication).getGWBHook.Address.Replace(New Uri(dir).AbsoluteUri & "/", "").Replace(".html", ""), "polarity://" & t.TpName.ToLower)))
     End Function
-    Protected Shared Sub Pump()
-        For i = 1 To 5 : Application.DoEvents() : Next
-    End Sub
 End Class
 
 <TestFixture>
@@ -65,9 +43,6 @@ Public Class TabMenuTests
         Pump()
     End Sub
 
-    Private Function Page(i As Integer) As BrowserApplication
-        Return CType(bar.TabCollection(i).AssociatedInstance, BrowserApplication)
-    End Function
 
     <Test>
     Public Sub NewTabItemsAppendTabsWithoutSelectingThem()

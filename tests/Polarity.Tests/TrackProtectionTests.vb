@@ -1,30 +1,23 @@
 Imports System.IO
-Imports System.Reflection
 Imports CefSharp
 
 ' Issues 4 and 11: TrackProtectionList's rules, pBlock in the page's request handling and its panel.
 <TestFixture>
 Public Class TrackProtectionTests
-    Private folder, oldFolder As String
+    Inherits ConfigFolderFixture
 
     <SetUp>
-    Public Sub UseTempConfigFolder()
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        folder = Path.Combine(Path.GetTempPath(), "pl_tpl_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Constants.GLOBAL_CONF_FOLDER = folder
+    Public Sub SwitchBlockingOn()
         UserSettings.pBlock = True : UserSettings.blockRequests = True
     End Sub
 
     <TearDown>
-    Public Sub RemoveTempConfigFolder()
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        Directory.Delete(folder, True)
+    Public Sub SwitchBlockingOff()
         UserSettings.pBlock = False : UserSettings.blockRequests = False : UserSettings.blockDirectIP = False : UserSettings.blockPorts = False
     End Sub
 
     Private Sub WriteList(ParamArray rules As String())
-        File.WriteAllText(Path.Combine(folder, "trackinglist.txt"), String.Join(vbCrLf, rules))
+        File.WriteAllText(Path.Combine(dir, "trackinglist.txt"), String.Join(vbCrLf, rules))
         TrackProtectionList.LoadData()
     End Sub
 
@@ -54,7 +47,7 @@ Public Class TrackProtectionTests
     Public Sub DefaultListIsWrittenAndItsWordAndUrlRulesMatch()
         Dim msg As String = ""
         TrackProtectionList.LoadData()
-        Assert.IsTrue(File.Exists(Path.Combine(folder, "trackinglist.txt")))
+        Assert.IsTrue(File.Exists(Path.Combine(dir, "trackinglist.txt")))
         StringAssert.Contains("/siteopt.js?", Blocked("google-analytics.com", "", "http://google-analytics.com/siteopt.js?v=1"))
         Assert.IsNull(Blocked("google-analytics.com", "", "http://google-analytics.com/ga.js"), "a domain with words needs one of them")
         Assert.AreEqual("Blocked URL with -adtracking.", Blocked("cdn.example", "", "http://cdn.example/js-adtracking.js"))
@@ -77,7 +70,7 @@ Public Class TrackProtectionTests
         Assert.IsTrue(TrackProtectionList.IsProtected("ads.example", "", "http://ads.example/", msg))
         Assert.IsTrue(TrackProtectionList.RemoveProtect("ads.example"))
         Assert.IsFalse(TrackProtectionList.IsProtected("ads.example", "", "http://ads.example/", msg))
-        CollectionAssert.IsSubsetOf({"#-d ads.example", "#+d ads.example", "#+p ads.example"}, File.ReadAllLines(Path.Combine(folder, "trackinglist.txt")))
+        CollectionAssert.IsSubsetOf({"#-d ads.example", "#+d ads.example", "#+p ads.example"}, File.ReadAllLines(Path.Combine(dir, "trackinglist.txt")))
     End Sub
 
     <Test>
@@ -121,16 +114,16 @@ Public Class TrackProtectionTests
         UserSettings.useManager = False
         UserSettings.pBlock = False
         WriteList("-d other.example")
-        File.WriteAllText(Path.Combine(folder, "trackinglist.txt"), "-d tracker.example")
-        File.WriteAllText(Path.Combine(folder, "a.html"), "<title>A</title>")
+        File.WriteAllText(Path.Combine(dir, "trackinglist.txt"), "-d tracker.example")
+        File.WriteAllText(Path.Combine(dir, "a.html"), "<title>A</title>")
         Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
         Dim main As MainApplication = Global.Polarity.My.MyProject.Forms.MainApplication
         Try
             Dim menu = main._0_MainMenu1
             menu.ToggleSwitch28.Checked = False : menu.ToggleSwitch28.Checked = True
-            StringAssert.Contains("pBlock=True", File.ReadAllText(Path.Combine(folder, "preferences.ini")))
+            StringAssert.Contains("pBlock=True", File.ReadAllText(Path.Combine(dir, "preferences.ini")))
             Click(menu.ExButton5)
-            main.TabContainer.AddTab(New Uri(Path.Combine(folder, "a.html")).AbsoluteUri, True, 0)
+            main.TabContainer.AddTab(New Uri(Path.Combine(dir, "a.html")).AbsoluteUri, True, 0)
             Dim page = CType(main.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication)
             page.Navigate("http://tracker.example/pixel")
             StringAssert.Contains("ERR_BLOCKED_BY_CLIENT", page.getGWBHook.PageText)
@@ -141,15 +134,11 @@ Public Class TrackProtectionTests
             Assert.AreEqual("tracker.example", item.Text)
             StringAssert.Contains("Blocked tracker.example domain", item.BlockMessage)
 
-            page.Navigate(New Uri(Path.Combine(folder, "a.html")).AbsoluteUri)
+            page.Navigate(New Uri(Path.Combine(dir, "a.html")).AbsoluteUri)
             Assert.AreEqual(0, page.PageDetails.Count)
         Finally
             Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
             UserSettings.useManager = True
         End Try
-    End Sub
-
-    Private Shared Sub Click(c As Control)
-        c.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 End Class

@@ -2,20 +2,10 @@ Imports System.IO
 
 <TestFixture>
 Public Class UserSettingsTests
-    Private folder As String, oldFolder As String
-
-    <SetUp>
-    Public Sub UseTempConfigFolder()
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        folder = Path.Combine(Path.GetTempPath(), "pl_cfg_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Constants.GLOBAL_CONF_FOLDER = folder
-    End Sub
+    Inherits ConfigFolderFixture
 
     <TearDown>
-    Public Sub RemoveTempConfigFolder()
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        Directory.Delete(folder, True)
+    Public Sub RestoreSettings()
         UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabsNum = 10 : UserSettings.srchEngine = "eco"
         UserSettings.blockPopups = True : UserSettings.closeMode = "askMe" : UserSettings.websec = False
     End Sub
@@ -29,7 +19,7 @@ Public Class UserSettingsTests
         UserSettings.closeMode = "alwaysSave"
         UserSettings.websec = True
         UserSettings.Save()
-        Assert.IsTrue(File.Exists(Path.Combine(folder, "preferences.ini")))
+        Assert.IsTrue(File.Exists(Path.Combine(dir, "preferences.ini")))
 
         UserSettings.homePage = "x" : UserSettings.maxTabsNum = 1 : UserSettings.srchEngine = "eco"
         UserSettings.blockPopups = True : UserSettings.closeMode = "askMe" : UserSettings.websec = False
@@ -44,7 +34,7 @@ Public Class UserSettingsTests
 
     <Test>
     Public Sub BadLinesKeepTheCurrentValues()
-        File.WriteAllText(Path.Combine(folder, "preferences.ini"),
+        File.WriteAllText(Path.Combine(dir, "preferences.ini"),
             "blockPopups=banana" & vbCrLf & "maxTabsNum=abc" & vbCrLf & "closeMode=sometimes" & vbCrLf & "homePage=" & vbCrLf & "noSuchKey=1" & vbCrLf & "websecurity=True" & vbCrLf)
         UserSettings.blockPopups = True : UserSettings.maxTabsNum = 10 : UserSettings.closeMode = "askMe" : UserSettings.homePage = "https://www.ecosia.org/"
         Assert.IsTrue(UserSettings.Load())

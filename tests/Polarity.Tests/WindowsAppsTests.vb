@@ -13,12 +13,8 @@ Public Class WindowsAppsTests
     Private site As String
 
     <OneTimeSetUp>
-    Public Sub StartServer()
-        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        l.Start() : site = "http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port & "/" : l.Stop()
-        server = New HttpListener()
-        server.Prefixes.Add(site)
-        server.Start()
+    Public Sub StartSite()
+        server = WindowHelpers.StartServer(site)
         Call New Threading.Thread(Sub()
                                       While server.IsListening
                                           Try
@@ -48,16 +44,7 @@ Public Class WindowsAppsTests
     Private Shared Function Forms() As Object
         Return Global.Polarity.My.MyProject.Forms
     End Function
-    Private Shared Sub PumpUntil(done As Func(Of Boolean))
-        Dim t = Now.AddSeconds(10)
-        While Not done() AndAlso Now < t
-            Application.DoEvents() : Threading.Thread.Sleep(20)
-        End While
-    End Sub
 
-    Private Function Page(i As Integer) As BrowserApplication
-        Return CType(bar.TabCollection(i).AssociatedInstance, BrowserApplication)
-    End Function
     Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
         c.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
         Pump()
@@ -191,7 +178,7 @@ Public Class WindowsAppsTests
         main.speakText()
         Dim vc As VoiceControl = Forms().VoiceControl
         Assert.AreEqual("read this aloud", vc.Label2.Text)
-        PumpUntil(Function() Not main.isDictating AndAlso Not vc.Visible)
+        Pump(Function() Not main.isDictating AndAlso Not vc.Visible)
         Assert.AreEqual("read this aloud", SpeechLib.SpVoice.Spoken.Last())
         Assert.IsFalse(vc.Visible)
     End Sub
