@@ -70,6 +70,15 @@ Public Class MainFormTests
         Assert.That(Math.Abs((CDate(form.Label1.Text) - Date.Now).TotalSeconds), [Is].LessThan(3))
     End Sub
 
+    <Test, Order(1)>
+    Public Sub HiddenWindowComesBackFromTheTrayIcon()
+        Click(form.PictureBox1)
+        Assert.IsFalse(form.Visible)
+        Dim icon = GetType(MainForm).GetProperty("TrayIcon", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+        GetType(NotifyIcon).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(icon, {EventArgs.Empty})
+        Assert.That(Pump(Function() form.Visible), "the tray icon did not show the window")
+    End Sub
+
     <Test, Order(2)>
     Public Sub PipeMessagesBecomePolarityEvents()
         Dim s As New PipeSender
