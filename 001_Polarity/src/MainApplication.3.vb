@@ -478,6 +478,6 @@ Partial Public Class MainApplication
     ''' <summary>
     ''' This serves the menu text for every language other than en-US.
     ''' </summary>
-    Public Shared ReadOnly m_Resource As ResourceManager
+    Public Shared ReadOnly m_Resource As New ResourceManager("Polarity.Strings", GetType(MainApplication).Assembly)
 
 End Class

@@ -56,12 +56,23 @@ Public Class TabMenuTests
         Assert.AreEqual(0, bar.getSelectedIndex)
     End Sub
 
-    ' m_Resource serves other languages; without it the menu falls back to English at once.
+    ' m_Resource serves the other language the settings offer (es-ES, as the start sets the UI
+    ' culture); a language without its resources falls back to English at once.
     <Test>
-    Public Sub AnotherLanguageWithoutItsResourcesGivesTheEnglishMenu()
-        UserSettings.language = "de-DE"
-        Assert.AreEqual("New tab", Menu(0).MenuItems(0).Text)
-        Assert.AreEqual("en-US", UserSettings.language)
+    Public Sub SpanishMenuFromItsResourcesAndAnotherLanguageFallsBackToEnglish()
+        Dim ui = Threading.Thread.CurrentThread.CurrentUICulture
+        Try
+            UserSettings.language = "es-ES"
+            Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("es-ES")
+            Assert.AreEqual("Nueva pestaña", Menu(0).MenuItems(0).Text)
+            UserSettings.language = "de-DE"
+            Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("de-DE")
+            Assert.AreEqual("New tab", Menu(0).MenuItems(0).Text)
+            Assert.AreEqual("en-US", UserSettings.language)
+        Finally
+            Threading.Thread.CurrentThread.CurrentUICulture = ui
+            UserSettings.language = "en-US"
+        End Try
     End Sub
 
     <Test>
