@@ -171,19 +171,13 @@ Partial Public Class BrowserApplication
         WebControl.Load(toAddress(url))
     End Sub
 
-    'Text that looks like an address (a dot and no spaces, or ":/" or ":\" in the first word) is opened; anything else is searched
-    Public Shared Function isAddress(text As String) As Boolean
-        Dim words As String() = text.Split(" "c)
-        Return text.Contains(".") And Not text.Contains(" ") Or words(0).Contains(":/") Or words(0).Contains(":\")
-    End Function
-
     Public Sub omnibarGo(text As String)
         text = text.Trim()
         AcPanel1.Visible = False
         If text.Length = 0 Then Exit Sub
         If text.StartsWith("polarity://") Then
             MainApplication.TabContainer.AddTab(text, True, associatedTab.Index + 1)
-        ElseIf isAddress(text) Then
+        ElseIf Functions.isAddress(text) Then
             Navigate(text)
         Else
             ' Search terms are not recorded in history in private mode.

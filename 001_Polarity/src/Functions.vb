@@ -28,12 +28,16 @@ Module Functions
     ''' </summary>
     Public Function returnSearchStr(text As String) As String
         text = text.Trim()
-        Dim first As String = text.Split(" "c)(0)
-        If first.Contains(":/") Or first.Contains(":\") Then Return text
-        If text.Contains(".") And Not text.Contains(" ") Then Return "http://" & text
+        If isAddress(text) Then Return If(text.Contains(":/") Or text.Contains(":\"), text, "http://" & text)
         Dim engine As String = Nothing
         If Not searchEngines.TryGetValue(UserSettings.srchEngine.ToLower(), engine) Then engine = searchEngines("eco")
         Return engine & Uri.EscapeDataString(text)
+    End Function
+
+    'Text that looks like an address (a dot and no spaces, or ":/" or ":\" in the first word) is opened; anything else is searched
+    Public Function isAddress(text As String) As Boolean
+        Dim words As String() = text.Split(" "c)
+        Return text.Contains(".") And Not text.Contains(" ") Or words(0).Contains(":/") Or words(0).Contains(":\")
     End Function
 
     ''' <summary>

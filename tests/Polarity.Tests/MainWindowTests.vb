@@ -25,10 +25,10 @@ Public Class MainWindowTests
     <Test>
     Public Sub OmnibarTellsAddressesFromSearchTerms()
         For Each a In {"example.org", "file:///tmp/x y", "C:\temp", "http://host/a b"}
-            Assert.IsTrue(BrowserApplication.isAddress(a), a)
+            Assert.IsTrue(Functions.isAddress(a), a)
         Next
         For Each s In {"hello world", "polarity", "example. org"}
-            Assert.IsFalse(BrowserApplication.isAddress(s), s)
+            Assert.IsFalse(Functions.isAddress(s), s)
         Next
     End Sub
 
