@@ -468,7 +468,7 @@ Public Class MainForm
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' The path is built from the current working directory, so the program must start with
         ' that directory holding PolarSync.exe.
-        Process.Start(System.Environment.CurrentDirectory & "\PolarSync.exe")
+        Process.Start(IO.Path.Combine(System.Environment.CurrentDirectory, "PolarSync.exe"))
 
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -565,7 +565,7 @@ Public Class MainForm
 
                 End Try
             Next
-            Process.Start(System.Environment.CurrentDirectory & "\Polarity.exe")
+            Process.Start(IO.Path.Combine(System.Environment.CurrentDirectory, "Polarity.exe"))
         End If
     End Sub
 

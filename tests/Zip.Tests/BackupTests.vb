@@ -11,7 +11,11 @@ Public Class BackupTests
         If Directory.Exists(conf) Then Directory.Delete(conf, True)
         work = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(work)
-        ' No Polarity.exe here: the restart after each job fails as it would with no browser installed.
+        ' Polarity's build (bin/ of the checkout) is installed in the work folder for the restart after each job.
+        Dim bin = Path.GetFullPath(Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../../bin"))
+        For Each f In Directory.GetFiles(bin)
+            File.Copy(f, Path.Combine(work, Path.GetFileName(f)))
+        Next
         oldDir = Environment.CurrentDirectory
         Environment.CurrentDirectory = work
     End Sub
@@ -34,13 +38,18 @@ Public Class BackupTests
                                 End Sub
         closer.Start()
         Using b As New Zip.Backup
-            Try
-                job(b)
-            Catch ex As ComponentModel.Win32Exception ' Polarity.exe absent, as Button1_Click/Button2_Click swallow it
-            End Try
+            job(b)
         End Using
         closer.Dispose()
         Assert.That(boxes, [Is].EqualTo(1), "restart message shown once")
+        ' The restarted Polarity runs from the work folder and is still up 5 s on (a mono process whose command line names it).
+        Threading.Thread.Sleep(5000)
+        Dim exe = Path.Combine(work, "Polarity.exe")
+        Dim pid = Directory.GetDirectories("/proc").Select(Function(d) Path.GetFileName(d)).FirstOrDefault(Function(n) IsNumeric(n) AndAlso File.Exists("/proc/" & n & "/cmdline") AndAlso File.ReadAllText("/proc/" & n & "/cmdline").Contains(exe))
+        Assert.That(pid, [Is].Not.Null, "Polarity restarted and stayed up")
+        Using p = Diagnostics.Process.GetProcessById(CInt(pid))
+            p.Kill() : p.WaitForExit()
+        End Using
     End Sub
 
     <Test>
