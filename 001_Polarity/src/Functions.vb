@@ -10,7 +10,8 @@ Module Functions
 
     ''' <summary>
     ''' Search addresses by the srchEngine code kept in UserSettings. An unknown code uses Ecosia,
-    ''' the default engine.
+    ''' the default engine; "cst" uses the address typed as UserSettings.customSearch, and "url"
+    ''' (Url Prediction) opens the address the words lead to, the engine's first result.
     ''' </summary>
     Private ReadOnly searchEngines As New Dictionary(Of String, String) From {
         {"eco", "https://www.ecosia.org/search?q="},
@@ -19,7 +20,23 @@ Module Functions
         {"ddg", "https://duckduckgo.com/?q="},
         {"yah", "https://search.yahoo.com/search?p="},
         {"ydx", "https://yandex.com/search/?text="},
-        {"stp", "https://www.startpage.com/do/search?query="}}
+        {"stp", "https://www.startpage.com/do/search?query="},
+        {"ask", "https://www.ask.com/web?q="},
+        {"amz", "https://www.amazon.com/s?k="},
+        {"eby", "https://www.ebay.com/sch/i.html?_nkw="},
+        {"bdu", "https://www.baidu.com/s?wd="},
+        {"blk", "https://blekko.com/ws/?q="},
+        {"aol", "https://search.aol.com/aol/search?q="},
+        {"ytb", "https://www.youtube.com/results?search_query="},
+        {"twt", "https://twitter.com/search?q="},
+        {"wik", "https://en.wikipedia.org/w/index.php?search="},
+        {"dic", "https://www.dictionary.com/browse/"},
+        {"fbk", "https://www.facebook.com/search/top/?q="},
+        {"msf", "https://www.microsoft.com/en-us/search?q="},
+        {"apl", "https://www.apple.com/us/search/"},
+        {"dsc", "https://search.disconnect.me/searchTerms/search?query="},
+        {"wlf", "https://www.wolframalpha.com/input/?i="},
+        {"url", "https://www.google.com/search?btnI=1&q="}}
 
     ''' <summary>
     ''' Returns the address to open for what was typed or spoken. An address (a dot and no spaces,
@@ -29,8 +46,8 @@ Module Functions
     Public Function returnSearchStr(text As String) As String
         text = text.Trim()
         If isAddress(text) Then Return If(text.Contains(":/") Or text.Contains(":\"), text, "http://" & text)
-        Dim engine As String = Nothing
-        If Not searchEngines.TryGetValue(UserSettings.srchEngine.ToLower(), engine) Then engine = searchEngines("eco")
+        Dim engine As String = If(UserSettings.srchEngine = "cst", UserSettings.customSearch, Nothing)
+        If engine = "" AndAlso Not searchEngines.TryGetValue(UserSettings.srchEngine.ToLower(), engine) Then engine = searchEngines("eco")
         Return engine & Uri.EscapeDataString(text)
     End Function
 

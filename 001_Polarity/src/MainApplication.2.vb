@@ -126,6 +126,9 @@ Partial Public Class MainApplication
         ' is not shown.
         If My.Settings.safeMode = True Then
             HasLoadedSettings = True
+            ' Safe mode lasts this run only: the next start is a normal one again.
+            My.Settings.safeMode = False
+            My.Settings.Save()
             notifyUser("Polarity is now browsing in safe mode. Settings have been reset to default while your previous configuration has been saved. Apps and scripts have been disabled.", ToolTipIcon.Info, Nothing, Nothing, Nothing, -1)
         Else
             HasLoadedSettings = UserSettings.Load
@@ -329,7 +332,7 @@ Partial Public Class MainApplication
         TopSites = My.Forms.TopSites
 
         ' Safe mode always skips session restore, whatever closeMode is set to.
-        If UserSettings.closeMode = "alwaysDiscard" Or My.Settings.safeMode = True Then
+        If UserSettings.closeMode = "alwaysDiscard" Or originalSafeMode = True Then
             DevConsole.AddMessageToConsole("closeMode set to alwaysDiscard; navigating to home page", Color.White)
             TabContainer.AddTab(firstSite, True, TabContainer.TabCount)
         Else

@@ -10,10 +10,10 @@ Partial Public Class MenuPanel
     Inherits UserControl
 
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+    Friend Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         Try
             ' A new window is a separate process started from the application's own folder.
-            Process.Start(Application.StartupPath & "\polarity.exe")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "polarity.exe"))
         Catch ex As Exception
             MainApplication.notifyUser("Unable to start a new instance of Polarity.", ToolTipIcon.Error, Nothing, Nothing, Nothing, -1)
         End Try

@@ -19,6 +19,9 @@ Partial Public Class Settings
             {RadioButton1, "checkForUpdatesOnStart=never"}, {RadioButton2, "checkForUpdatesOnStart=startup"}, {RadioButton3, "checkForUpdatesOnStart=weekly"}, {RadioButton4, "checkForUpdatesOnStart=monthly"},
             {RadioButton41, "language=en-US"}, {RadioButton44, "language=es-ES"}, {RadioButton42, "translator=Google"}, {RadioButton43, "translator=Bing"},
             {RadioButton29, "srchEngine=eco"}, {RadioButton9, "srchEngine=ggl"}, {RadioButton12, "srchEngine=bng"}, {RadioButton8, "srchEngine=ddg"}, {RadioButton10, "srchEngine=yah"}, {RadioButton33, "srchEngine=ydx"}, {StyledRadioButton1, "srchEngine=stp"},
+            {RadioButton11, "srchEngine=ask"}, {RadioButton32, "srchEngine=amz"}, {RadioButton31, "srchEngine=eby"}, {RadioButton30, "srchEngine=bdu"}, {RadioButton28, "srchEngine=blk"}, {RadioButton26, "srchEngine=aol"},
+            {RadioButton17, "srchEngine=ytb"}, {RadioButton19, "srchEngine=twt"}, {RadioButton18, "srchEngine=wik"}, {RadioButton20, "srchEngine=dic"}, {RadioButton21, "srchEngine=fbk"}, {RadioButton22, "srchEngine=msf"},
+            {RadioButton23, "srchEngine=apl"}, {RadioButton24, "srchEngine=dsc"}, {RadioButton25, "srchEngine=wlf"}, {RadioButton16, "srchEngine=url"}, {RadioButton34, "srchEngine=cst"}, {TextBox17, "customSearch"},
             {radioFetchGoogle, "searchSuggSrc=ggl"}, {radioFetchDuck, "searchSuggSrc=ddg"}, {radioFetchEco, "searchSuggSrc=eco"}, {radioFetchBaidu, "searchSuggSrc=bdu"}, {radioFetchNone, "searchSuggSrc=none"},
             {StyledRadioButton9, "bookmarksBarDisplay=iconwithtext"}, {StyledRadioButton10, "bookmarksBarDisplay=iconsonly"}, {StyledRadioButton8, "bookmarksBarDisplay=textonly"},
             {StyledRadioButton2, "picmode=tile"}, {StyledRadioButton3, "picmode=zoom"}, {StyledRadioButton4, "picmode=stretch"},
@@ -58,6 +61,7 @@ Partial Public Class Settings
             If TypeOf c Is NumericUpDown Then AddHandler DirectCast(c, NumericUpDown).ValueChanged, AddressOf valueChanged
             If TypeOf c Is DateTimePicker Then AddHandler DirectCast(c, DateTimePicker).ValueChanged, AddressOf valueChanged
             If TypeOf c Is ComboBox Then AddHandler DirectCast(c, ComboBox).SelectedIndexChanged, AddressOf valueChanged
+            If TypeOf c Is TextBox Then AddHandler c.TextChanged, AddressOf valueChanged
         Next
         loadValues()
     End Sub
@@ -149,6 +153,8 @@ Partial Public Class Settings
             ElseIf TypeOf c Is ComboBox Then
                 If Not c.Items.Contains(v) Then c.Items.Add(v)
                 c.SelectedItem = v
+            ElseIf TypeOf c Is TextBox Then
+                c.Text = v
             Else
                 c.Checked = v
             End If
@@ -190,7 +196,7 @@ Partial Public Class Settings
     Private Function shown(c As Object) As Object
         If TypeOf c Is NumericUpDown OrElse TypeOf c Is DateTimePicker Then Return c.Value
         If c Is ComboBox1 Then Return (Val(c.Text) / 100).ToString("0.0#", CultureInfo.InvariantCulture)
-        If TypeOf c Is ComboBox Then Return c.Text
+        If TypeOf c Is ComboBox OrElse TypeOf c Is TextBox Then Return c.Text
         Return c.Checked
     End Function
 
@@ -353,7 +359,7 @@ Partial Public Class Settings
         PictureBox13.Visible = False
     End Sub
 
-    Private Sub actionButton_Click(sender As Object, e As EventArgs) Handles ExButton28.Click, ExButton29.Click, ExButton30.Click, ExButton31.Click, ExButton32.Click, ExButton33.Click, ExButton35.Click, ExButton36.Click, ExButton37.Click, ExButton38.Click, ExButton40.Click, ExButton41.Click, ExButton43.Click, ExButton44.Click, ExButton47.Click, ExButton52.Click
+    Private Sub actionButton_Click(sender As Object, e As EventArgs) Handles ExButton28.Click, ExButton29.Click, ExButton30.Click, ExButton31.Click, ExButton32.Click, ExButton33.Click, ExButton35.Click, ExButton36.Click, ExButton37.Click, ExButton38.Click, ExButton40.Click, ExButton41.Click, ExButton43.Click, ExButton44.Click, ExButton47.Click, ExButton52.Click, ExButton19.Click, ExButton21.Click, ExButton22.Click, ExButton23.Click, ExButton24.Click, ExButton34.Click
         Try
             Select Case sender.Name
                 Case "ExButton28" : Functions.toggleFullScreen()
@@ -370,12 +376,23 @@ Partial Public Class Settings
                 Case "ExButton41", "ExButton52" : globalReset()
                 Case "ExButton43" : MainApplication.TabContainer.AddTab("chrome://plugins", True, MainApplication.TabContainer.TabCount)
                 Case "ExButton44" : About.Show()
-                Case "ExButton47" : MainApplication.openPopupBlocking()
+                Case "ExButton47" : PopUpEx.Show()
+                Case "ExButton19" : MainApplication._0_MainMenu1.Button9_Click(sender, e)
+                Case "ExButton21" : My.Settings.safeMode = True : My.Settings.Save() : Functions.restartTWBP(MainApplication)
+                Case "ExButton22" : CLI.Show()
+                Case "ExButton23" : Call New Document_Explorer(lastBrowserTab()).Show()
+                Case "ExButton24" : Dim jsPad As New Document_Explorer(lastBrowserTab()) : jsPad.Show() : jsPad.TabControl2.SelectedTab = jsPad.TabPage6
+                Case "ExButton34" : MainApplication.openPolarPass()
             End Select
         Catch ex As Exception
             MainApplication.notifyUser("This action is not available on this system.", ToolTipIcon.Error)
         End Try
     End Sub
+
+    ' The page Document Explorer and its console (the JavaScript tester) open on from here: the last browser tab.
+    Private Function lastBrowserTab() As BrowserApplication
+        Return MainApplication.TabContainer.TabCollection.Select(Function(t) TryCast(t.AssociatedInstance, BrowserApplication)).Last(Function(b) b IsNot Nothing)
+    End Function
 
     ' Global Reset: erases the preferences file; the defaults apply from the next start.
     Private Sub globalReset()

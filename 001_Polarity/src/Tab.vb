@@ -101,8 +101,10 @@ Public Class Tab
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         Dim g As Graphics = e.Graphics
         Dim fore As Color = ColorTranslator.FromHtml(If(UserSettings.privateMode, "#FFFFFF", UserSettings.textForeColor))
+        ' The theme's tab colours; in private mode (white text) the selected tab is dark and the others show the window.
+        Dim colours As String() = If(UserSettings.privateMode, {"#737373", "#737373"}, If(Selected, {UserSettings.tabHex1, UserSettings.tabHex2}, {UserSettings.bgTabHex1, UserSettings.bgTabHex2}))
+        If Selected Or Not UserSettings.privateMode Then MainApplication.drawGradient(g, Me, ColorTranslator.FromHtml(colours(0)), ColorTranslator.FromHtml(colours(1)))
         If Selected Then
-            MainApplication.drawGradient(g, Me, ColorTranslator.FromHtml(UserSettings.consoleHex1), ColorTranslator.FromHtml(UserSettings.consoleHex1))
             MainApplication.drawElementBorder(g, Me, True, True, True, False)
         ElseIf Hovered Then
             Using b As New SolidBrush(Color.FromArgb(40, fore))

@@ -17,6 +17,12 @@ Partial Public Class TabBar
         Controls.Add(NewTabButton)
     End Sub
 
+    ' The bar behind the tabs in the theme's window colours; a picture theme or private mode shows the window through it.
+    Protected Overrides Sub OnPaintBackground(e As PaintEventArgs)
+        MyBase.OnPaintBackground(e)
+        If Not UserSettings.pictheme And Not UserSettings.privateMode Then Global.Polarity.MainApplication.drawGradient(e.Graphics, Me, ColorTranslator.FromHtml(UserSettings.windowHex1), ColorTranslator.FromHtml(UserSettings.windowHex2))
+    End Sub
+
     Public ReadOnly Property TabCount As Integer
         Get
             Return TabCollection.Count

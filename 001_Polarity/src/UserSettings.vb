@@ -11,6 +11,7 @@ Module UserSettings
     Public maxTabs As Boolean = False
     Public maxTabsNum As Integer = 10
     Public srchEngine As String = "eco"
+    Public customSearch As String = ""
     Public blockPopups As Boolean = True
     Public checkForUpdatesOnStart As String = "startup"
     Public lastUpdCheck As String = "never"
@@ -221,6 +222,7 @@ Module UserSettings
             WriteLine("maxTabs=" + maxTabs.ToString)
             WriteLine("maxTabsNum=" + maxTabsNum.ToString)
             WriteLine("srchEngine=" + srchEngine)
+            WriteLine("customSearch=" + customSearch)
             WriteLine("blockPopups=" + blockPopups.ToString)
             WriteLine("checkForUpdatesOnStart=" + checkForUpdatesOnStart.ToString)
             WriteLine("favicons=" + favicons.ToString)
@@ -414,6 +416,8 @@ Module UserSettings
         ElseIf line.StartsWith("srchEngine=") = True Then
             ' Any text is accepted here, including an empty value.
             srchEngine = line.Substring(11)
+        ElseIf line.StartsWith("customSearch=") = True Then
+            customSearch = line.Substring(13)
         ElseIf line.StartsWith("blockPopups=") = True Then
             blockPopups = Functions.tryParseBool(line.Substring(12), blockPopups)
         ElseIf line.StartsWith("checkForUpdatesOnStart=") = True Then

@@ -3,72 +3,21 @@ Imports System.Linq
 Imports System.Net
 Imports System.Threading
 
-' Issue 6: each test starts the main window through MainApplication_Load (the default instance, as
-' CloseWind and the modules reach it). Load puts the config folder beside the running program (here
-' the test runner), so it is made afresh there. isDeletingCache stays set, so FormClosed does not end
-' the test runner.
+' Issue 6: the session, close modes, notifications and pipes, through the program's own start.
 <TestFixture>
 Public Class SessionTests
-    Private main As MainApplication
-    Private dir, oldFolder, asked As String
+    Inherits ProgramFixture
+    Private asked As String
     Private answering As Windows.Forms.Timer
 
-    <SetUp>
-    Public Sub NewFolder()
-        dir = Path.Combine(Application.StartupPath, "Polarity_Config")
-        If Directory.Exists(dir) Then Directory.Delete(dir, True)
-        Directory.CreateDirectory(dir)
-        For Each n In {"a", "b", "c"}
-            File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>" & n & "</title></html>")
-        Next
-        oldFolder = Constants.GLOBAL_CONF_FOLDER
-        Constants.GLOBAL_CONF_FOLDER = dir
-        MainApplication.isDeletingCache = True
-        MainApplication.canclose = False
-        Prefs()
-    End Sub
-
     <TearDown>
-    Public Sub Done()
+    Public Sub StopAnswering()
         answering?.Dispose()
-        Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
-        Global.Polarity.My.MyProject.Forms.DevConsole.Hide()
-        Global.Polarity.My.Settings.safeMode = False
-        Global.Polarity.My.Settings.Save()
-        MainApplication.originalSafeMode = False
-        MainApplication.isDeletingCache = False
-        MainApplication.CLISite = Nothing
-        UserSettings.useManager = True
-        UserSettings.debugMode = False
-        Constants.GLOBAL_CONF_FOLDER = oldFolder
-        Directory.Delete(dir, True)
     End Sub
 
-    Private Function Url(n As String) As String
-        Return New Uri(Path.Combine(dir, n & ".html")).AbsoluteUri
-    End Function
-
-    ' preferences.ini: what every start here needs, then the given lines (a later line wins).
-    Private Sub Prefs(ParamArray lines As String())
-        File.WriteAllLines(Path.Combine(dir, "preferences.ini"), {"useManager=False", "hasChangedSearch=True", "checkForUpdatesOnStart=never", "lastUpdCheck=1/1/2026", "debugMode=False", "homePage=" & Url("a"), "closeMode=alwaysSave"}.Concat(lines))
-    End Sub
     Private Function Saved() As String
         Return File.ReadAllText(Path.Combine(dir, "savedTabs.ini"))
     End Function
-
-    Private Function Start(Optional cli As String = Nothing) As MainApplication
-        Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
-        MainApplication.messagePanels = Nothing
-        MainApplication.CLISite = cli
-        main = Global.Polarity.My.MyProject.Forms.MainApplication
-        main.Show()
-        Application.DoEvents()
-        Return main
-    End Function
-    Private Sub CloseMain()
-        main.Close()
-        Assert.IsTrue(Pump(Function() main.IsDisposed), "window closed")
-    End Sub
 
     Private Function Addresses() As String()
         Return main.TabContainer.TabCollection.Select(Function(t) CType(t.AssociatedInstance, BrowserApplication).getGWBHook.Address).ToArray()

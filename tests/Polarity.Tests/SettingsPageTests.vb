@@ -18,7 +18,7 @@ Public Class SettingsPageTests
         If answering IsNot Nothing Then answering.Dispose()
         page.Dispose()
         UserSettings.closeMode = "askMe" : UserSettings.maxTabsNum = 10
-        UserSettings.srchEngine = "eco" : UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabs = False
+        UserSettings.srchEngine = "eco" : UserSettings.customSearch = "" : UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabs = False
         UserSettings.checkForUpdatesOnStart = "startup" : UserSettings.proxyString = "none" : UserSettings.parallelSessions = False
         UserSettings.picOp = "1.0" : UserSettings.allowAPI = "ask" : UserSettings.useManager = True : UserSettings.tabSleeperMin = 5 : Functions.setDefaultTheme()
     End Sub
@@ -144,9 +144,96 @@ Public Class SettingsPageTests
         answerMessageBox()
         page.setHomePage("  ")
         Assert.AreEqual("https://example.org/", UserSettings.homePage, "an empty home page is refused")
-        UserSettings.srchEngine = "eco" : UserSettings.homePage = ""
+        UserSettings.srchEngine = "eco" : UserSettings.customSearch = "" : UserSettings.homePage = ""
         UserSettings.Load()
         Assert.AreEqual("ddg", UserSettings.srchEngine)
         Assert.AreEqual("https://example.org/", UserSettings.homePage)
+    End Sub
+    <Test>
+    Public Sub EveryEngineOfThePageSearchesWithItsOwnAddressAndCustomWithTheTypedOne()
+        page.TextBox17.Text = "https://search.example/find?w="
+        Dim addresses As New List(Of String)
+        For Each r In page.PanelEx6.Controls.OfType(Of RadioButton)().Where(Function(x) x IsNot page.RadioButton27)
+            r.Checked = True
+            addresses.Add(Functions.returnSearchStr("polar bears"))
+        Next
+        Assert.AreEqual(addresses.Count, addresses.Distinct().Count(), "one address each")
+        Assert.IsTrue(addresses.All(Function(a) a.EndsWith("polar%20bears")))
+        page.RadioButton34.Checked = True
+        UserSettings.srchEngine = "eco" : UserSettings.customSearch = ""
+        UserSettings.Load()
+        Assert.AreEqual("https://search.example/find?w=polar%20bears", Functions.returnSearchStr("polar bears"), "Custom, kept")
+    End Sub
+
+    <Test>
+    Public Sub ManagePopUpExceptionsOpensTheListWithoutAnError()
+        MainApplication.messagePanels = Nothing
+        raise(page.ExButton47, "OnClick", EventArgs.Empty)
+        Dim exceptions = Global.Polarity.My.MyProject.Forms.PopUpEx
+        Assert.IsTrue(exceptions.Visible)
+        exceptions.Close()
+        Assert.IsEmpty(Notices())
+    End Sub
+
+    <Test>
+    Public Sub TabsAndTheirBarAreDrawnInTheThemeColours()
+        UserSettings.useManager = False
+        File.WriteAllText(Path.Combine(dir, "a.html"), "<html><title>A</title>a</html>")
+        page.TextBox1.Text = "#00FF00" : page.TextBox2.Text = "#00FF00"
+        page.TextBox3.Text = "#FF0000" : page.TextBox4.Text = "#FF0000"
+        page.TextBox5.Text = "#0000FF" : page.TextBox6.Text = "#0000FF"
+        raise(page.Button15, "OnClick", EventArgs.Empty)
+        ' Each control as it paints itself (Mono's DrawToBitmap leaves out the children), a pixel near its top middle.
+        Dim colourOf = Function(c As Control) As Integer
+                           Using shot As New Bitmap(c.Width, c.Height)
+                               c.DrawToBitmap(shot, New Rectangle(Point.Empty, shot.Size))
+                               Return shot.GetPixel(c.Width \ 2, 3).ToArgb()
+                           End Using
+                       End Function
+        Using main As New MainApplication()
+            For i = 0 To 1
+                main.TabContainer.AddTab(New Uri(Path.Combine(dir, "a.html")).AbsoluteUri, i = 0, i)
+            Next
+            Assert.AreEqual({Color.Red.ToArgb(), Color.Blue.ToArgb(), Color.Lime.ToArgb()}, {colourOf(main.TabContainer.TabCollection(0)), colourOf(main.TabContainer.TabCollection(1)), colourOf(main.TabContainer)}, "selected tab, background tab, the bar")
+        End Using
+    End Sub
+End Class
+
+' The Actions panel's "Open..." buttons from a settings tab of the started program.
+<TestFixture>
+Public Class SettingsActionsTests
+    Inherits ProgramFixture
+
+    Private Function SettingsTab() As Settings
+        main.TabContainer.AddTab("polarity://settings", True, main.TabContainer.TabCount)
+        Return main.TabContainer.getSelectedTab.AssociatedInstance
+    End Function
+
+    <Test>
+    Public Sub EnterSafeModeRestartsIntoOneSafeStart()
+        Start()
+        Click(SettingsTab().ExButton21)
+        Assert.IsTrue(Pump(Function() main.IsDisposed), "restarted")
+        Assert.IsTrue(Global.Polarity.My.Settings.safeMode)
+        Start()
+        StringAssert.StartsWith("Polarity is now browsing in safe mode.", Notices()(0))
+        Assert.IsFalse(Global.Polarity.My.Settings.safeMode, "the next start is a normal one")
+        CloseMain()
+        Start()
+        Assert.IsFalse(MainApplication.originalSafeMode)
+        Assert.IsEmpty(Notices())
+    End Sub
+
+    <Test>
+    Public Sub DocumentExplorerAndConsoleOpenFromTheActionsPanel()
+        Start()
+        Dim s = SettingsTab()
+        Click(s.ExButton23)
+        Dim explorer = Application.OpenForms.OfType(Of Document_Explorer)().Single()
+        Assert.AreSame(main.TabContainer.TabCollection(0).AssociatedInstance, explorer.tabToken, "on the page of the browser tab")
+        explorer.Close()
+        Click(s.ExButton22)
+        Assert.IsTrue(Global.Polarity.My.MyProject.Forms.CLI.Visible)
+        Global.Polarity.My.MyProject.Forms.CLI.Close()
     End Sub
 End Class

@@ -54,6 +54,69 @@ Public MustInherit Class WindowFixture
     End Function
 End Class
 
+' Each test starts the main window through MainApplication_Load (the default instance, as
+' CloseWind and the modules reach it). Load puts the config folder beside the running program (here
+' the test runner), so it is made afresh there. isDeletingCache stays set, so FormClosed does not end
+' the test runner.
+Public MustInherit Class ProgramFixture
+    Protected main As MainApplication
+    Protected dir As String
+    Private oldFolder As String
+
+    <SetUp>
+    Public Sub NewFolder()
+        dir = Path.Combine(Application.StartupPath, "Polarity_Config")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        For Each n In {"a", "b", "c"}
+            File.WriteAllText(Path.Combine(dir, n & ".html"), "<html><title>" & n & "</title></html>")
+        Next
+        oldFolder = Constants.GLOBAL_CONF_FOLDER
+        Constants.GLOBAL_CONF_FOLDER = dir
+        MainApplication.isDeletingCache = True
+        MainApplication.canclose = False
+        Prefs()
+    End Sub
+
+    <TearDown>
+    Public Sub Done()
+        Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
+        Global.Polarity.My.MyProject.Forms.DevConsole.Hide()
+        Global.Polarity.My.Settings.safeMode = False
+        Global.Polarity.My.Settings.Save()
+        MainApplication.originalSafeMode = False
+        MainApplication.isDeletingCache = False
+        MainApplication.CLISite = Nothing
+        UserSettings.useManager = True
+        UserSettings.debugMode = False
+        Constants.GLOBAL_CONF_FOLDER = oldFolder
+        Directory.Delete(dir, True)
+    End Sub
+
+    Protected Function Url(n As String) As String
+        Return New Uri(Path.Combine(dir, n & ".html")).AbsoluteUri
+    End Function
+
+    ' preferences.ini: what every start here needs, then the given lines (a later line wins).
+    Protected Sub Prefs(ParamArray lines As String())
+        File.WriteAllLines(Path.Combine(dir, "preferences.ini"), {"useManager=False", "hasChangedSearch=True", "checkForUpdatesOnStart=never", "lastUpdCheck=1/1/2026", "debugMode=False", "homePage=" & Url("a"), "closeMode=alwaysSave"}.Concat(lines))
+    End Sub
+
+    Protected Function Start(Optional cli As String = Nothing) As MainApplication
+        Global.Polarity.My.MyProject.Forms.MainApplication = Nothing
+        MainApplication.messagePanels = Nothing
+        MainApplication.CLISite = cli
+        main = Global.Polarity.My.MyProject.Forms.MainApplication
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+    Protected Sub CloseMain()
+        main.Close()
+        Assert.IsTrue(Pump(Function() main.IsDisposed), "window closed")
+    End Sub
+End Class
+
 ' What the fixtures do to the program's windows.
 Friend Module WindowHelpers
     ' A click as the user's, then the window's queued work.
