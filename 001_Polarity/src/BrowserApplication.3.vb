@@ -265,8 +265,13 @@ Partial Public Class BrowserApplication
         If UserSettings.privateMode = False AndAlso Not WebControl.Address.StartsWith("polarity:") Then PLHistory.AddHistoryItem(New PolarityAppletItem(WebControl.Address, Title, PLHistory.ReturnTimeString))
     End Sub
 
+    ' Reading mode hides the omnibar row but its menu button, from which Reader Mode leaves it again.
+    Public isReading As Boolean
     Public Sub toggleReadingMode(b As Boolean)
-        Panel1.Visible = Not b
+        isReading = b
+        For Each c As Control In Panel1.Controls
+            If c IsNot ExButton6 Then c.Visible = Not b
+        Next
         FlowLayoutPanel1.Visible = Not b AndAlso UserSettings.showBookmarksBar
     End Sub
 

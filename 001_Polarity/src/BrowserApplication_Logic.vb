@@ -100,20 +100,20 @@ Partial Public Class BrowserApplication
 
                 Next
 
-                For histArrClick = 0 To PLHistory.URLsArray.Length - 1
+                For Each histItem As PolarityAppletItem In PLHistory.HistoryCollection.Values
 
-                    If PLHistory.URLsArray(histArrClick).Contains(WaterMarkTextBox1.Text) Then
+                    If histItem.URL.Contains(WaterMarkTextBox1.Text) Then
 
                         If histItems.Count = 2 Then Exit For
 
                         If histItems.Count > 0 Then
                             For itemCount = 0 To histItems.Count - 1
-                                If histItems(itemCount).Split("@")(1) <> PLHistory.NamesArray(histArrClick) Then
-                                    histItems.Add(PLHistory.URLsArray(histArrClick) + "@" + PLHistory.NamesArray(histArrClick))
+                                If histItems(itemCount).Split("@")(1) <> histItem.Name Then
+                                    histItems.Add(histItem.URL + "@" + histItem.Name)
                                 End If
                             Next
                         Else
-                            histItems.Add(PLHistory.URLsArray(histArrClick) + "@" + PLHistory.NamesArray(histArrClick))
+                            histItems.Add(histItem.URL + "@" + histItem.Name)
                         End If
 
                     End If

@@ -128,15 +128,8 @@ Partial Public Class MainApplication
             ' no vault file exists or when the user chose the system password.
             If Not My.Computer.Info.OSFullName.Contains("Windows 10") And (Not My.Computer.FileSystem.FileExists(GLOBAL_CONF_FOLDER & "\mpf.ppef") Or usingSystem = True) Then
                 If Not String.IsNullOrWhiteSpace(pass) Then
-                    ' Where the platform has no account store (no AccountManagement assembly) the
-                    ' password counts as not valid; the lambda keeps that assembly out of this
-                    ' method's own loading.
-                    Dim valid As Boolean
-                    Try
-                        valid = (Function() New PrincipalContext(ContextType.Machine).ValidateCredentials(System.Environment.UserName, pass))()
-                    Catch ex As Exception
-                    End Try
-                    If valid Then
+                    Dim context As New PrincipalContext(ContextType.Machine)
+                    If context.ValidateCredentials(System.Environment.UserName, pass) Then
                         PolarPass.Show()
                     Else
                         MessageBox.showMessage("PolarPass", "Invalid password. Please the correct password.", MessageBox.MessageBoxState.Fatal, "Ok", False, False, Me)

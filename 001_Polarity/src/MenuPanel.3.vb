@@ -46,7 +46,9 @@ Partial Public Class MenuPanel
 
     Private Sub ExButton4_Click(sender As Object, e As EventArgs) Handles btnReader.Click
         ' Running a javascript: address executes the script in the current page before reading
-        ' mode is switched on.
+        ' mode is switched on; in reading mode the button leaves it.
+        Dim page As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
+        If page.isReading Then page.toggleReadingMode(False) : Exit Sub
         DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).Navigate("javascript:(%0A%28function%28%29%7Bwindow.baseUrl%3D%27//www.readability.com%27%3Bwindow.readabilityToken%3D%27%27%3Bvar%20s%3Ddocument.createElement%28%27script%27%29%3Bs.setAttribute%28%27type%27%2C%27text/javascript%27%29%3Bs.setAttribute%28%27charset%27%2C%27UTF-8%27%29%3Bs.setAttribute%28%27src%27%2CbaseUrl%2B%27/bookmarklet/read.js%27%29%3Bdocument.documentElement.appendChild%28s%29%3B%7D%29%28%29)")
         DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).toggleReadingMode(True)
     End Sub

@@ -160,6 +160,19 @@ Public Class BookmarksHistoryTests
     End Sub
 
     <Test>
+    Public Sub OmnibarSuggestsAPageVisitedNowAndNoClearedOne()
+        Dim p = OpenPage(Url("b"))
+        p.WaterMarkTextBox1.Text = "b.html"
+        p.WatermarkBoxUpdate()
+        Dim shown = Function() p.AcPanel1.PanelEx1.Controls.Cast(Of Control).Select(Function(c) c.Text).ToArray()
+        Assert.AreEqual({"Page B", "b.html"}, shown(), "the visit, then the search")
+        Call New HistAPI(Nothing).clear()
+        p.AcPanel1.PanelEx1.Controls.Clear() ' as typing does before each update
+        p.WatermarkBoxUpdate()
+        Assert.AreEqual({"b.html"}, shown())
+    End Sub
+
+    <Test>
     Public Sub PagesAndSearchesAreListedOnTheHistoryPageOpenedAndCleared()
         Dim p = OpenPage(Url("a"))
         p.omnibarGo("blue whales")

@@ -144,11 +144,13 @@ Public Class MenuToolsTests
     End Sub
 
     <Test>
-    Public Sub ReaderRunsItsScriptOnThePageAndHidesTheToolbar()
+    Public Sub ReaderRunsItsScriptOnThePageHidesTheToolbarButItsMenuButtonAndIsLeftThere()
         Click(Menu.btnReader)
         Assert.AreEqual(Url("a"), Page().getGWBHook.Address)
         StringAssert.Contains("/bookmarklet/read.js", Page().getGWBHook.ExecutedScripts.Last)
-        Assert.IsFalse(Shown(Page().Panel1))
+        Assert.AreEqual({False, True}, {Shown(Page().WaterMarkTextBox1), Shown(Page().ExButton6)})
+        Click(Menu.btnReader)
+        Assert.AreEqual({True, True}, {Shown(Page().WaterMarkTextBox1), Shown(Page().ExButton6)})
     End Sub
 
     <Test>
@@ -208,25 +210,34 @@ Public Class MenuToolsTests
         ext.Close()
     End Sub
 
-    ' Where the system's accounts can't be asked (no vault file yet), the password is refused;
-    ' with the vault, only its master password opens PolarPass.
+    ' With no vault yet, the account password (the stand-in's POLARITY_ACCOUNT_PASSWORD) opens PolarPass, where a
+    ' master password is set; from then on only the master password opens it.
     <Test>
-    Public Sub PolarPassOpensOnlyWithTheMasterPassword()
-        For Each pass In {"any", "wrong"}
-            Dim told As String = Nothing
-            Answer(Typed(pass), Sub(f)
-                                    told = f.Text
-                                    Press(f, "Ok")
-                                End Sub)
+    Public Sub PolarPassOpensWithTheAccountPasswordFirstThenOnlyWithTheMasterPassword()
+        Dim refused = Function(pass As String) As Boolean
+                          Dim told As String = Nothing
+                          Answer(Typed(pass), Sub(f)
+                                                  told = f.Text
+                                                  Press(f, "Ok")
+                                              End Sub)
+                          Click(Menu.btnPolarPass)
+                          Return told = "PolarPass" AndAlso Not Application.OpenForms.OfType(Of PolarPass).Any()
+                      End Function
+        Environment.SetEnvironmentVariable("POLARITY_ACCOUNT_PASSWORD", "account")
+        Try
+            Assert.IsTrue(refused("wrong"))
+            Answer(Typed("account"), Typed("right"))
             Click(Menu.btnPolarPass)
-            Assert.AreEqual("PolarPass", told, pass)
-            Assert.IsEmpty(Application.OpenForms.OfType(Of PolarPass))
-            File.WriteAllText(Path.Combine(dir, "mpf.ppef"), Functions.Encrypt("right"))
-        Next
-        Answer(Typed("right"))
-        Click(Menu.btnPolarPass)
-        Assert.AreEqual(1, Application.OpenForms.OfType(Of PolarPass).Count)
-        CloseAll(Of PolarPass)()
+            Click(Application.OpenForms.OfType(Of PolarPass).Single().Button4)
+            CloseAll(Of PolarPass)()
+            Assert.IsTrue(refused("account"), "the vault's master password is asked now")
+            Answer(Typed("right"))
+            Click(Menu.btnPolarPass)
+            Assert.AreEqual(1, Application.OpenForms.OfType(Of PolarPass).Count)
+            CloseAll(Of PolarPass)()
+        Finally
+            Environment.SetEnvironmentVariable("POLARITY_ACCOUNT_PASSWORD", Nothing)
+        End Try
     End Sub
 
     <Test>
