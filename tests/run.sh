@@ -11,15 +11,16 @@ passed=0; failed=0
 for t in tests/*.Tests; do
   n=$(basename "$t")
   if ! dotnet build "$t/$n.vbproj" -nologo -v q -clp:ErrorsOnly; then failed=$((failed+1)); continue; fi
-  # Mono itself may abort now and then (no managed frame on the stack): then the runner
-  # gives no count, its last test and the abort's first lines are shown, and it runs once more.
+  # The tests run in the runner's own domain (--domain=None, their folder on MONO_PATH): Mono may
+  # abort while it unloads a test domain, before the count is printed. Should it still abort
+  # with no count, the last test and the abort's first lines are shown, and it runs once more.
   for try in 1 2; do
     home=$(mktemp -d); mkdir "$home/home"
     # A fresh copy of the runner each time: the program keeps its config folder beside the
     # running executable (Application.StartupPath), so no state is left between runs.
     cp -r ~/.nuget/packages/nunit.consolerunner/3.22.0/tools "$home/runner"
     runner=$home/runner/nunit3-console.exe
-    out=$(TMPDIR=$home HOME=$home/home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config xvfb-run -a mono "$runner" --inprocess --noresult --labels=Before "$t/bin/Debug/net48/$n.dll" 2>&1)
+    out=$(TMPDIR=$home HOME=$home/home XDG_DATA_HOME=$home/.local/share XDG_CONFIG_HOME=$home/.config MONO_PATH=$PWD/$t/bin/Debug/net48 xvfb-run -a mono "$runner" --inprocess --domain=None --noresult --labels=Before "$t/bin/Debug/net48/$n.dll" 2>&1)
     rm -rf "$home"
     line=$(echo "$out" | grep -E '^\s*Test Count:' | tail -1)
     [ -n "$line" ] && break
