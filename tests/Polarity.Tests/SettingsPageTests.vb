@@ -225,13 +225,21 @@ Public Class SettingsActionsTests
     End Sub
 
     <Test>
-    Public Sub DocumentExplorerAndConsoleOpenFromTheActionsPanel()
+    Public Sub DocumentExplorerJSPadAndConsoleOpenFromTheActionsPanel()
         Start()
+        Click(main.TabContainer.NewTabButton)
+        Dim newTab = main.TabContainer.getSelectedTab.AssociatedInstance
         Dim s = SettingsTab()
-        Click(s.ExButton23)
-        Dim explorer = Application.OpenForms.OfType(Of Document_Explorer)().Single()
-        Assert.AreSame(main.TabContainer.TabCollection(0).AssociatedInstance, explorer.tabToken, "on the page of the browser tab")
-        explorer.Close()
+        ' The New Tab page holds a line of some 89,000 characters (its jQuery copy).
+        For Each b In {s.ExButton23, s.ExButton24}
+            Dim t = Stopwatch.StartNew()
+            Click(b)
+            Dim explorer = Application.OpenForms.OfType(Of Document_Explorer)().Single()
+            Assert.Less(t.Elapsed.TotalSeconds, 15, b.Text)
+            Assert.AreSame(newTab, explorer.tabToken, "on the page of the last browser tab")
+            Assert.AreEqual(File.ReadAllText(Path.Combine(dir, "new_tab.html")), explorer.rtbSource.Text)
+            explorer.Close()
+        Next
         Click(s.ExButton22)
         Assert.IsTrue(Global.Polarity.My.MyProject.Forms.CLI.Visible)
         Global.Polarity.My.MyProject.Forms.CLI.Close()
