@@ -51,6 +51,7 @@ Partial Public Class Bookmarks
             favURLsArray = bookmarkLn2.Split(CChar("|"))
 
         Catch ex As Exception
+            FileClose(1, 2)
         End Try
     End Sub
 End Class
