@@ -22,7 +22,7 @@ Partial Public Class BrowserApplication
             .JsDialogHandler = Me,
             .KeyboardHandler = Me,
             .GeolocationHandler = Me,
-            .BrowserSettings = New BrowserSettings() With {.DefaultEncoding = "UTF-8", .UniversalAccessFromFileUrlsAllowed = CefState.Enabled}
+            .BrowserSettings = New BrowserSettings() With {.DefaultEncoding = "UTF-8", .UniversalAccessFromFileUrlsAllowed = CefState.Disabled}
         }
         Me.Controls.Add(WebControl)
 
