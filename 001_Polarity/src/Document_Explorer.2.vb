@@ -19,7 +19,13 @@ Partial Public Class Document_Explorer
                 'If the file is the quick view page, don't fetch the document externally.
             Else
                 Application.DoEvents()
+                Dim loaded As New Threading.Tasks.TaskCompletionSource(Of Boolean)
+                Dim onLoaded As WebBrowserDocumentCompletedEventHandler = Sub(s, args) loaded.TrySetResult(True)
+                AddHandler deWB.DocumentCompleted, onLoaded
                 deWB.Navigate(tabToken.getGWBHook.Address)
+                ' A WebBrowser with no engine behind it (Mono) stays uninitialized and never completes.
+                If deWB.ReadyState <> WebBrowserReadyState.Uninitialized Then Await loaded.Task
+                RemoveHandler deWB.DocumentCompleted, onLoaded
                 deWB.AllowNavigation = False
 
 
