@@ -192,7 +192,9 @@ Public Class FavoritesBarItem
     End Sub
 
     Private Sub faviconLoader_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles faviconLoader.RunWorkerCompleted
-        Image = e.Result
+        If Not (siteURL.StartsWith("file:///") Or siteTitle = "New Tab" Or siteTitle = "Browsing in Private Mode" Or siteTitle = "Reported Attack Page!") Then
+            Image = e.Result
+        End If
     End Sub
 
     Private Sub mnuRename_Click(sender As Object, e As EventArgs) Handles mnuRename.Click
