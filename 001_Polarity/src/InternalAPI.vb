@@ -24,9 +24,11 @@ Public Class DeveloperAPI
                                       Result = If(response.Success, If(response.Result, "null"), response.Message)
                                   End If
                                   If t.IsCompleted Then
-                                      MessageBox.showMessage("WebControl Response", Result, MessageBox.MessageBoxState.Info, "OK")
+                                      curTab.Invoke(Sub()
+                                                        MessageBox.showMessage("WebControl Response", Result, MessageBox.MessageBoxState.Info, "OK")
+                                                    End Sub)
                                   End If
-                              End Function, TaskScheduler.FromCurrentSynchronizationContext())
+                              End Function, TaskScheduler.Default)
         End If
 
 
@@ -40,11 +42,13 @@ Public Class DeveloperAPI
             Dim save As New SaveFileDialog
             save.Filter = "HTML Web Page |*.html|CSS File |*.css|Java Script Source Code|*.js"
             save.Title = "Save Page As"
-            If Not save.ShowDialog = DialogResult.Cancel Then
-                My.Computer.FileSystem.WriteAllText(save.FileName, s, False)
-            End If
+            curTab.Invoke(Sub()
+                              If Not save.ShowDialog = DialogResult.Cancel Then
+                                  My.Computer.FileSystem.WriteAllText(save.FileName, s, False)
+                              End If
+                          End Sub)
         Catch ex As Exception
-
+            MainApplication.notifyUser("Unable to save page.", ToolTipIcon.[Error])
         End Try
     End Function
 
@@ -53,11 +57,13 @@ Public Class DeveloperAPI
         load.Filter = "HTML|*.html|HTM|*.htm"
         load.Multiselect = False
         Dim FilePath As String = ""
-        If Not load.ShowDialog = DialogResult.Cancel Then
-            FilePath = load.FileName & "@" & File.ReadAllText(load.FileName)
-        Else
-            FilePath = "null"
-        End If
+        curTab.Invoke(Sub()
+                          If Not load.ShowDialog = DialogResult.Cancel Then
+                              FilePath = load.FileName & "@" & File.ReadAllText(load.FileName)
+                          Else
+                              FilePath = "null"
+                          End If
+                      End Sub)
         Return FilePath
     End Function
 
@@ -77,7 +83,7 @@ Public Class DeveloperAPI
                 FileSave.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
                 FileSave.Filter = "HTML|*.html|HTM|*.htm"
                 Dim fileSaved As String = ""
-                If FileSave.ShowDialog() <> DialogResult.Cancel Then
+                If curTab.Invoke(Function() FileSave.ShowDialog()) <> DialogResult.Cancel Then
                     If File.Exists(FileSave.FileName) Then
                         File.WriteAllText(FileSave.FileName, source)
                         MainApplication.notifyUser("Saved HTML file as " & FileSave.FileName, ToolTipIcon.Info)
@@ -91,6 +97,7 @@ Public Class DeveloperAPI
                 If Len(fileSaved) = 0 Then
                     fileSaved = "null"
                 End If
+                Return fileSaved
             End If
         Catch ex As Exception
             MainApplication.notifyUser("Unable to save HTML.", ToolTipIcon.[Error])
@@ -117,8 +124,8 @@ Public Class ExtensionAPI
         Dim script As String
         For Each file As String In files
             script = IO.File.ReadAllText(file)
-            MainApplication.scriptArray.Add(script)
-            My.Settings.Scripts.Add(script)
+            If Not MainApplication.scriptArray.Contains(script) Then MainApplication.scriptArray.Add(script)
+            If Not My.Settings.Scripts.Contains(script) Then My.Settings.Scripts.Add(script)
         Next
         MainApplication.notifyUser("All extensions enabled.", ToolTipIcon.Info)
     End Function
@@ -192,7 +199,7 @@ Public Class FavAPI
         Dim favString As String = ""
         If Not UserSettings.allowAPI = "ask" OrElse Not MessageBox.showMessage("Polarity API", "This app (" & curTab.Title & ") wants to read all your favorites. Do you wish to continue?", MessageBox.MessageBoxState.Warning, "Yes", True) = DialogResult.Cancel Then
             FileOpen(1, Constants.GLOBAL_CONF_FOLDER & "\favURLs.ini", OpenMode.Input)
-            favString = LineInput(1)
+            If Not EOF(1) Then favString = LineInput(1)
             FileClose(1)
             Return favString
         End If
@@ -212,7 +219,7 @@ Public Class HistAPI
         Dim histString As String = ""
         If Not UserSettings.allowAPI = "ask" OrElse Not MessageBox.showMessage("Polarity API", "This app (" & curTab.Title & ") wants to read all your history. Do you wish to continue?", MessageBox.MessageBoxState.Warning, "Yes", True) = DialogResult.Cancel Then
             FileOpen(1, Constants.GLOBAL_CONF_FOLDER & "\history.ini", OpenMode.Input)
-            histString = LineInput(1)
+            If Not EOF(1) Then histString = LineInput(1)
             FileClose(1)
             Return histString
         End If
