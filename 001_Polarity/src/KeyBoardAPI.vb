@@ -242,6 +242,9 @@ Public Class KeyBoardAPI
                               End Sub)
             End If
         Catch ex As Exception
+            curTab.Invoke(Sub()
+                              MessageBox.showMessage("Save Page As", "The page could not be saved: " + ex.Message, MessageBox.MessageBoxState.Warning, "Ok", False, False, curTab.ParentForm)
+                          End Sub)
 
         End Try
         Return Nothing
