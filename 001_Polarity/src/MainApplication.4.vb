@@ -128,13 +128,14 @@ Partial Public Class MainApplication
             ' no vault file exists or when the user chose the system password.
             If Not My.Computer.Info.OSFullName.Contains("Windows 10") And (Not My.Computer.FileSystem.FileExists(GLOBAL_CONF_FOLDER & "\mpf.ppef") Or usingSystem = True) Then
                 If Not String.IsNullOrWhiteSpace(pass) Then
-                    Dim context As New PrincipalContext(ContextType.Machine)
-                    If context.ValidateCredentials(System.Environment.UserName, pass) Then
-                        PolarPass.Show()
-                    Else
-                        MessageBox.showMessage("PolarPass", "Invalid password. Please the correct password.", MessageBox.MessageBoxState.Fatal, "Ok", False, False, Me)
-                        Exit Sub
-                    End If
+                    Using context As New PrincipalContext(ContextType.Machine)
+                        If context.ValidateCredentials(System.Environment.UserName, pass) Then
+                            PolarPass.Show()
+                        Else
+                            MessageBox.showMessage("PolarPass", "Invalid password. Please the correct password.", MessageBox.MessageBoxState.Fatal, "Ok", False, False, Me)
+                            Exit Sub
+                        End If
+                    End Using
                 End If
             Else
                 ' Without a vault file there is nothing to compare against, so the prompt is shown

@@ -8,6 +8,8 @@ Namespace System.DirectoryServices.AccountManagement
     End Enum
 
     Public Class PrincipalContext
+        Implements IDisposable
+
         Public Sub New(contextType As ContextType)
         End Sub
 
@@ -16,5 +18,9 @@ Namespace System.DirectoryServices.AccountManagement
             Dim accountPassword As String = Environment.GetEnvironmentVariable("POLARITY_ACCOUNT_PASSWORD")
             Return Not String.IsNullOrEmpty(accountPassword) AndAlso userName = Environment.UserName AndAlso password = accountPassword
         End Function
+
+        ''' <summary>Nothing is held open.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 End Namespace
