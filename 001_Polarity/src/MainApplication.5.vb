@@ -132,14 +132,14 @@ Partial Public Class MainApplication
             End If
         Next
 
-        ' Any failure in this block, such as a missing Cache folder, is swallowed and skips the
-        ' parallel-session deletions that follow.
+        ' Any failure in this block is swallowed and skips the parallel-session deletions that
+        ' follow.
         Try
             If clearDataExit = True Then
                 'Destroy history files.
                 PLHistory.DeleteHistory()
 
-                Directory.Delete(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace((Application.ProductVersion()), "") + "\Cache\", True)
+                If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace((Application.ProductVersion()), "") + "\Cache\") Then Directory.Delete(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace((Application.ProductVersion()), "") + "\Cache\", True)
             End If
 
             'If parallel sessions are running, we can't work with the cache here. Defer it.
