@@ -225,6 +225,7 @@ Partial Public Class MainApplication
         On Error Resume Next
 
         bgRect = New Rectangle(New Point(0, 0), New Size(ctrl.Width, ctrl.Height))
+        If bgTexture IsNot Nothing Then bgTexture.Dispose()
         bgTexture = New Drawing2D.LinearGradientBrush(bgRect, topColour, bottomColour, Drawing2D.LinearGradientMode.Vertical)
         bgTexture.Blend = New Drawing2D.Blend
 
@@ -233,16 +234,20 @@ Partial Public Class MainApplication
     Public Shared Sub drawElementBorder(g As Graphics, ctrl As Control, doLeft As Boolean, doRight As Boolean, doTop As Boolean, doBottom As Boolean)
         ' Left and right lines span the full height, while top and bottom run from x=1 to width-2
         ' so corner pixels are drawn only once.
-        If doLeft Then g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderInHex)), 1), 0, 0, 0, ctrl.Height - 1)
-        If doRight Then g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderInHex)), 1), ctrl.Width - 1, 0, ctrl.Width - 1, ctrl.Height - 1)
-        If doTop Then g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderInHex)), 1), 1, 0, ctrl.Width - 2, 0)
-        If doBottom Then g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderInHex)), 1), 1, ctrl.Height - 1, ctrl.Width - 2, ctrl.Height - 1)
+        Using borderPen As New Pen(ColorTranslator.FromHtml(UserSettings.borderInHex), 1)
+            If doLeft Then g.DrawLine(borderPen, 0, 0, 0, ctrl.Height - 1)
+            If doRight Then g.DrawLine(borderPen, ctrl.Width - 1, 0, ctrl.Width - 1, ctrl.Height - 1)
+            If doTop Then g.DrawLine(borderPen, 1, 0, ctrl.Width - 2, 0)
+            If doBottom Then g.DrawLine(borderPen, 1, ctrl.Height - 1, ctrl.Width - 2, ctrl.Height - 1)
+        End Using
     End Sub
     Public Sub drawElementBorder(g As Graphics, c As Color, ctrl As Control, doLeft As Boolean, doRight As Boolean, doTop As Boolean, doBottom As Boolean)
-        If doLeft Then g.DrawLine(New Pen(New SolidBrush(c), 1), 0, 0, 0, ctrl.Height - 1)
-        If doRight Then g.DrawLine(New Pen(New SolidBrush(c), 1), ctrl.Width - 1, 0, ctrl.Width - 1, ctrl.Height - 1)
-        If doTop Then g.DrawLine(New Pen(New SolidBrush(c), 1), 1, 0, ctrl.Width - 2, 0)
-        If doBottom Then g.DrawLine(New Pen(New SolidBrush(c), 1), 1, ctrl.Height - 1, ctrl.Width - 2, ctrl.Height - 1)
+        Using borderPen As New Pen(c, 1)
+            If doLeft Then g.DrawLine(borderPen, 0, 0, 0, ctrl.Height - 1)
+            If doRight Then g.DrawLine(borderPen, ctrl.Width - 1, 0, ctrl.Width - 1, ctrl.Height - 1)
+            If doTop Then g.DrawLine(borderPen, 1, 0, ctrl.Width - 2, 0)
+            If doBottom Then g.DrawLine(borderPen, 1, ctrl.Height - 1, ctrl.Width - 2, ctrl.Height - 1)
+        End Using
     End Sub
     Public Sub MainApplication_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
@@ -261,10 +266,12 @@ Partial Public Class MainApplication
 
             ' The outer 1 px frame is always drawn, even with a picture theme, where the gradient
             ' is skipped.
-            e.Graphics.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderOutHex)), 1), 0, 0, 0, Me.Height - 1)
-            e.Graphics.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderOutHex)), 1), Me.Width - 1, 0, Me.Width - 1, Me.Height - 1)
-            e.Graphics.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderOutHex)), 1), 1, Me.Height - 1, Me.Width - 2, Me.Height - 1)
-            e.Graphics.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml(UserSettings.borderOutHex)), 1), 1, 0, Me.Width - 1, 0)
+            Using borderPen As New Pen(ColorTranslator.FromHtml(UserSettings.borderOutHex), 1)
+                e.Graphics.DrawLine(borderPen, 0, 0, 0, Me.Height - 1)
+                e.Graphics.DrawLine(borderPen, Me.Width - 1, 0, Me.Width - 1, Me.Height - 1)
+                e.Graphics.DrawLine(borderPen, 1, Me.Height - 1, Me.Width - 2, Me.Height - 1)
+                e.Graphics.DrawLine(borderPen, 1, 0, Me.Width - 1, 0)
+            End Using
         Catch ex As Exception
 
         End Try
@@ -392,7 +399,8 @@ Partial Public Class MainApplication
 
     Private Sub Panel4_Paint(sender As Object, e As PaintEventArgs) Handles Panel4.Paint
         Try
-            Dim img As Image = My.Resources.close
+            Dim closeSrc As Image = My.Resources.close
+            Dim img As Image = closeSrc
             ' Option Compare Text makes these string tests case-insensitive. A state string other
             ' than over, pressed or out leaves the back colour unchanged but still draws the
             ' uncoloured icon.
@@ -413,6 +421,8 @@ Partial Public Class MainApplication
                 Panel4.BackColor = Color.Transparent
             End If
             e.Graphics.DrawImage(img, toDpiX(HTTOP), toDpiY(6), toDpiX(HTTOPRIGHT), toDpiY(HTTOPRIGHT))
+            If img IsNot closeSrc Then img.Dispose()
+            closeSrc.Dispose()
         Catch ex As Exception
 
         End Try
@@ -441,8 +451,10 @@ Partial Public Class MainApplication
 
     Private Sub Panel5_Paint(sender As Object, e As PaintEventArgs) Handles Panel5.Paint
         Try
-            Dim maximizeIMG As Image = My.Resources.maximize
-            Dim restoreIMG As Image = My.Resources.restore
+            Dim maximizeSrc As Image = My.Resources.maximize
+            Dim restoreSrc As Image = My.Resources.restore
+            Dim maximizeIMG As Image = maximizeSrc
+            Dim restoreIMG As Image = restoreSrc
             If maximizeButton_state = "over" Then
                 If Not UserSettings.privateMode Then
                     ' A positive offset lightens the hover colour and a negative one darkens the
@@ -475,6 +487,10 @@ Partial Public Class MainApplication
             Else
                 e.Graphics.DrawImage(restoreIMG, toDpiX(HTRIGHT), toDpiY(7), toDpiX(HTTOP), toDpiY(HTTOP))
             End If
+            If maximizeIMG IsNot maximizeSrc Then maximizeIMG.Dispose()
+            If restoreIMG IsNot restoreSrc Then restoreIMG.Dispose()
+            maximizeSrc.Dispose()
+            restoreSrc.Dispose()
         Catch ex As Exception
 
         End Try
@@ -511,13 +527,16 @@ Partial Public Class MainApplication
                 Panel6.BackColor = Color.Transparent
             End If
 
+            Dim minimizeSrc As Image = My.Resources.minimize
             Dim minimizeIMG As Image
             If Not UserSettings.privateMode Then
-                minimizeIMG = SetPixels(ColorTranslator.FromHtml(UserSettings.textForeColor), My.Resources.minimize)
+                minimizeIMG = SetPixels(ColorTranslator.FromHtml(UserSettings.textForeColor), minimizeSrc)
             Else
-                minimizeIMG = SetPixels(Color.White, My.Resources.minimize)
+                minimizeIMG = SetPixels(Color.White, minimizeSrc)
             End If
             e.Graphics.DrawImage(minimizeIMG, toDpiX(HTLEFT), toDpiY(8), toDpiX(HTTOP), toDpiY(HTTOP))
+            If minimizeIMG IsNot minimizeSrc Then minimizeIMG.Dispose()
+            minimizeSrc.Dispose()
         Catch ex As Exception
 
         End Try
@@ -559,7 +578,7 @@ Partial Public Class MainApplication
             Else
                 CType(TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).focusGWB()
             End If
-            If TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
+            If Not Panel1.Visible AndAlso TabContainer.getSelectedTab.TpName = "BrowserApplication" Then
                 CType(TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).focusGWB()
             End If
         Catch ex As Exception
