@@ -18,8 +18,9 @@ Partial Public Class MainApplication
     Protected Overrides Sub WndProc(ByRef m As Message)
         On Error Resume Next
         If m.Msg = WM_NCHITTEST Then
-            ' While maximized, no resize zones are offered and the message skips the base handler.
+            ' While maximized, no resize zones are offered and the message gets default hit testing.
             If Me.WindowState = FormWindowState.Maximized Then
+                MyBase.WndProc(m)
                 Return
             End If
 
@@ -57,7 +58,7 @@ Partial Public Class MainApplication
         End If
     End Sub
 
-    <DllImport("dwmapi.dll", EntryPoint:="DwmIsCompositionEnabled", CallingConvention:=CallingConvention.Cdecl)> _
+    <DllImport("dwmapi.dll", EntryPoint:="DwmIsCompositionEnabled", CallingConvention:=CallingConvention.StdCall)> _
     Public Shared Function DwmIsCompositionEnabled(ByRef pfEnabled As Boolean) As Boolean
     End Function
     'check if aero enabled
