@@ -52,6 +52,7 @@ Partial Public Class MenuPanel
         Dim ZoomLevel As Double
         ' CefSharp zoom levels are not percentages: 0 is the page default and each click moves the
         ' level by 0.1. Result blocks the UI thread until the browser process answers.
+        If MainApplication.TabContainer.getSelectedTab().TpName <> "BrowserApplication" Then Exit Sub
         ZoomLevel = CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GetHost.GetZoomLevelAsync().Result - 0.1
         UserSettings.zoomLevel = ZoomLevel
 
@@ -466,6 +467,7 @@ Partial Public Class MenuPanel
                 My.Computer.FileSystem.WriteAllText(ofdSelectFile.FileName, result, False)
             End If
         Catch ex As Exception
+            MainApplication.notifyUser("Unable to save the page.", ToolTipIcon.Error)
         End Try
     End Sub
 
