@@ -124,6 +124,9 @@ Partial Public Class MenuPanel
     ''' added so far remain and layout is still resumed.
     ''' </summary>
     Public Sub loadBlockItems(PageDetails As Dictionary(Of String, PageDetail))
+        While FlowLayoutPanel1.Controls.Count > 0
+            FlowLayoutPanel1.Controls(0).Dispose()
+        End While
         FlowLayoutPanel1.Controls.Clear()
         FlowLayoutPanel1.SuspendLayout()
 
@@ -315,7 +318,7 @@ Partial Public Class MenuPanel
 
         Try
             For Each folder As String In IO.Directory.GetDirectories(Constants.GLOBAL_CONF_FOLDER & "\Offline")
-                Dim sInfo As String
+                Dim sInfo As String = ""
 
                 If IO.File.Exists(folder & "\info.ini") = True Then
                     Dim objReader As New System.IO.StreamReader(folder & "\info.ini")
@@ -383,7 +386,9 @@ Partial Public Class MenuPanel
 
         If UserSettings.pBlock = True Then
             PanelEx42.BackColor = baseColor
-            e.Graphics.FillRectangle(New SolidBrush(grayScaleAverageColor(baseColor, 15)), New Rectangle(0, 0, 3, PanelEx42.Height))
+            Using stripBrush As New SolidBrush(grayScaleAverageColor(baseColor, 15))
+                e.Graphics.FillRectangle(stripBrush, New Rectangle(0, 0, 3, PanelEx42.Height))
+            End Using
 
         Else
             PanelEx42.BackColor = grayScaleAverageColor(baseColor, 5)
