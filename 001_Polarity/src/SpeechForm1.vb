@@ -33,9 +33,11 @@ Module SpeechForm1
     Public Sub SpeechLibrary_StartSpeechRecognition()
         Try
             If RecoContext Is Nothing Then
-                RecoContext = New SpSharedRecoContext
-                Grammar = RecoContext.CreateGrammar(1)
-                Grammar.DictationLoad()
+                Dim context As New SpSharedRecoContext
+                Dim dictation As ISpeechRecoGrammar = context.CreateGrammar(1)
+                dictation.DictationLoad()
+                Grammar = dictation
+                RecoContext = context
             End If
             Beep()
             Grammar.DictationSetState(SpeechRuleState.SGDSActive)
@@ -57,10 +59,10 @@ Module SpeechForm1
         ' Any phrase that matches no command is treated as a search or address for the selected
         ' tab.
         If txt = "go back" Then
-            DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GoBack()
+            If TypeOf MainApplication.TabContainer.getSelectedTab.AssociatedInstance Is BrowserApplication Then DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GoBack()
             Beep()
         ElseIf txt = "go forward" Then
-            DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GoForward()
+            If TypeOf MainApplication.TabContainer.getSelectedTab.AssociatedInstance Is BrowserApplication Then DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.GoForward()
             Beep()
         ElseIf txt = "new instance" Then
             MainApplication.TabContainer.AddTab(Constants.GLOBAL_CONF_FOLDER & "\new_tab.html", True, MainApplication.TabContainer.TabCount)
@@ -76,7 +78,7 @@ Module SpeechForm1
             End If
             Beep()
         ElseIf txt = "refresh instance" Then
-            DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.Reload()
+            If TypeOf MainApplication.TabContainer.getSelectedTab.AssociatedInstance Is BrowserApplication Then DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.GetBrowser.Reload()
             Beep()
         ElseIf txt = "home page" Then
             Beep()
@@ -94,11 +96,14 @@ Module SpeechForm1
         Else
             ' The recognized text is shown in the address box, then passed through returnSearchStr
             ' to get the address to open.
-            DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).WaterMarkTextBox1.Text = textbox.Text
-            Dim url As String = returnSearchStr(textbox.Text)
-            DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).Navigate(url)
+            If TypeOf MainApplication.TabContainer.getSelectedTab.AssociatedInstance Is BrowserApplication Then
+                DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).WaterMarkTextBox1.Text = textbox.Text
+                Dim url As String = returnSearchStr(textbox.Text)
+                DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).Navigate(url)
+            End If
             Beep()
         End If
+        textbox.Dispose()
     End Sub
 
 End Module
