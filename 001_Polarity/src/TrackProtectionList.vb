@@ -16,10 +16,12 @@ Public Module TrackProtectionList
 #Region "Variables"
 
     ''' <summary>
-    ''' This is a plain flag, not a lock. It only lets LoadData and RuleResults skip or wait for a
-    ''' load already in progress.
+    ''' This flag is tested and set under LoadLock. It only lets LoadData and RuleResults skip or
+    ''' wait for a load already in progress.
     ''' </summary>
     Private LoadingData As Boolean = False
+
+    Private ReadOnly LoadLock As New Object
 
     Private M_FileName As String = Nothing
 
@@ -170,7 +172,9 @@ Public Module TrackProtectionList
     ''' <param name="Name">Name of the key to be saved</param>
     ''' <param name="Value">Key value to be saved</param>
     Private Sub SaveSetting(ByVal Name As String, ByVal Value As String)
-        Registry.CurrentUser.CreateSubKey("TrackingProtection").SetValue(Name, Value)
+        Using RK As RegistryKey = Registry.CurrentUser.CreateSubKey("TrackingProtection")
+            RK.SetValue(Name, Value)
+        End Using
     End Sub
 
     ''' <summary>
@@ -190,6 +194,7 @@ Public Module TrackProtectionList
             Call SaveSetting(Name, [Default])
             strReturn = [Default]
         End Try
+        RK.Close()
         Return strReturn
     End Function
 
@@ -404,7 +409,7 @@ Public Module TrackProtectionList
         ' URL patterns are tested against host & "/" & url and need a non-empty url.
         If Url.Length = 0 Then Return False
         For Each t As TPLUrl In TrackUrls.Values
-            If t.IsValid(Host & "/" & Url) Then
+            If t.IsValid((Host & "/" & Url).ToLower) Then
                 BlockMessage = "Blocked URL with " & t.Words
                 Return True
             End If
@@ -417,11 +422,15 @@ Public Module TrackProtectionList
         Try
             ' A second caller does not wait for the running load; it returns after one second with
             ' whatever has been loaded by then.
-            If LoadingData Then
+            Dim AlreadyLoading As Boolean
+            SyncLock LoadLock
+                AlreadyLoading = LoadingData
+                LoadingData = True
+            End SyncLock
+            If AlreadyLoading Then
                 System.Threading.Thread.Sleep(1000)
                 Exit Sub
             End If
-            LoadingData = True
 
             ' Lookups made during a load see only the rules parsed so far.
             TrackProtectionList.Clear()
@@ -505,6 +514,7 @@ Public Module TrackProtectionList
             LastLoadTime = Date.Now
 
         Catch ex As Exception
+            LoadingData = False
         End Try
     End Sub
 
