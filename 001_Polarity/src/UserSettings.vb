@@ -149,7 +149,7 @@ Module UserSettings
     Public vpnLocation As String = "Frankfurt, DE"
 
     ''' <summary>
-    ''' Filled by Save through WriteLine and written out in a single Append.
+    ''' Filled by Save through WriteLine and written out in a single write.
     ''' </summary>
     Private prefs As New System.Text.StringBuilder
 
@@ -172,20 +172,18 @@ Module UserSettings
             ' the catch reports a load failure instead of returning with defaults.
             Dim passCheck As String
             While preferencesShow.EndOfStream = False
-                ' Lines are joined with "|" here and split again below, so a value must not
-                ' contain "|". The text after it would be examined as a line of its own, and the
-                ' setting would be cut short at that character.
-                passCheck &= (preferencesShow.ReadLine & "|")
+                ' Lines are joined with a line feed here and split again below. ReadLine never
+                ' returns a line feed, so every value comes back whole.
+                passCheck &= (preferencesShow.ReadLine & ControlChars.Lf)
             End While
             preferencesShow.Close()
 
             'Start checking for saved values
-            Dim splitDevice() As String = passCheck.Split("|"c)
+            Dim splitDevice() As String = passCheck.Split(ControlChars.Lf)
             For i As Integer = 0 To splitDevice.Length - 1
-                ' Trim strips whitespace around the whole line, not around "=", so "homePage = x"
-                ' matches no key. Leading and trailing spaces inside any value, a proxy password
-                ' included, are lost.
-                ExamineLine(splitDevice(i).Trim())
+                ' Lines are examined as written, so "homePage = x" matches no key. Leading and
+                ' trailing spaces inside any value, a proxy password included, are kept.
+                ExamineLine(splitDevice(i))
             Next i
 
             ' True means the whole file was read, even if some lines were thrown out or rejected.
@@ -207,16 +205,11 @@ Module UserSettings
                 Return
             End If
 
-            ' File number 1 is fixed, and FileOpen throws if that number is already open
-            ' elsewhere; the catch then only logs to the developer console. Output mode empties
-            ' the file, so until the Append below it holds just the header.
-            FileOpen(1, Constants.GLOBAL_CONF_FOLDER + "\preferences.ini", OpenMode.Output)
             ' These header lines match no key, so ExamineLine logs each of them as thrown out when
             ' the file is read back.
-            Print(1, "' Polarity preferences file" & vbCrLf & "' It is not recommended that you manually edit this file." & vbCrLf & vbCrLf & "[Preferences]" & vbCrLf)
-            FileClose(1)
+            prefs.Append("' Polarity preferences file" & vbCrLf & "' It is not recommended that you manually edit this file." & vbCrLf & vbCrLf & "[Preferences]" & vbCrLf)
 
-            ' These calls only buffer text into prefs. Nothing reaches the file until the Append
+            ' These calls only buffer text into prefs. Nothing reaches the file until the write
             ' below.
             WriteLine("homePage=" + homePage)
             WriteLine("maxTabs=" + maxTabs.ToString)
@@ -355,7 +348,10 @@ Module UserSettings
             WriteLine("enableVPN=" + enableTor.ToString)
             WriteLine("vpnLocation=" + vpnLocation)
 
-            FileOpen(1, Constants.GLOBAL_CONF_FOLDER + "\preferences.ini", OpenMode.Append)
+            ' File number 1 is fixed, and FileOpen throws if that number is already open
+            ' elsewhere; the catch then only logs to the developer console. Output mode empties
+            ' the file only once it is open, and the header and settings go in one Print.
+            FileOpen(1, Constants.GLOBAL_CONF_FOLDER + "\preferences.ini", OpenMode.Output)
             Print(1, prefs.ToString)
             FileClose(1)
             ' prefs is module-level state. Clearing it after the write keeps the next Save from
@@ -392,7 +388,7 @@ Module UserSettings
         ' case-sensitive and ignores Option Compare Text, so keys must match the names Save writes
         ' exactly.
         If line.StartsWith("homePage=") = True Then
-            ' After the Trim in Load a blank value arrives as "". An empty value keeps the current
+            ' A blank value arrives as "" or " ". An empty value keeps the current
             ' home page.
             If line.Substring(9) <> "" And line.Substring(9) <> " " Then
                 homePage = line.Substring(9)
@@ -772,7 +768,7 @@ Module UserSettings
         Else
             ' Besides unknown keys, this also receives Save's own header on every load: the "'"
             ' comment lines, the blank line and "[Preferences]". It also receives the empty piece
-            ' after the final "|".
+            ' after the final line feed.
             DevConsole.AddMessageToConsole("threw out line """ + line + """ from prefs file", Color.White)
         End If
     End Sub
