@@ -100,21 +100,23 @@ Public Class MainForm
     ''' lines. Width - 1 and Height - 1 are the last pixel column and row.
     ''' </summary>
     Sub drawElementBorder(ByVal g As Graphics, ByVal ctrl As Control, ByVal doLeft As Boolean, ByVal doRight As Boolean, ByVal doTop As Boolean, ByVal doBottom As Boolean)
-        If doLeft Then
-            g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml("#526A82")), 1), 0, 0, 0, ctrl.Height - 1)
-        End If
+        Using br As New SolidBrush(ColorTranslator.FromHtml("#526A82")), pn As New Pen(br, 1)
+            If doLeft Then
+                g.DrawLine(pn, 0, 0, 0, ctrl.Height - 1)
+            End If
 
-        If doRight Then
-            g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml("#526A82")), 1), ctrl.Width - 1, 0, ctrl.Width - 1, ctrl.Height - 1)
-        End If
+            If doRight Then
+                g.DrawLine(pn, ctrl.Width - 1, 0, ctrl.Width - 1, ctrl.Height - 1)
+            End If
 
-        If doTop Then
-            g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml("#526A82")), 1), 1, 0, ctrl.Width - 2, 0)
-        End If
+            If doTop Then
+                g.DrawLine(pn, 1, 0, ctrl.Width - 2, 0)
+            End If
 
-        If doBottom Then
-            g.DrawLine(New Pen(New SolidBrush(ColorTranslator.FromHtml("#526A82")), 1), 1, ctrl.Height - 1, ctrl.Width - 2, ctrl.Height - 1)
-        End If
+            If doBottom Then
+                g.DrawLine(pn, 1, ctrl.Height - 1, ctrl.Width - 2, ctrl.Height - 1)
+            End If
+        End Using
     End Sub
     Private Sub MainForm_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
     End Sub
@@ -466,9 +468,7 @@ Public Class MainForm
         Next
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' The path is built from the current working directory, so the program must start with
-        ' that directory holding PolarSync.exe.
-        Process.Start(IO.Path.Combine(System.Environment.CurrentDirectory, "PolarSync.exe"))
+        Process.Start(IO.Path.Combine(Application.StartupPath, "PolarSync.exe"))
 
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -525,7 +525,7 @@ Public Class MainForm
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Process.Start(System.Environment.CurrentDirectory & "\polaritylauncher.exe")
+        Process.Start(Application.StartupPath & "\polaritylauncher.exe")
     End Sub
     ''' <summary>
     ''' If the first "polarity" process still responds, a restart command is sent over the
@@ -565,7 +565,7 @@ Public Class MainForm
 
                 End Try
             Next
-            Process.Start(IO.Path.Combine(System.Environment.CurrentDirectory, "Polarity.exe"))
+            Process.Start(IO.Path.Combine(Application.StartupPath, "Polarity.exe"))
         End If
     End Sub
 

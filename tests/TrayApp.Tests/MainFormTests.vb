@@ -25,11 +25,11 @@ Public Class MainFormTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ' A stand-in program: a script that leaves a file named after itself when started.
+    ' A stand-in program beside this one (Application.StartupPath): a script that leaves a file named after itself when started.
     Private Function FakeProgram(name As String) As String
-        File.WriteAllText(Path.Combine(tmp, name), "#!/bin/sh" & vbLf & "touch ""$0.started""" & vbLf)
-        Process.Start("chmod", "+x """ & Path.Combine(tmp, name) & """").WaitForExit()
-        Return Path.Combine(tmp, name) & ".started"
+        File.WriteAllText(Path.Combine(Application.StartupPath, name), "#!/bin/sh" & vbLf & "touch ""$0.started""" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(Application.StartupPath, name) & """").WaitForExit()
+        Return Path.Combine(Application.StartupPath, name) & ".started"
     End Function
 
     <OneTimeSetUp>
@@ -58,6 +58,10 @@ Public Class MainFormTests
     Public Sub RemoveTemp()
         Environment.CurrentDirectory = Path.GetTempPath()
         Directory.Delete(tmp, True)
+        For Each name In {"Polarity.exe", "PolarSync.exe"}
+            File.Delete(Path.Combine(Application.StartupPath, name))
+            File.Delete(Path.Combine(Application.StartupPath, name & ".started"))
+        Next
     End Sub
 
     <Test, Order(1)>
