@@ -233,14 +233,14 @@ Partial Public Class BrowserApplication
             Dim line As String = ""
 
             FileOpen(1, MainApplication.globalConfigFolder & "\favorites.ini", OpenMode.Input)
-            line = LineInput(1).Trim
+            If Not EOF(1) Then line = LineInput(1).Trim
             FileClose(1)
             favNamesArray = line.Split("|")
 
             line = ""
 
             FileOpen(1, MainApplication.globalConfigFolder & "\favURLs.ini", OpenMode.Input)
-            line = LineInput(1).Trim
+            If Not EOF(1) Then line = LineInput(1).Trim
             FileClose(1)
             favURLsArray = line.Split("|")
 
