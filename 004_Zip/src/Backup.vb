@@ -37,7 +37,7 @@ Public Class Backup
         ' restarting.
         Threading.Thread.Sleep(3000)
         MsgBox("Polarity will now restart.")
-        System.Diagnostics.Process.Start(IO.Path.Combine(Environment.CurrentDirectory, "Polarity.exe"))
+        System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "Polarity.exe"))
         Me.Close()
     End Sub
     Public Sub UnZip(inputZip As String)
@@ -55,7 +55,7 @@ Public Class Backup
         NDst.CopyHere(NSrc.Items, 4)
         Threading.Thread.Sleep(3000)
         MsgBox("Polarity will now restart.")
-        System.Diagnostics.Process.Start(IO.Path.Combine(Environment.CurrentDirectory, "Polarity.exe"))
+        System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "Polarity.exe"))
         Me.Close()
     End Sub
 

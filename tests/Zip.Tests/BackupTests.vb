@@ -3,6 +3,7 @@
 <TestFixture>
 Public Class BackupTests
     Private conf, work, oldDir As String
+    Private installed As New List(Of String)
 
     <SetUp>
     Public Sub SetUp()
@@ -11,10 +12,12 @@ Public Class BackupTests
         If Directory.Exists(conf) Then Directory.Delete(conf, True)
         work = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(work)
-        ' Polarity's build (bin/ of the checkout) is installed in the work folder for the restart after each job.
+        ' Polarity's build (bin/ of the checkout) is installed beside the running program (Application.StartupPath) for
+        ' the restart after each job; the working folder holds none of it.
         Dim bin = Path.GetFullPath(Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../../bin"))
         For Each f In Directory.GetFiles(bin)
-            File.Copy(f, Path.Combine(work, Path.GetFileName(f)))
+            Dim target = Path.Combine(Application.StartupPath, Path.GetFileName(f))
+            If Not File.Exists(target) Then File.Copy(f, target) : installed.Add(target)
         Next
         oldDir = Environment.CurrentDirectory
         Environment.CurrentDirectory = work
@@ -24,6 +27,8 @@ Public Class BackupTests
     Public Sub TearDown()
         Environment.CurrentDirectory = oldDir
         Directory.Delete(work, True)
+        installed.ForEach(AddressOf File.Delete)
+        installed.Clear()
         If Directory.Exists(conf) Then Directory.Delete(conf, True)
     End Sub
 
@@ -42,9 +47,9 @@ Public Class BackupTests
         End Using
         closer.Dispose()
         Assert.That(boxes, [Is].EqualTo(1), "restart message shown once")
-        ' The restarted Polarity runs from the work folder and is still up 5 s on (a mono process whose command line names it).
+        ' The restarted Polarity runs from PolarSync's folder and is still up 5 s on (a mono process whose command line names it).
         Threading.Thread.Sleep(5000)
-        Dim exe = Path.Combine(work, "Polarity.exe")
+        Dim exe = Path.Combine(Application.StartupPath, "Polarity.exe")
         Dim pid = Directory.GetDirectories("/proc").Select(Function(d) Path.GetFileName(d)).FirstOrDefault(Function(n) IsNumeric(n) AndAlso File.Exists("/proc/" & n & "/cmdline") AndAlso File.ReadAllText("/proc/" & n & "/cmdline").Contains(exe))
         Assert.That(pid, [Is].Not.Null, "Polarity restarted and stayed up")
         Using p = Diagnostics.Process.GetProcessById(CInt(pid))
