@@ -20,6 +20,7 @@ Public Class BookmarksHistoryTests
     Public Sub RestoreSettings()
         UserSettings.privateMode = False
         UserSettings.homePage = oldHome
+        UserSettings.allowAPI = "ask"
     End Sub
     Private Function Ini(name As String) As String
         Return File.ReadAllText(Path.Combine(dir, name))
@@ -94,6 +95,21 @@ Public Class BookmarksHistoryTests
         Assert.IsFalse(Directory.Exists(work))
         Assert.AreEqual("|A|", Ini("favorites.ini"))
         Assert.AreEqual({"FavoritesBarItem:A"}, Bar(p))
+    End Sub
+
+    ' Empty favourites and history files read as empty and leave file number 1 closed, so the
+    ' settings are still saved afterwards.
+    <Test>
+    Public Sub EmptyFavouritesAndHistoryFilesLeaveNoFileOpen()
+        WriteFavs(dir, "", "")
+        UserSettings.allowAPI = "allow"
+        Dim p = OpenPage(Url("a"))
+        File.WriteAllText(Path.Combine(dir, "history.ini"), "")
+        Assert.AreEqual("", New FavAPI(p).getAll())
+        Assert.AreEqual("", New HistAPI(p).getAll())
+        UserSettings.homePage = Url("b")
+        UserSettings.Save()
+        StringAssert.Contains("homePage=" & Url("b"), Ini("preferences.ini"))
     End Sub
 
     <Test>
