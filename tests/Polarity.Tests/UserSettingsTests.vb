@@ -8,6 +8,7 @@ Public Class UserSettingsTests
     Public Sub RestoreSettings()
         UserSettings.homePage = "https://www.ecosia.org/" : UserSettings.maxTabsNum = 10 : UserSettings.srchEngine = "eco"
         UserSettings.blockPopups = True : UserSettings.closeMode = "askMe" : UserSettings.websec = False
+        UserSettings.proxyPass = ""
     End Sub
 
     <Test>
@@ -18,10 +19,11 @@ Public Class UserSettingsTests
         UserSettings.blockPopups = False
         UserSettings.closeMode = "alwaysSave"
         UserSettings.websec = True
+        UserSettings.proxyPass = " pass|word "
         UserSettings.Save()
         Assert.IsTrue(File.Exists(Path.Combine(dir, "preferences.ini")))
 
-        UserSettings.homePage = "x" : UserSettings.maxTabsNum = 1 : UserSettings.srchEngine = "eco"
+        UserSettings.homePage = "x" : UserSettings.maxTabsNum = 1 : UserSettings.srchEngine = "eco" : UserSettings.proxyPass = "x"
         UserSettings.blockPopups = True : UserSettings.closeMode = "askMe" : UserSettings.websec = False
         Assert.IsTrue(UserSettings.Load())
         Assert.AreEqual("https://example.org/", UserSettings.homePage)
@@ -30,6 +32,7 @@ Public Class UserSettingsTests
         Assert.IsFalse(UserSettings.blockPopups)
         Assert.AreEqual("alwaysSave", UserSettings.closeMode)
         Assert.IsTrue(UserSettings.websec)
+        Assert.AreEqual(" pass|word ", UserSettings.proxyPass)
     End Sub
 
     <Test>
