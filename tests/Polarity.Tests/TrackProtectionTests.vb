@@ -51,6 +51,7 @@ Public Class TrackProtectionTests
         StringAssert.Contains("/siteopt.js?", Blocked("google-analytics.com", "", "http://google-analytics.com/siteopt.js?v=1"))
         Assert.IsNull(Blocked("google-analytics.com", "", "http://google-analytics.com/ga.js"), "a domain with words needs one of them")
         Assert.AreEqual("Blocked URL with -adtracking.", Blocked("cdn.example", "", "http://cdn.example/js-adtracking.js"))
+        Assert.AreEqual("Blocked URL with -adtracking.", Blocked("cdn.example", "", "http://cdn.example/JS-AdTracking.js"), "rules match whatever the case")
         Assert.IsTrue(TrackProtectionList.IsAllow("about-australia.com", "", "http://about-australia.com/clickheat.js", msg))
         Assert.IsTrue(TrackProtectionList.IsProtected("www.protected-site.com", "", "http://www.protected-site.com/", msg))
     End Sub
