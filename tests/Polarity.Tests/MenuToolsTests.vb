@@ -66,6 +66,9 @@ Public Class MenuToolsTests
         Assert.AreEqual(0, host.GetZoomLevelAsync.Result)
         Assert.AreEqual(0, UserSettings.zoomLevel)
         Assert.AreEqual("0%", Menu.Button20.Text)
+        main.TabContainer.AddTab("polarity://settings", True, main.TabContainer.TabCount)
+        Click(Menu.Button21)
+        Assert.AreEqual(0, UserSettings.zoomLevel, "a settings tab has no zoom")
     End Sub
 
     <Test>
