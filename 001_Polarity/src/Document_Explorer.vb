@@ -198,7 +198,7 @@ Partial Public Class Document_Explorer
     ''' This holds 0 until something assigns it, so 0 cannot be told apart from "never set".
     ''' </summary>
     Private elID As Integer
-    ' buttonArray is declared and created in Document_Explorer.2.vb.
+    ' buttonArray is declared and created in Document_Explorer.Load.vb.
     Private _fstate As MainApplication.FormStateType
     ''' <summary>
     ''' This is Public so code outside the form can set it, and it stays Nothing until that happens.

@@ -110,7 +110,7 @@ Namespace MSjogren.Samples.ShellLink.VB
 End Namespace
 
 Namespace Polarity.RenveRel.Samples.ShellLink.VB
-    ''' <summary>The same shortcut under the name MainApplication.7.vb imports (a subclass, so it can be
+    ''' <summary>The same shortcut under the name MainApplication.ClearTabsAndTaskBar.vb imports (a subclass, so it can be
     ''' handed on wherever TaskBarItem takes the sample's ShellShortcut).</summary>
     Public Class ShellShortcut
         Inherits Global.MSjogren.Samples.ShellLink.VB.ShellShortcut

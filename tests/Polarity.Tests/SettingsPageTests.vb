@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' The settings page (Settings.9.vb) through the Settings control and UserSettings.
+' The settings page (Settings.Logic.vb) through the Settings control and UserSettings.
 <TestFixture>
 Public Class SettingsPageTests
     Inherits ConfigFolderFixture
