@@ -4,7 +4,7 @@
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 fail=0
-for p in 003_PolarityTor/src/PolarityTor.csproj 004_Zip/src/Zip.vbproj 002_TrayApp/src/TrayApp.vbproj 001_Polarity/src/Polarity.vbproj; do
+for p in PolarityTor/src/PolarityTor.csproj Zip/src/Zip.vbproj TrayApp/src/TrayApp.vbproj Polarity/src/Polarity.vbproj; do
   dotnet build "$p" -nologo -v q -clp:ErrorsOnly || fail=1
 done
 passed=0; failed=0

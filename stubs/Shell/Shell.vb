@@ -1,5 +1,5 @@
-' Stand-in for the Windows Shell's "Shell.Application" COM object (Shell32), with only what PolarSync
-' (004_Zip Backup) calls: NameSpace(path) gives a folder (a directory or a .zip file) whose Items can be
+' Stand-in for the Windows Shell's "Shell.Application" COM object (Shell32), with only what PolarSync's
+' Backup calls: NameSpace(path) gives a folder (a directory or a .zip file) whose Items can be
 ' handed to another folder's CopyHere, which really copies the files into or out of the .zip.
 Imports System.Collections.Generic
 Imports System.IO
