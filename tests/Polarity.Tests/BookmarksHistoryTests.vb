@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Issue 9: bookmarks (favourites bar and menu), history and its page, omnibar suggestions, the
+' Bookmarks (favourites bar and menu), history and its page, omnibar suggestions, the
 ' new tab and private mode pages, the top sites manager. The window is the program's default
 ' instance, as the bookmark classes reach it by its name.
 <TestFixture, Apartment(Threading.ApartmentState.STA)>

@@ -5,7 +5,7 @@ Imports System.Net
 Imports System.Reflection
 Imports System.Threading
 
-' Issue 10: downloads from a server on 127.0.0.1 (x.bin: a file of 300000 bytes, answering ranges with 206;
+' Downloads from a server on 127.0.0.1 (x.bin: a file of 300000 bytes, answering ranges with 206;
 ' slow/x.bin: the same, its second half held back until a test opens the gate; anything else: 404) into the
 ' main window's downloads bar.
 <TestFixture>

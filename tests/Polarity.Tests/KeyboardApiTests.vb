@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Issue 7: the page's polarity.* objects called as a page calls them, through the renderer's
+' The page's polarity.* objects called as a page calls them, through the renderer's
 ' InvokeBoundObject on the tab's browser.
 <TestFixture>
 Public Class KeyboardApiTests

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Issue 5: the main window's tab bar with BrowserApplication pages on the CefSharp stand-in.
+' The main window's tab bar with BrowserApplication pages on the CefSharp stand-in.
 <TestFixture>
 Public Class MainWindowTests
     Inherits WindowFixture

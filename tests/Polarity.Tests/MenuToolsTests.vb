@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Issue 11: the menu panel's tools, clicked on the program's own main window (tabs a, b, c; a selected).
+' The menu panel's tools, clicked on the program's own main window (tabs a, b, c; a selected).
 <TestFixture>
 Public Class MenuToolsTests
     Inherits WindowWithTabs

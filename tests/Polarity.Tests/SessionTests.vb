@@ -3,7 +3,7 @@ Imports System.Linq
 Imports System.Net
 Imports System.Threading
 
-' Issue 6: the session, close modes, notifications and pipes, through the program's own start.
+' The session, close modes, notifications and pipes, through the program's own start.
 <TestFixture>
 Public Class SessionTests
     Inherits ProgramFixture

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Issue 7: the main window (the program's own default instance, as the page objects and Functions
+' The main window (the program's own default instance, as the page objects and Functions
 ' reach it) with browser tabs on pages a.html, b.html, c.html in a temporary config folder.
 Public MustInherit Class WindowWithTabs
     Inherits WindowFixture

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports CefSharp
 
-' Issues 4 and 11: TrackProtectionList's rules, pBlock in the page's request handling and its panel.
+' TrackProtectionList's rules, pBlock in the page's request handling and its panel.
 <TestFixture>
 Public Class TrackProtectionTests
     Inherits ConfigFolderFixture

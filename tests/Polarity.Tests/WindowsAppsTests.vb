@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Reflection
 Imports MSjogren.Samples.ShellLink.VB
 
-' Issue 12: the program's other windows and apps, from the main window (the default instance) with
+' The program's other windows and apps, from the main window (the default instance) with
 ' browser tabs on a.html, b.html, c.html.
 <TestFixture>
 Public Class WindowsAppsTests
