@@ -167,23 +167,23 @@ Module UserSettings
                 Return False
             End If
 
-            Dim preferencesShow As New IO.StreamReader(Constants.GLOBAL_CONF_FOLDER + "\preferences.ini")
-            ' passCheck starts as Nothing. An empty file leaves it Nothing, Split then throws, and
+            Dim reader As New IO.StreamReader(Constants.GLOBAL_CONF_FOLDER + "\preferences.ini")
+            ' fileText starts as Nothing. An empty file leaves it Nothing, Split then throws, and
             ' the catch reports a load failure instead of returning with defaults.
-            Dim passCheck As String
-            While preferencesShow.EndOfStream = False
+            Dim fileText As String
+            While reader.EndOfStream = False
                 ' Lines are joined with a line feed here and split again below. ReadLine never
                 ' returns a line feed, so every value comes back whole.
-                passCheck &= (preferencesShow.ReadLine & ControlChars.Lf)
+                fileText &= (reader.ReadLine & ControlChars.Lf)
             End While
-            preferencesShow.Close()
+            reader.Close()
 
             'Start checking for saved values
-            Dim splitDevice() As String = passCheck.Split(ControlChars.Lf)
-            For i As Integer = 0 To splitDevice.Length - 1
+            Dim lines() As String = fileText.Split(ControlChars.Lf)
+            For i As Integer = 0 To lines.Length - 1
                 ' Lines are examined as written, so "homePage = x" matches no key. Leading and
                 ' trailing spaces inside any value, a proxy password included, are kept.
-                ExamineLine(splitDevice(i))
+                ExamineLine(lines(i))
             Next i
 
             ' True means the whole file was read, even if some lines were thrown out or rejected.
@@ -397,17 +397,17 @@ Module UserSettings
         ElseIf line.StartsWith("maxTabs=") = True Then
             maxTabs = Functions.tryParseBool(line.Substring(8), maxTabs)
         ElseIf line.StartsWith("maxTabsNum=") = True Then
-            Dim savePos As Integer = -1
+            Dim parsed As Integer = -1
             Try
-                savePos = CInt(line.Substring(11))
+                parsed = CInt(line.Substring(11))
             Catch ex As Exception
-                savePos = -1
+                parsed = -1
             End Try
             ' -1 doubles as the parse-failure marker. A stored -1 is therefore ignored just like
             ' "abc", and maxTabsNum keeps its value. Other negative numbers are accepted. CInt
             ' rounds fractional text, e.g. "7.6" becomes 8.
-            If savePos <> -1 Then
-                maxTabsNum = savePos
+            If parsed <> -1 Then
+                maxTabsNum = parsed
             End If
         ElseIf line.StartsWith("srchEngine=") = True Then
             ' Any text is accepted here, including an empty value.
@@ -471,29 +471,29 @@ Module UserSettings
         ElseIf line.StartsWith("debugMode=") = True Then
             debugMode = Functions.tryParseBool(line.Substring(10), debugMode)
         ElseIf line.StartsWith("savedTabPos=") = True Then
-            Dim savePos As Integer = -1
+            Dim parsed As Integer = -1
             Try
-                savePos = CInt(line.Substring(12))
+                parsed = CInt(line.Substring(12))
             Catch ex As Exception
-                savePos = -1
+                parsed = -1
             End Try
 
             ' Same -1 rule as maxTabsNum: a saved -1 or non-numeric text leaves savedTabPos
             ' unchanged.
-            If savePos <> -1 Then
-                savedTabPos = savePos
+            If parsed <> -1 Then
+                savedTabPos = parsed
             End If
         ElseIf line.StartsWith("autoComplete=") = True Then
             autoComplete = Functions.tryParseBool(line.Substring(13), autoComplete)
         ElseIf line.StartsWith("savedDLNum=") = True Then
-            Dim savePos As Integer = -1
+            Dim parsed As Integer = -1
             Try
-                savePos = CInt(line.Substring(11))
+                parsed = CInt(line.Substring(11))
             Catch ex As Exception
-                savePos = -1
+                parsed = -1
             End Try
-            If savePos <> -1 Then
-                savedDLNum = savePos
+            If parsed <> -1 Then
+                savedDLNum = parsed
             End If
         ElseIf line.StartsWith("lastUpdCheck=") = True Then
             lastUpdCheck = line.Substring(13)
@@ -610,15 +610,15 @@ Module UserSettings
         ElseIf line.StartsWith("tabSleeper=") = True Then
             tabSleeper = Functions.tryParseBool(line.Substring(11), tabSleeper)
         ElseIf line.StartsWith("tabSleeperMin=") = True Then
-            Dim savePos As Integer = -1
+            Dim parsed As Integer = -1
             Try
-                savePos = CInt(line.Substring(14))
+                parsed = CInt(line.Substring(14))
             Catch ex As Exception
-                savePos = -1
+                parsed = -1
             End Try
             ' Same -1 rule: -1 or non-numeric text keeps the current number of minutes.
-            If savePos <> -1 Then
-                tabSleeperMin = savePos
+            If parsed <> -1 Then
+                tabSleeperMin = parsed
             End If
         ElseIf line.StartsWith("clickToPlay=") = True Then
             clicktoPlay = Functions.tryParseBool(line.Substring(12), clicktoPlay)
@@ -633,54 +633,54 @@ Module UserSettings
         ElseIf line.StartsWith("tridentDefault=") = True Then
             tridentDefault = Functions.tryParseBool(line.Substring(15), tridentDefault)
         ElseIf line.StartsWith("scrollSpeed=") = True Then
-            Dim savePos As Integer = -1
+            Dim parsed As Integer = -1
             Try
-                savePos = CInt(line.Substring(12))
+                parsed = CInt(line.Substring(12))
             Catch ex As Exception
-                savePos = -1
+                parsed = -1
             End Try
-            If savePos <> -1 Then
-                scrollSpeed = savePos
+            If parsed <> -1 Then
+                scrollSpeed = parsed
             End If
         ElseIf line.StartsWith("nightModeTimer=") = True Then
             nightModeTimer = Functions.tryParseBool(line.Substring(15), nightModeTimer)
         ElseIf line.StartsWith("nightModeStart=") = True Then
-            Dim savePos As DateTime = DateTime.ParseExact("1800", "HHmm", Nothing)
+            Dim parsed As DateTime = DateTime.ParseExact("1800", "HHmm", Nothing)
             Try
-                savePos = DateTime.ParseExact(line.Substring(15), "HHmm", Nothing)
+                parsed = DateTime.ParseExact(line.Substring(15), "HHmm", Nothing)
             Catch ex As Exception
-                savePos = Nothing
+                parsed = Nothing
             End Try
-            ' A failed parse sets savePos to Nothing, which for DateTime is DateTime.MinValue. A
+            ' A failed parse sets parsed to Nothing, which for DateTime is DateTime.MinValue. A
             ' parsed "HHmm" value carries the current date, so it never equals MinValue and only
             ' failures are skipped. Example: "2230" gives 22:30 today, while "25" keeps the
             ' previous start.
-            If savePos <> Nothing Then
-                nightModeStart = savePos
+            If parsed <> Nothing Then
+                nightModeStart = parsed
             End If
         ElseIf line.StartsWith("nightModeEnd=") = True Then
-            Dim savePos As DateTime = DateTime.ParseExact("0600", "HHmm", Nothing)
+            Dim parsed As DateTime = DateTime.ParseExact("0600", "HHmm", Nothing)
             Try
-                savePos = DateTime.ParseExact(line.Substring(13), "HHmm", Nothing)
+                parsed = DateTime.ParseExact(line.Substring(13), "HHmm", Nothing)
             Catch ex As Exception
-                savePos = Nothing
+                parsed = Nothing
             End Try
             ' Same MinValue test as nightModeStart: an unparsable end time keeps the previous
             ' value.
-            If savePos <> Nothing Then
-                nightModeEnd = savePos
+            If parsed <> Nothing Then
+                nightModeEnd = parsed
             End If
         ElseIf line.StartsWith("webLight=") = True Then
             webLight = Functions.tryParseBool(line.Substring(9), webLight)
         ElseIf line.StartsWith("windowBorderWidth=") = True Then
-            Dim savePos As Integer = -1
+            Dim parsed As Integer = -1
             Try
-                savePos = CInt(line.Substring(18))
+                parsed = CInt(line.Substring(18))
             Catch ex As Exception
-                savePos = -1
+                parsed = -1
             End Try
-            If savePos <> -1 Then
-                windowBorderWidth = savePos
+            If parsed <> -1 Then
+                windowBorderWidth = parsed
             End If
         ElseIf line.StartsWith("unPauseOnClick=") = True Then
             unPauseOnClick = Functions.tryParseBool(line.Substring(15), unPauseOnClick)
