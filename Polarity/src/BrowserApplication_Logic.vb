@@ -315,9 +315,9 @@ Partial Public Class BrowserApplication
 
                     IIf(favNum < 20, favNum = favDB.Count - 1, favNum = 10)
 
-                    For ques = 0 To favNum
+                    For barIndex = 0 To favNum
 
-                        Dim favBarIt As Control = barItemFor(favDB(ques), ques)  'Create and configure the temp control (a bookmark, or a folder of them)
+                        Dim favBarIt As Control = barItemFor(favDB(barIndex), barIndex)  'Create and configure the temp control (a bookmark, or a folder of them)
                         FlowLayoutPanel1.Controls.Add(favBarIt) 'Add it to the FlowLayoutPanel
 
                     Next
@@ -354,16 +354,16 @@ Partial Public Class BrowserApplication
                     WebControl.ExecuteScriptAsync("document.body.innerHTML = """ & directoryHTML & """;") 'Flush page
                     Dim i As Integer = 0
                     For dirNum = 0 To Directory.GetDirectories(url).Length - 1
-                        Dim adString As String = IIf(dirNum = 0, "<div id=\""files\"">", "") & "<a href=\""file:///" + HtmlForScript(Directory.GetDirectories(url)(dirNum)) + "\"">" + "<div class=\""item\""><img width=\""32\"" height=\""32\"" src=\""data:image/png;base64," + ImageToBase64String(My.Resources.Folder) + "\"" />" + HtmlForScript(Directory.GetDirectories(url)(dirNum).Substring(Directory.GetDirectories(url)(dirNum).LastIndexOf("\") + 1)) + "<img src='data:image/png;base64,iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAA2ElEQVRYR+3WsQ3CMBAF0HNgkIwAG0BLEbEKGzBCmog12AA2AAqUErEBtUkclCwQ/7sfWUhxbek/f1mnc5L4uMT5MgP+r4GiehwzH8rzYf1h/B+ogf2pzkPwdxF5ZT5sGQgI0L94Vz1XS2muLAQMYCNUACZCDWAhTAAGwgywIigAC4IG0CKoAA1iGkDXXDpx78W33YxNSypgmJJAeN8YDaAJpwG04RSAJdwMsIabAIxwNYAVrgIww2HAsJK1/hY7ZGJ2RngOJF1KY16E3oEbQAPG7s+A5A38AH2d2SFAZfHDAAAAAElFTkSuQmCC' style='margin:4px;float:right'></div></a>"
-                        WebControl.ExecuteScriptAsync("document.body.innerHTML += """ & adString & """;")
+                        Dim folderEntry As String = IIf(dirNum = 0, "<div id=\""files\"">", "") & "<a href=\""file:///" + HtmlForScript(Directory.GetDirectories(url)(dirNum)) + "\"">" + "<div class=\""item\""><img width=\""32\"" height=\""32\"" src=\""data:image/png;base64," + ImageToBase64String(My.Resources.Folder) + "\"" />" + HtmlForScript(Directory.GetDirectories(url)(dirNum).Substring(Directory.GetDirectories(url)(dirNum).LastIndexOf("\") + 1)) + "<img src='data:image/png;base64,iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAA2ElEQVRYR+3WsQ3CMBAF0HNgkIwAG0BLEbEKGzBCmog12AA2AAqUErEBtUkclCwQ/7sfWUhxbek/f1mnc5L4uMT5MgP+r4GiehwzH8rzYf1h/B+ogf2pzkPwdxF5ZT5sGQgI0L94Vz1XS2muLAQMYCNUACZCDWAhTAAGwgywIigAC4IG0CKoAA1iGkDXXDpx78W33YxNSypgmJJAeN8YDaAJpwG04RSAJdwMsIabAIxwNYAVrgIww2HAsJK1/hY7ZGJ2RngOJF1KY16E3oEbQAPG7s+A5A38AH2d2SFAZfHDAAAAAElFTkSuQmCC' style='margin:4px;float:right'></div></a>"
+                        WebControl.ExecuteScriptAsync("document.body.innerHTML += """ & folderEntry & """;")
                         i += 1
                     Next
                     For fileNum = 0 To Directory.GetFiles(url).Length - 1
-                        Dim addd As String = IIf(i = 0 And fileNum = 0, "<div id=\""files\"">", "") + "<a href=\""file:///" + HtmlForScript(Directory.GetFiles(url)(fileNum)) + _
+                        Dim fileEntry As String = IIf(i = 0 And fileNum = 0, "<div id=\""files\"">", "") + "<a href=\""file:///" + HtmlForScript(Directory.GetFiles(url)(fileNum)) + _
                         "\""><div class=\""item\""><img width=\""32\"" height=\""32\"" src=\""data:image/png;base64," + _
                          ImageToBase64String(System.Drawing.Icon.ExtractAssociatedIcon(Directory.GetFiles(url)(fileNum)).ToBitmap) + "\"" />" + HtmlForScript(Directory.GetFiles(url)(fileNum).Substring(Directory.GetFiles(url)(fileNum).LastIndexOf("\") + 1)) + _
                         "<img src='data:image/png;base64,iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAA2ElEQVRYR+3WsQ3CMBAF0HNgkIwAG0BLEbEKGzBCmog12AA2AAqUErEBtUkclCwQ/7sfWUhxbek/f1mnc5L4uMT5MgP+r4GiehwzH8rzYf1h/B+ogf2pzkPwdxF5ZT5sGQgI0L94Vz1XS2muLAQMYCNUACZCDWAhTAAGwgywIigAC4IG0CKoAA1iGkDXXDpx78W33YxNSypgmJJAeN8YDaAJpwG04RSAJdwMsIabAIxwNYAVrgIww2HAsJK1/hY7ZGJ2RngOJF1KY16E3oEbQAPG7s+A5A38AH2d2SFAZfHDAAAAAElFTkSuQmCC' style='margin:4px;float:right'></div></a>"
-                        WebControl.ExecuteScriptAsync("document.body.innerHTML += """ & addd & """;")
+                        WebControl.ExecuteScriptAsync("document.body.innerHTML += """ & fileEntry & """;")
                     Next
                     WebControl.ExecuteScriptAsync("document.body.innerHTML += ""</div><br>""; document.head.innerHTML += ""<title>Index of " & HtmlForScript(url) & "</title>"";")
                     associatedTab.TabIcon = My.Resources.Folder

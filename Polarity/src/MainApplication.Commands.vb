@@ -20,11 +20,11 @@ Partial Public Class MainApplication
 
 
     Sub openTabNW(ByVal sender As Object, ByVal e As EventArgs)
-        Dim poasp As New Popup(CType(sender.tag.associatedInstance, BrowserApplication).getGWBHook.Address, False, Me, FormWindowState.Maximized, False, "")
+        Dim popupWindow As New Popup(CType(sender.tag.associatedInstance, BrowserApplication).getGWBHook.Address, False, Me, FormWindowState.Maximized, False, "")
     End Sub
 
     Sub openInNewWindow()
-        Dim popAct As New Popup(theURL, False, Me, FormWindowState.Maximized, False, "")
+        Dim popupWindow As New Popup(theURL, False, Me, FormWindowState.Maximized, False, "")
 
     End Sub
 
@@ -209,16 +209,16 @@ Partial Public Class MainApplication
                 messagePanels(0).closeThisPanel()
                 messagePanels(1).moveThisPanelToFirst()
                 messagePanels(2).moveThisPanelToSecond()
-                Dim notifyOIH = New MessagePanel(message, icon, 2, ExtraButtonText, ExtraButtonFunc, subParam, subParamInt, Me)
-                Me.Controls.Add(notifyOIH)
-                notifyOIH.BringToFront()
-                messagePanels(2) = notifyOIH
+                Dim notificationPanel = New MessagePanel(message, icon, 2, ExtraButtonText, ExtraButtonFunc, subParam, subParamInt, Me)
+                Me.Controls.Add(notificationPanel)
+                notificationPanel.BringToFront()
+                messagePanels(2) = notificationPanel
                 DevConsole.AddMessageToConsole("gui notification made (_NotifyUser() called), message = " & message & ", icon = ToolTipIcon." & icon.ToString, Color.Aqua)
             Else
-                Dim notifyOIH = New MessagePanel(message, icon, amountOfMessages - 1, ExtraButtonText, ExtraButtonFunc, subParam, subParamInt, Me)
-                Me.Controls.Add(notifyOIH)
-                notifyOIH.BringToFront()
-                messagePanels(amountOfMessages - 1) = notifyOIH
+                Dim notificationPanel = New MessagePanel(message, icon, amountOfMessages - 1, ExtraButtonText, ExtraButtonFunc, subParam, subParamInt, Me)
+                Me.Controls.Add(notificationPanel)
+                notificationPanel.BringToFront()
+                messagePanels(amountOfMessages - 1) = notificationPanel
                 DevConsole.AddMessageToConsole("gui notification made (_NotifyUser() called), message = " & message & ", icon = ToolTipIcon." & icon.ToString, Color.Aqua)
 
             End If

@@ -335,13 +335,13 @@ Public Module TrackProtectionList
         End If
 
         If Track.ContainsKey(Host) Then
-            Dim TLP As TPLDomain = Track(Host)
+            Dim domainRule As TPLDomain = Track(Host)
             Dim retWord As String = ""
-            If TLP.IsValid(Url, retWord) Then
-                If TLP.Words.Length > 0 Then
+            If domainRule.IsValid(Url, retWord) Then
+                If domainRule.Words.Length > 0 Then
                     ReturnMessage = MsgPrefix & " domain with " & retWord
                 Else
-                    ReturnMessage = MsgPrefix & TLP.Domain & " domain"
+                    ReturnMessage = MsgPrefix & domainRule.Domain & " domain"
                 End If
                 Return True
             End If
@@ -357,10 +357,10 @@ Public Module TrackProtectionList
         ' match, dictionary order decides which one is reported.
         For Each K As String In Track.Keys
             If Host.IndexOf(K) > -1 Then
-                Dim TLP As TPLDomain = Track(K)
+                Dim domainRule As TPLDomain = Track(K)
                 Dim retWord As String = ""
-                If TLP.IsValid(Url, retWord) Then
-                    If TLP.Words.Length > 0 Then
+                If domainRule.IsValid(Url, retWord) Then
+                    If domainRule.Words.Length > 0 Then
                         ReturnMessage = MsgPrefix & " part domain '" & K & "' with " & retWord
                     Else
                         ReturnMessage = MsgPrefix & " part domain '" & K & "'"
