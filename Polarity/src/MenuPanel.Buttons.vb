@@ -27,20 +27,20 @@ Partial Public Class MenuPanel
 
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
 
-        Dim WebBrowser As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
-        WebBrowser.getGWBHook.GetBrowser().MainFrame.Cut()
+        Dim page As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
+        page.getGWBHook.GetBrowser().MainFrame.Cut()
 
     End Sub
 
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
-        Dim WebBrowser As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
-        WebBrowser.getGWBHook.GetBrowser().MainFrame.Copy()
+        Dim page As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
+        page.getGWBHook.GetBrowser().MainFrame.Copy()
     End Sub
 
     Private Sub Button18_Click(sender As Object, e As EventArgs) Handles Button18.Click
 
-        Dim WebBrowser As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
-        WebBrowser.getGWBHook.GetBrowser().MainFrame.Paste()
+        Dim page As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
+        page.getGWBHook.GetBrowser().MainFrame.Paste()
 
     End Sub
 
@@ -457,14 +457,14 @@ Partial Public Class MenuPanel
             ' shares none of the tab's cookies or script changes. The download happens before the
             ' dialog, so a network failure means no dialog appears.
             Dim result As String = SiteToDownload.DownloadString(New Uri(CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).getGWBHook.Address))
-            Dim ofdSelectFile As New SaveFileDialog
-            ofdSelectFile.Filter = "HTML Web Page |*.html" & "|CSS File |*.css" & "|Java Script Source Code|*.js|Web Archive|*.mht"
-            ofdSelectFile.Title = "Save Page As"
+            Dim saveDialog As New SaveFileDialog
+            saveDialog.Filter = "HTML Web Page |*.html" & "|CSS File |*.css" & "|Java Script Source Code|*.js|Web Archive|*.mht"
+            saveDialog.Title = "Save Page As"
 
-            If ofdSelectFile.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
+            If saveDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 ' The fetched text is written as is, whatever type is picked in the filter. False
                 ' overwrites an existing file.
-                My.Computer.FileSystem.WriteAllText(ofdSelectFile.FileName, result, False)
+                My.Computer.FileSystem.WriteAllText(saveDialog.FileName, result, False)
             End If
         Catch ex As Exception
             MainApplication.notifyUser("Unable to save the page.", ToolTipIcon.Error)

@@ -28,23 +28,23 @@ Partial Public Class MenuPanel
         pnlActions.BringToFront()
     End Sub
 
-    Private Sub ExButton1_Click(sender As Object, e As EventArgs) Handles btnPolarPass.Click
+    Private Sub btnPolarPass_Click(sender As Object, e As EventArgs) Handles btnPolarPass.Click
         MainApplication.openPolarPass()
     End Sub
 
-    Private Sub ExButton2_Click(sender As Object, e As EventArgs) Handles btnPolarSync.Click
+    Private Sub btnPolarSync_Click(sender As Object, e As EventArgs) Handles btnPolarSync.Click
         MainApplication.openPolarSync()
     End Sub
 
-    Private Sub ExButton3_Click(sender As Object, e As EventArgs) Handles btnPolarshot.Click
+    Private Sub btnPolarshot_Click(sender As Object, e As EventArgs) Handles btnPolarshot.Click
         openPolarShot()
     End Sub
 
-    Private Sub ExButton8_Click(sender As Object, e As EventArgs) Handles btnTranslate.Click
+    Private Sub btnTranslate_Click(sender As Object, e As EventArgs) Handles btnTranslate.Click
         translatePage()
     End Sub
 
-    Private Sub ExButton4_Click(sender As Object, e As EventArgs) Handles btnReader.Click
+    Private Sub btnReader_Click(sender As Object, e As EventArgs) Handles btnReader.Click
         ' Running a javascript: address executes the script in the current page before reading
         ' mode is switched on; in reading mode the button leaves it.
         Dim page As BrowserApplication = MainApplication.TabContainer.getSelectedTab.AssociatedInstance
@@ -53,11 +53,11 @@ Partial Public Class MenuPanel
         DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).toggleReadingMode(True)
     End Sub
 
-    Private Sub ExButton5_Click(sender As Object, e As EventArgs) Handles btnYoutube.Click
+    Private Sub btnYoutube_Click(sender As Object, e As EventArgs) Handles btnYoutube.Click
         openYoutubePopUp()
     End Sub
 
-    Private Sub ExButton6_Click(sender As Object, e As EventArgs) Handles btnForget.Click
+    Private Sub btnForget_Click(sender As Object, e As EventArgs) Handles btnForget.Click
         Dim ans As System.Windows.Forms.DialogResult = MessageBox.showMessage("Forget All Data", "Do you want to clear all browsing data? This will close all tabs and windows, delete cookies, cache, history, and recent downloads. Your preferences will still be saved.", MessageBox.MessageBoxState.Warning, "Yes", True)
 
         ' Only the OK result proceeds. isDeletingCache is set before forgetAll runs.
@@ -67,7 +67,7 @@ Partial Public Class MenuPanel
         End If
     End Sub
 
-    Private Sub ExButton7_Click(sender As Object, e As EventArgs) Handles btnReading.Click
+    Private Sub btnReading_Click(sender As Object, e As EventArgs) Handles btnReading.Click
         Dim pageURL As String = DirectCast(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).WebControl.Address
 
         ' Pages loaded from disk are refused, because saving to the reading list only works for
