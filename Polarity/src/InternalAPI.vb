@@ -113,8 +113,8 @@ Public Class ExtensionAPI
 
     Public Function showApp(ByVal url As String)
         For Each item As TaskBarItem In MainApplication._0_MainMenu1.TaskBar.Controls
-            If item.args.Equals(url.ToString) Then
-                Dim app As New Popup(url, True, CType(curTab.MainApplication, MainApplication))
+            If item.args.Equals(url) Then
+                Dim app As New Popup(url, True, curTab.MainApplication)
 
             End If
         Next
@@ -184,7 +184,7 @@ Public Class FavAPI
             Print(2, title.Replace("|", "") & "|")
             FileClose(2)
             FileOpen(3, Constants.GLOBAL_CONF_FOLDER & "\favURLs.ini", OpenMode.Append)
-            Print(3, url.ToString.Replace("|", "") & "|")
+            Print(3, url.Replace("|", "") & "|")
             FileClose(3)
             curTab.Invoke(Sub()
                               CType(MainApplication.TabContainer.getSelectedTab.AssociatedInstance, BrowserApplication).reconstructData("")

@@ -40,25 +40,18 @@ Partial Public Class MainApplication
         If originalSafeMode = False Then
             Try
                 Dim shortcutPath As String() = Directory.GetFiles(globalConfigFolder & "\OnApps")
-                Dim i As Integer = 0
                 ' A shortcut that fails to load ends the loop and shows the message, so later
                 ' shortcuts are not added.
                 Try
                     For Each shortcutFile As String In shortcutPath
-                        m_Shortcut = New ShellShortcut(shortcutPath(i).ToString)
-
-                        Dim Icon0 As String = m_Shortcut.IconPath
-                        Dim style As Integer = m_Shortcut.WindowStyle
+                        m_Shortcut = New ShellShortcut(shortcutFile)
 
                         Try
-                            Dim AppItem As New Polarity.TaskBarItem(m_Shortcut, shortcutPath(i))
+                            Dim AppItem As New Polarity.TaskBarItem(m_Shortcut, shortcutFile)
 
                             TaskBar.Controls.Add(AppItem)
                         Catch ex As Exception
                         End Try
-                        ' The index must advance even when adding the item fails, because it
-                        ' tracks the For Each position.
-                        i += 1
                     Next
                 Catch ex As Exception
                     MessageBox.showMessage("Polarity", "Please remove any files not ending with '.lnk'. From Polarity_Config/OnApps.", MessageBox.MessageBoxState.Fatal, "OK", False, False, Me)

@@ -566,8 +566,7 @@ Partial Public Class MainApplication
             ' The timer is stopped before the dialog, so the warning is shown at most once per
             ' run, whatever the answer.
             batteryTimer.Stop()
-            Dim result As DialogResult = Nothing
-            result = MessageBox.showMessage("Low Battery Warning", "Your device's battery is low. Please enable battery saver to extend browsing time (will restart browser).", MessageBox.MessageBoxState.Warning, "OK", True, False, Me)
+            Dim result As DialogResult = MessageBox.showMessage("Low Battery Warning", "Your device's battery is low. Please enable battery saver to extend browsing time (will restart browser).", MessageBox.MessageBoxState.Warning, "OK", True, False, Me)
 
             If result = Windows.Forms.DialogResult.OK Then
                 Functions.toggleBatterySaver(True)

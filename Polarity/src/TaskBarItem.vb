@@ -25,10 +25,10 @@ Public Class TaskBarItem
 
     Dim isJS As Boolean = False
     Dim tp As New ToolTip() With {
-         .InitialDelay = CInt(500),
-         .ReshowDelay = CInt(500),
-         .AutomaticDelay = CInt(500),
-         .AutoPopDelay = CInt(3000)
+         .InitialDelay = 500,
+         .ReshowDelay = 500,
+         .AutomaticDelay = 500,
+         .AutoPopDelay = 3000
         }
 
     Public openWindowCollection As New List(Of Popup)
@@ -63,7 +63,7 @@ Public Class TaskBarItem
 
         ' Add any initialization after the InitializeComponent() call.
         m_Shortcut = s
-        args = s.Arguments.ToString
+        args = s.Arguments
         tempLoc = loc
         tempDesc = s.Description
         tempimgLoc = s.IconPath
@@ -252,7 +252,6 @@ Public Class TaskBarItem
                 If tempimgLoc.StartsWith("C:\") Then
                     Using fs As New FileStream(tempimgLoc, FileMode.Open)
                         Me.Image = Drawing.Image.FromStream(fs)
-                        fs.Close()
                     End Using
                 Else
                     Dim img As Bitmap
@@ -266,7 +265,7 @@ Public Class TaskBarItem
                     Try
                         If IsInsideFolder(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\", My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\" & tempDesc & ".png") AndAlso File.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\" & tempDesc & ".png") Then
                             img = byteArrayToImage(File.ReadAllBytes(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\" & tempDesc & ".png"))
-                            Me.Image = New Drawing.Bitmap(CType(img, Image), Me.Width - 10, Me.Height - 10)
+                            Me.Image = New Drawing.Bitmap(img, Me.Width - 10, Me.Height - 10)
                             Return
                         End If
                     Catch ex As Exception
@@ -274,7 +273,7 @@ Public Class TaskBarItem
                     End Try
 
                     img = New Drawing.Bitmap(New MemoryStream(New WebClient().DownloadData(tempimgLoc)))
-                    Me.Image = New Drawing.Bitmap(CType(img, Image), Me.Width - 10, Me.Height - 10)
+                    Me.Image = New Drawing.Bitmap(img, Me.Width - 10, Me.Height - 10)
                     Try
                         If IsInsideFolder(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\", My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\" & tempDesc & ".png") Then
                             img.Save(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "") & "AppIcon\" & tempDesc & ".png")
