@@ -322,7 +322,7 @@ Partial Public Class MainApplication
                 UserSettings.Save()
                 ' The OS part is "10.0" when the OS name contains Windows 10. Otherwise it is
                 ' built from the major and minor version numbers.
-                My.Settings.UA = "Mozilla/5.0 (Windows NT " + IIf(My.Computer.Info.OSFullName.Contains("Windows 10"), "10.0", Environment.OSVersion.Version.Major.ToString + "." + Environment.OSVersion.Version.Minor.ToString) + "; WOW64) AppleWebKit/537.36 (KHTML, like Gecko) Chrome/79.0.3945.117 Safari/537.36 Polarity/" + "10.0.4"
+                My.Settings.UA = "Mozilla/5.0 (Windows NT " + IIf(My.Computer.Info.OSFullName.Contains("Windows 10"), "10.0", Environment.OSVersion.Version.Major.ToString + "." + Environment.OSVersion.Version.Minor.ToString) + "; WOW64) AppleWebKit/537.36 (KHTML, like Gecko) Chrome/79.0.3945.117 Safari/537.36 Polarity/" + UpdateService.CurrentVersion
                 My.Settings.Save()
                 TabContainer.AddTab("https://browser-start.example/", True, TabContainer.TabCount)
             End If

@@ -9,7 +9,7 @@ Imports System.Net
 Module UpdateService
 
     ''' <summary>The version this build reports (as in its user agent).</summary>
-    Private Const CurrentVersion As String = "10.0.4"
+    Friend Const CurrentVersion As String = "10.0.4"
 
     ''' <summary>
     ''' Asks the update server in the background. A newer version is always told; "up to date" and
