@@ -44,6 +44,10 @@ Public Class Backup
         restoreMode = True
         Dim NSrc As Object
         Dim NDst As Object
+        ' The archive is opened before the settings folder is cleared: a file that is no archive
+        ' then fails here and leaves the settings as they were.
+        NSrc = shObj.NameSpace(inputZip)
+        Dim items As Object = NSrc.Items
         If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Polarity_Config") Then
             Dim pathToDelete = My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Polarity_Config"
             ' Clearing first keeps files absent from the backup from surviving the restore.
@@ -51,8 +55,7 @@ Public Class Backup
         End If
         My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Polarity_Config")
         NDst = shObj.NameSpace(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Polarity_Config")
-        NSrc = shObj.NameSpace(inputZip)
-        NDst.CopyHere(NSrc.Items, 4)
+        NDst.CopyHere(items, 4)
         Threading.Thread.Sleep(3000)
         MsgBox("Polarity will now restart.")
         System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "Polarity.exe"))
@@ -67,6 +70,7 @@ Public Class Backup
                 UnZip(file)
             End If
         Catch ex As Exception
+            MsgBox("Unable to restore the backup: " & ex.Message)
         End Try
     End Sub
 

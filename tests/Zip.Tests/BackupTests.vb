@@ -81,4 +81,35 @@ Public Class BackupTests
         Assert.That(File.Exists(Path.Combine(conf, "stale.txt")), [Is].False)
         Assert.That(File.ReadAllText(Path.Combine(conf, "Settings", "user.ini")), [Is].EqualTo("c"))
     End Sub
+
+    ' Restore Backup with a file that is no archive: the settings folder keeps its files and the user is told.
+    <Test>
+    Public Sub RestoreOfAFileThatIsNoArchiveKeepsTheConfigFolderAndSaysSo()
+        Directory.CreateDirectory(conf)
+        File.WriteAllText(Path.Combine(conf, "prefs.ini"), "keep")
+        Dim notes = Path.Combine(work, "notes.txt")
+        File.WriteAllText(notes, "not a zip")
+        Dim boxes = 0
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                    If f Is Nothing Then Return
+                                    Dim name = All(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                    If name Is Nothing Then boxes += 1 : f.Close() : Return
+                                    name.Text = notes
+                                    All(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                End Sub
+        answer.Start()
+        Using b As New Zip.Backup
+            b.Show()
+            b.Button2.PerformClick()
+        End Using
+        answer.Dispose()
+        Assert.That(boxes, [Is].EqualTo(1), "the failure is shown")
+        Assert.That(File.ReadAllText(Path.Combine(conf, "prefs.ini")), [Is].EqualTo("keep"))
+    End Sub
+
+    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
+    End Function
 End Class
