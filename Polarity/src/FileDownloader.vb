@@ -118,9 +118,10 @@ End Class
 
 Public Class FileDownloadCompletedEventArgs
     Inherits System.EventArgs
-    Public Sub New(ByVal ErrorMessage As Exception, ByVal Cancelled As Boolean)
+    Public Sub New(ByVal ErrorMessage As Exception, ByVal Cancelled As Boolean, userToken As Object)
         _ErrorMessage = ErrorMessage
         _Cancelled = Cancelled
+        _userToken = userToken
     End Sub
     Private _ErrorMessage As Exception
     Private _Cancelled As Boolean

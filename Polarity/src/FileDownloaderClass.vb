@@ -87,7 +87,7 @@ Public Class FileDownloader
     End Sub
 
     Private Sub Finish(errorMessage As Exception, cancelled As Boolean)
-        Dim args As New FileDownloadCompletedEventArgs(errorMessage, cancelled)
+        Dim args As New FileDownloadCompletedEventArgs(errorMessage, cancelled, op.UserSuppliedState)
         op.PostOperationCompleted(Sub(a)
                                       _IsBusy = False
                                       RaiseEvent DownloadCompleted(Me, CType(a, FileDownloadCompletedEventArgs))

@@ -229,4 +229,16 @@ Public Class DownloadsTests
         Assert.AreEqual({"0 second(s)", "59 second(s)", "1 minute(s), 0 second(s)", "59 minute(s), 59 second(s)", "1 hour(s), 0 minute(s), 0 second(s)", "1 hour(s), 2 minute(s), 5 second(s)"},
             {0, 59, 60, 3599, 3600, 3725}.Select(Function(s) main.convertToHigherTimes(s)).ToArray())
     End Sub
+
+    ' A caller's token comes back with the download's end, so the caller knows which one ended.
+    <Test>
+    Public Sub ADownloadsTokenComesBackWithItsEnd()
+        Dim d As New FileDownloader, token As Object = Nothing, done = False
+        AddHandler d.DownloadCompleted, Sub(s, e)
+                                            token = e.userToken : done = True
+                                        End Sub
+        d.DownloadFileAsync(site & "x.bin", Path.Combine(dir, "x.bin"), False, "mine")
+        Assert.IsTrue(Pump(Function() done))
+        Assert.AreEqual("mine", token)
+    End Sub
 End Class
