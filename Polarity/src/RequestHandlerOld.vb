@@ -13,6 +13,8 @@ Public Class RequestHandlerold
     End Function
 
     Function OnCertificateError(WebControl As IWebBrowser, errorCode As CefErrorCode, requestUrl As String) As Boolean Implements IRequestHandler.OnCertificateError
+        ' The browser calls this on its own thread; the dialog and the tab are the UI thread's.
+        If CType(WebControl, Control).InvokeRequired Then Return CType(WebControl, Control).Invoke(Function() OnCertificateError(WebControl, errorCode, requestUrl))
         ' Taken from the control's current address, not requestUrl, and only used in the error
         ' page text.
         Dim domain As String = GlobalFunc.getDomain(WebControl.Address)
@@ -23,18 +25,18 @@ Public Class RequestHandlerold
         MainApplication.blackListedHostsCount += 1
 
         Dim a As Integer = MessageBox.showMessage("Certificate Error", "There has been a certificate error. This may indicate that you are trying to navigate to a malicious site." & vbNewLine & vbNewLine & "ERROR_STRING: " & errorCode & vbNewLine & vbNewLine & "Proceed at your own risk.", MessageBox.MessageBoxState.Warning, "Ok", True, False, Nothing)
-        ' A result of 1 keeps the page and flags the selected tab as unsafe. Any other result
-        ' stops the load and shows the error page.
+        ' A result of 1 keeps the page, flags its tab as unsafe and lets the request go on.
+        ' Any other result stops the load and shows the error page.
         If a = 1 Then
-            DirectCast(MainApplication.TabContainer.getSelectedTab.associatedInstance, BrowserApplication).PictureBox5.BackgroundImage = My.Resources.badcert
-            DirectCast(MainApplication.TabContainer.getSelectedTab.associatedInstance, BrowserApplication).certerrors = True
+            PageOf(WebControl).PictureBox5.BackgroundImage = My.Resources.badcert
+            PageOf(WebControl).certerrors = True
         Else
             WebControl.Stop()
             WebControl.LoadHtml(GlobalFunc.createErrorPage("Your connection is not private", "Attackers might be trying to steal your information from " + domain + " (for example, passwords, messages, or credit cards).", "NET::ERR_CERT_COMMON_NAME_INVALID"), "polarity://certerror")
             Threading.Thread.Sleep(10)
-            DirectCast(MainApplication.TabContainer.getSelectedTab.associatedInstance, BrowserApplication).certerrors = False
+            PageOf(WebControl).certerrors = False
         End If
-        Return False
+        Return a = 1
     End Function
 
     Sub OnPluginCrashed(browser As IWebBrowser, pluginPath As String) Implements IRequestHandler.OnPluginCrashed

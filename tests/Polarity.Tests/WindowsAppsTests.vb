@@ -225,6 +225,27 @@ Public Class WindowsAppsTests
         Assert.IsFalse(MainApplication.isSecInfoShown)
     End Sub
 
+    ' A page behind the selected one meets a bad certificate; the browser asks from its own thread:
+    ' the question comes up on the window, and going on marks that page and lets the request through.
+    <Test>
+    Public Sub ACertificateErrorAskedFromTheBrowsersThreadMarksItsPageWhenTheUserGoesOn()
+        Dim answering As New Timer With {.Interval = 50}
+        AddHandler answering.Tick, Sub()
+                                       Dim f = Application.OpenForms.OfType(Of Global.Polarity.MessageBox).FirstOrDefault()
+                                       If f Is Nothing Then Return
+                                       answering.Dispose()
+                                       All(f).OfType(Of Button).First(Function(b) b.Text = "Ok").PerformClick()
+                                   End Sub
+        answering.Start()
+        Dim browser = Page(1).getGWBHook
+        browser.Handle.ToInt32() ' as a shown page has
+        Dim asked = Threading.Tasks.Task.Run(Function() browser.RequestHandler.OnCertificateError(browser, CefSharp.CefErrorCode.CertCommonNameInvalid, site & "w.html"))
+        Assert.IsTrue(Pump(Function() asked.IsCompleted))
+        Assert.IsTrue(asked.Result)
+        Assert.IsTrue(Page(1).certerrors)
+        Assert.IsFalse(Page(0).certerrors)
+    End Sub
+
     <Test>
     Public Sub ThePopUpExceptionFormTakesThePageAddressAndLetsItsPopUpsThrough()
         UserSettings.blockPopups = True
