@@ -29,11 +29,14 @@ Partial Public Class BrowserApplication
 #Region "JSDialog Handler Implementations"
 
     Private Function OnJSDialog(browser As IBrowser, originUrl As String, dialogType As CefJsDialogType, messageText As String, defaultPromptText As String, callback As IJsDialogCallback, ByRef suppressMessage As Boolean) As Boolean Implements IJsDialogHandler.OnJSDialog
-        MsgBox(messageText)
+        ' The page waits for the answer: OK, or Cancel where it asked for a choice.
+        callback.Continue(MsgBox(messageText, If(dialogType = CefJsDialogType.Alert, MsgBoxStyle.OkOnly, MsgBoxStyle.OkCancel)) = MsgBoxResult.Ok, defaultPromptText)
         Return True
     End Function
 
     Private Function OnJSBeforeUnload(browser As IBrowser, message As String, isReload As Boolean, callback As IJsDialogCallback) As Boolean Implements IJsDialogHandler.OnBeforeUnloadDialog
+        ' The page is left without asking.
+        callback.Continue(True)
         Return True
     End Function
 

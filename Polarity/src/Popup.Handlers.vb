@@ -87,11 +87,12 @@ Partial Public Class Popup
 
 #Region "JSDialog Handler Implementations"
     Private Function OnJSDialog(browser As IBrowser, originUrl As String, dialogType As CefJsDialogType, messageText As String, defaultPromptText As String, callback As IJsDialogCallback, ByRef suppressMessage As Boolean) As Boolean Implements IJsDialogHandler.OnJSDialog
-        MessageBox.showMessage(Me.Text, messageText, MessageBox.MessageBoxState.Info, "OK", dialogType <> CefJsDialogType.Alert)
+        callback.Continue(MessageBox.showMessage(Me.Text, messageText, MessageBox.MessageBoxState.Info, "OK", dialogType <> CefJsDialogType.Alert) = DialogResult.OK, defaultPromptText)
         Return True
     End Function
 
     Private Function OnBeforeUnloadDialog(browser As IBrowser, message As String, isReload As Boolean, callback As IJsDialogCallback) As Boolean Implements IJsDialogHandler.OnBeforeUnloadDialog
+        callback.Continue(True)
         Return True
     End Function
 

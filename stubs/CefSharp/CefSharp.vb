@@ -90,6 +90,7 @@ Namespace CefSharp
     Public Interface IMenuModel
     End Interface
     Public Interface IJsDialogCallback
+        Sub [Continue](success As Boolean, Optional userInput As String = "")
     End Interface
     Public Interface IRunContextMenuCallback
     End Interface

@@ -100,4 +100,34 @@ Public Class MainWindowTests
         Assert.IsTrue(Page(0).getGWBHook.ExecutedScripts.Exists(Function(s) s.Contains("note.txt")))
         Assert.AreEqual(folder, main.TabContainer.TabCollection(0).Text)
     End Sub
+
+    ' What a page's dialog hands back to the page
+    Private Class PageAnswer
+        Implements CefSharp.IJsDialogCallback
+        Public Given As Boolean?
+        Public Sub [Continue](success As Boolean, Optional userInput As String = "") Implements CefSharp.IJsDialogCallback.Continue
+            Given = success
+        End Sub
+    End Class
+
+    ' A page's confirm is put to the user and the answer goes back to the page; a page asking
+    ' before it is left is let go, so it does not wait for ever.
+    <Test>
+    Public Sub APagesDialogsGiveThePageItsAnswer()
+        main.TabContainer.AddTab(Url("a"), True, 0)
+        Dim handler = Page(0).getGWBHook.JsDialogHandler
+        Dim answering As New Timer With {.Interval = 50}
+        AddHandler answering.Tick, Sub()
+                                       Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                       If f Is Nothing Then Return
+                                       answering.Dispose()
+                                       f.DialogResult = DialogResult.Cancel
+                                   End Sub
+        answering.Start()
+        Dim confirm As New PageAnswer, unload As New PageAnswer
+        Assert.IsTrue(handler.OnJSDialog(Nothing, Url("a"), CefSharp.CefJsDialogType.Confirm, "Delete?", "", confirm, False))
+        Assert.AreEqual(False, confirm.Given)
+        Assert.IsTrue(handler.OnBeforeUnloadDialog(Nothing, "Leave?", False, unload))
+        Assert.AreEqual(True, unload.Given)
+    End Sub
 End Class
