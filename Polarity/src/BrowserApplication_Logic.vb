@@ -286,7 +286,7 @@ Partial Public Class BrowserApplication
             'Aliases array
 
             FileOpen(1, MainApplication.globalConfigFolder & "\aliases.ini", OpenMode.Input)
-            line = LineInput(1).Trim
+            If Not EOF(1) Then line = LineInput(1).Trim
             FileClose(1)
             aliasArr = line.Split("|")
 

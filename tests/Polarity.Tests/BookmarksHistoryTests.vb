@@ -97,11 +97,12 @@ Public Class BookmarksHistoryTests
         Assert.AreEqual({"FavoritesBarItem:A"}, Bar(p))
     End Sub
 
-    ' Empty favourites and history files read as empty and leave file number 1 closed, so the
-    ' settings are still saved afterwards.
+    ' Empty favourites, aliases and history files read as empty and leave file number 1 closed, so
+    ' the settings are still saved afterwards.
     <Test>
     Public Sub EmptyFavouritesAndHistoryFilesLeaveNoFileOpen()
         WriteFavs(dir, "", "")
+        File.WriteAllText(Path.Combine(dir, "aliases.ini"), "")
         UserSettings.allowAPI = "allow"
         Dim p = OpenPage(Url("a"))
         File.WriteAllText(Path.Combine(dir, "history.ini"), "")
